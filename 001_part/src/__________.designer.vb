@@ -1,0 +1,51 @@
+Partial Class frm調査報告書_区分建物
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents txtタイトル As System.Windows.Forms.TextBox
+    Private WithEvents mnu所在入力 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents 右クリックメニューToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnu地番入力 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnuカレンダー入力 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnu文章入力 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnuStrip As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents mnuコピー As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnu貼付け As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnuStrip2 As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents mnu項目挿入 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents lblタイトル As System.Windows.Forms.Label
+    Private WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Private WithEvents spr報告書02_建物敷地 As FarPoint.Win.Spread.FpSpread
+    Private WithEvents spr報告書02_建物敷地_Sheet1 As FarPoint.Win.Spread.SheetView
+    Private WithEvents lbl02敷地 As System.Windows.Forms.Label
+    Private WithEvents cmd閉じる As System.Windows.Forms.Button
+    Private WithEvents cmd出力 As System.Windows.Forms.Button
+    Private WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Private WithEvents imd報告年月日 As GrapeCity.Win.Editors.GcDate
+    Private WithEvents DropDownButton1 As GrapeCity.Win.Editors.DropDownButton
+    Private WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Private WithEvents MinetiaOcx21 As AxCyneZa.AxMinetiaOcx2
+    Private WithEvents spr報告書02_一棟の建物の形態 As FarPoint.Win.Spread.FpSpread
+    Private WithEvents spr報告書02_一棟の建物の形態_Sheet1 As FarPoint.Win.Spread.SheetView
+    Private WithEvents Label2 As System.Windows.Forms.Label
+    Private WithEvents lbl01登記の目的 As System.Windows.Forms.Label
+    Private WithEvents spr報告書01_登記の目的 As FarPoint.Win.Spread.FpSpread
+    Private WithEvents spr報告書01_登記の目的_Sheet1 As FarPoint.Win.Spread.SheetView
+    Private WithEvents cmd登録 As System.Windows.Forms.Button
+    Private WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Private WithEvents tab報告書 As System.Windows.Forms.TabControl
+    Private WithEvents lbl報告書番号 As System.Windows.Forms.Label
+    Private WithEvents lbl報告年月日 As System.Windows.Forms.Label
+    Private WithEvents lbl出力中 As System.Windows.Forms.Label
+    Private WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Private WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Private WithEvents spr報告書03_登記名義人等 As FarPoint.Win.Spread.FpSpread
+    Private WithEvents spr報告書03_登記名義人等_Sheet1 As FarPoint.Win.Spread.SheetView
+    Private WithEvents Label8 As System.Windows.Forms.Label
+    Private WithEvents txt08補足_特記事項 As System.Windows.Forms.TextBox
+    Private WithEvents pnl01登記の目的 As System.Windows.Forms.Panel
+    Private WithEvents pnl02調査した建物 As System.Windows.Forms.Panel
+    Private WithEvents Label4 As System.Windows.Forms.Label
+    Private WithEvents txt02敷地数 As System.Windows.Forms.TextBox
+    Private WithEvents Label9 As System.Windows.Forms.Label
+    Private WithEvents cmd敷地数反映 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,10 @@
+Option Strict Off
+Option Explicit On
+Friend Class frmWait
+
+    Private Sub frmWait_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Uses the main window's icon.
+        Me.Icon = mdiMain.Icon
+    End Sub
+
+End Class

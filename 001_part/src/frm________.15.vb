@@ -1,0 +1,347 @@
+Imports GrapeCity.Win.Editors
+Imports FarPoint.Win
+Imports FarPoint.Win.Spread
+Imports FarPoint.Win.Spread.CellType
+Imports Microsoft.VisualBasic.PowerPacks
+Imports Microsoft.VisualBasic.Compatibility.VB6
+
+Partial Public Class frm調査報告書_土地
+    Inherits System.Windows.Forms.Form
+
+    Private Sub mnu公差入力_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu公差入力.Click
+        Dim X As Integer
+        Dim Y As Integer
+        Dim W_Cell As String
+        Dim STR_文字列1 As String
+        Dim STR_文字列2 As String
+        Dim STR_文字列3 As String = ""
+        Dim STR_文字列4 As String
+        Dim STR_文字列5 As String
+        Dim STR_文字列6 As String
+        Dim Str_精度区分 As String = ""
+
+        '選択されたセルの位置をセット
+        With spr報告書09_6.Sheets(0)
+            W_Cell = .Cells(.ActiveRowIndex, .ActiveColumnIndex).Text
+            X = PixelsToTwipsX(spr報告書09_6.Left)
+            Y = PixelsToTwipsY(spr報告書09_6.Top)
+
+            '入力補助公差フォーム起動準備
+            STR_文字列1 = .Cells(.ActiveRowIndex, 0).Text
+            ' Columns 0-4 go to G_地番, G_登記地積, G_実測面積, G_較差 and G_公差. The same columns are written
+            ' back below.
+            STR_文字列5 = .Cells(.ActiveRowIndex, 1).Text
+            STR_文字列4 = .Cells(.ActiveRowIndex, 2).Text
+            STR_文字列6 = .Cells(.ActiveRowIndex, 3).Text
+            STR_文字列2 = .Cells(.ActiveRowIndex, 4).Text
+        End With
+
+        '精度区分判定
+        With spr報告書08.Sheets(0)
+            ' Checked from 乙３ down to 甲１, so if several boxes are checked the first one in this
+            ' order wins. If none is checked, the helper gets an empty class.
+            If .Cells(1, 5).Value = True Then
+                Str_精度区分 = "乙３"
+            ElseIf .Cells(1, 4).Value = True Then
+                Str_精度区分 = "乙２"
+            ElseIf .Cells(1, 3).Value = True Then
+                Str_精度区分 = "乙１"
+            ElseIf .Cells(1, 2).Value = True Then
+                Str_精度区分 = "甲３"
+            ElseIf .Cells(1, 1).Value = True Then
+                Str_精度区分 = "甲２"
+            ElseIf .Cells(1, 0).Value = True Then
+                Str_精度区分 = "甲１"
+            End If
+
+        End With
+
+        '入力補助（公差）フォーム起動
+        With frm入力補助公差
+            .G_地番 = STR_文字列1
+            .G_登記地積 = STR_文字列5
+            .G_実測面積 = STR_文字列4
+            .G_較差 = STR_文字列6
+            .G_公差 = STR_文字列2
+            .G_精度区分 = Str_精度区分
+        End With
+        Call Sub_入力支援座標設定(Int入力支援Type.数字)
+        Call Sub_入力補助画面座標設定(Me, frm入力補助公差, Me.mnu公差入力.Name)
+        frm入力補助公差.ShowDialog()
+        Call Sub_入力補助画面座標保持(Me, frm入力補助公差, Me.mnu公差入力.Name)
+
+        'キャンセルではない場合の処理
+        If G_FlgCancel = False Then
+            ' Results are read before Dispose below. The cancel exit comes after Dispose, so the
+            ' dialog is disposed either way.
+            With frm入力補助公差
+                STR_文字列1 = .G_地番
+                STR_文字列5 = .G_登記地積
+                STR_文字列4 = .G_実測面積
+                STR_文字列6 = .G_較差
+                STR_文字列2 = .G_公差
+                Str_精度区分 = .G_精度区分
+                STR_文字列3 = .G_地積更正要否
+            End With
+        End If
+
+        Call frm入力補助公差.Dispose()
+
+        'キャンセルの場合の処理
+        If G_FlgCancel = True Then
+            Exit Sub
+        End If
+
+        With spr報告書09_6.Sheets(0)
+            .Cells(.ActiveRowIndex, 0).Text = STR_文字列1
+            .Cells(.ActiveRowIndex, 1).Text = STR_文字列5
+            .Cells(.ActiveRowIndex, 2).Text = STR_文字列4
+            .Cells(.ActiveRowIndex, 3).Text = STR_文字列6
+            .Cells(.ActiveRowIndex, 4).Text = STR_文字列2
+            ' Any other answer leaves column 5 as it was.
+            If STR_文字列3 = "要" Then
+                .Cells(.ActiveRowIndex, 5).Text = "要"
+            ElseIf STR_文字列3 = "否" Then
+                .Cells(.ActiveRowIndex, 5).Text = "否"
+            End If
+        End With
+
+        '精度区分のチェック設定
+        With spr報告書08.Sheets(0)
+            '精度区分に応じてチェックを有効
+            .Cells(0, 0).Value = False
+            .Cells(0, 2).Value = False
+            .Cells(0, 4).Value = False
+            .Cells(1, 0).Value = False
+            .Cells(1, 1).Value = False
+            .Cells(1, 2).Value = False
+            .Cells(1, 3).Value = False
+            .Cells(1, 4).Value = False
+            .Cells(1, 5).Value = False
+            ' Every box was cleared above, so at most one class box in row 1 ends up checked, and
+            ' none for an empty or unknown class. In row 0, 甲１ and 甲２ check column 0, 甲３ and 乙１
+            ' check column 2, and 乙２ and 乙３ check column 4.
+            Select Case Str_精度区分
+                Case "甲１"
+                    .Cells(1, 0).Value = True
+                    .Cells(0, 0).Value = True
+                Case "甲２"
+                    .Cells(1, 1).Value = True
+                    .Cells(0, 0).Value = True
+                Case "甲３"
+                    .Cells(1, 2).Value = True
+                    .Cells(0, 2).Value = True
+                Case "乙１"
+                    .Cells(1, 3).Value = True
+                    .Cells(0, 2).Value = True
+                Case "乙２"
+                    .Cells(1, 4).Value = True
+                    .Cells(0, 4).Value = True
+                Case "乙３"
+                    .Cells(1, 5).Value = True
+                    .Cells(0, 4).Value = True
+            End Select
+        End With
+
+        ' Set only after the dialog results were written back.
+        P_UpdateFlg = True
+
+    End Sub
+
+    Private Sub mnu名義人追加_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu名義人追加.Click
+        Dim i As Integer
+        Dim FalseRow As Integer
+        ' Ends any cell edit before rows are inserted or copied.
+        spr報告書03.EditMode = False
+
+        With spr報告書03.Sheets(0)
+            For i = .ActiveRowIndex To .RowCount - 1
+                If .Cells(i, 1).Text = "立会人" Then
+                    FalseRow = i
+                    Exit For
+                End If
+            Next
+
+            ' The 5 new rows go directly above the 立会人 header. The owner block just above them is
+            ' copied in for its layout, and then its fields are cleared. For example, with 立会人 at
+            ' row 20, rows 15-19 are copied to 20-24.
+            .Rows.Add(FalseRow, 5)
+
+            .CopyRange(FalseRow - 5, 1, FalseRow, 1, 5, .ColumnCount - 1, False)
+
+            .Cells(FalseRow, 2).Text = ""
+            .Cells(FalseRow + 1, 2).Text = ""
+            .Cells(FalseRow + 2, 2).Value = False
+            .Cells(FalseRow + 2, 4).Value = False
+            .Cells(FalseRow + 2, 7).Value = False
+            .Cells(FalseRow + 2, 10).Value = False
+            .Cells(FalseRow + 2, 12).Text = ""
+            .Cells(FalseRow + 3, 2).Value = False
+            .Cells(FalseRow + 3, 3).Value = False
+            .Cells(FalseRow + 3, 5).Value = ""
+            .Cells(FalseRow + 4, 2).Text = ""
+        End With
+
+    End Sub
+
+    Private Sub mnu立会人追加_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu立会人追加.Click
+        Dim i As Integer
+        Dim FalseRow As Integer = -1
+        spr報告書03.EditMode = False
+
+        With spr報告書03.Sheets(0)
+            For i = .ActiveRowIndex To .RowCount - 1
+                If .Cells(i, 1).Text = "所有権登記名義人" Then
+                    FalseRow = i
+                    Exit For
+                End If
+            Next
+
+            ' With no owner header below, the witness rows run to the end of the sheet.
+            If FalseRow = -1 Then
+                FalseRow = .RowCount
+            End If
+
+            ' Inserting at FalseRow - 7 pushes the last witness block down to
+            ' FalseRow..FalseRow+6. The copy puts its contents back into the inserted rows, so the
+            ' blank block ends up last. For example, with the owner header at row 40, rows 33-39
+            ' move to 40-46 and are copied back to 33-39.
+            .Rows.Add(FalseRow - 7, 7)
+
+            .CopyRange(FalseRow, 1, FalseRow - 7, 1, 7, .ColumnCount - 1, False)
+
+            '行の高さをコピー
+            For i = FalseRow To FalseRow + 6
+                ' Heights are copied row by row so the restored block keeps its layout.
+                .Rows(i - 7).Height = .Rows(i).Height
+            Next i
+
+            ' The cleared rows are the new trailing block.
+            .Cells(FalseRow, 2).Text = ""
+            .Cells(FalseRow + 1, 2).Text = ""
+            .Cells(FalseRow + 2, 2).Value = False
+            .Cells(FalseRow + 2, 4).Value = False
+            .Cells(FalseRow + 2, 7).Value = False
+            .Cells(FalseRow + 2, 10).Value = False
+            .Cells(FalseRow + 2, 12).Text = ""
+            .Cells(FalseRow + 3, 2).Value = False
+            .Cells(FalseRow + 3, 3).Text = ""
+            .Cells(FalseRow + 3, 5).Value = False
+            .Cells(FalseRow + 3, 6).Text = ""
+            .Cells(FalseRow + 3, 9).Value = False
+            .Cells(FalseRow + 3, 10).Value = False
+            .Cells(FalseRow + 3, 12).Text = ""
+            .Cells(FalseRow + 4, 2).Text = ""
+            .Cells(FalseRow + 5, 3).Text = ""
+            .Cells(FalseRow + 5, 7).Text = ""
+            .Cells(FalseRow + 5, 11).Value = False
+            .Cells(FalseRow + 6, 2).Text = ""
+        End With
+
+    End Sub
+
+    Private Sub mnu名義人削除_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu名義人削除.Click
+        Dim i As Integer
+        Dim FalseRow1, FalseRow2 As Integer
+        spr報告書03.EditMode = False
+
+        With spr報告書03.Sheets(0)
+
+            For i = .ActiveRowIndex To 0 Step -1
+                If .Cells(i, 1).Text = "住所(登記記録と異なる)" Then
+                    FalseRow1 = i
+                    Exit For
+                End If
+            Next
+
+            ' Each later owner block is copied 5 rows up over the one before it, and then the last
+            ' block is removed. For example, with blocks at 10, 15 and 20 and 立会人 at 25, deleting
+            ' 15 copies 20 to 15 and removes rows 20-24.
+            For i = FalseRow1 + 5 To .RowCount - 1 Step 5
+                If .Cells(i, 1).Text = "立会人" Then
+                    FalseRow2 = i - 5
+                    Exit For
+                ElseIf .Cells(i, 1).Text = "住所(登記記録と異なる)" Then
+                    .CopyRange(i, 1, i - 5, 1, 5, .ColumnCount - 1, False)
+                End If
+            Next
+
+            ' When the selected block is the last one, it is removed only if it is not the first
+            ' block under the 所有権登記名義人 header, so at least one owner block remains.
+            If FalseRow2 > FalseRow1 Then
+                .Rows.Remove(FalseRow2, 5)
+            ElseIf .Cells(FalseRow1 - 1, 1).Text <> "所有権登記名義人" Then
+                .Rows.Remove(FalseRow2, 5)
+            End If
+
+        End With
+
+
+    End Sub
+
+    Private Sub mnu立会人削除_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu立会人削除.Click
+        Dim i As Integer
+        Dim FalseRow1 As Integer = -1
+        Dim FalseRow2 As Integer = -1
+        spr報告書03.EditMode = False
+
+        With spr報告書03.Sheets(0)
+
+            For i = .ActiveRowIndex To 0 Step -1
+                If .Cells(i, 1).Text = "住所" Then
+                    FalseRow1 = i
+                    Exit For
+                End If
+            Next
+
+            ' The same shifting as in owner deletion, using 7-row witness blocks and stopping at
+            ' the owner header.
+            For i = FalseRow1 + 7 To .RowCount - 1 Step 7
+                If .Cells(i, 1).Text = "所有権登記名義人" Then
+                    FalseRow2 = i - 7
+                    Exit For
+                ElseIf .Cells(i, 1).Text = "住所" Then
+                    .CopyRange(i, 1, i - 7, 1, 7, .ColumnCount - 1, False)
+                End If
+            Next
+
+            ' With no owner header below, the last witness block ends the sheet.
+            If FalseRow2 = -1 Then
+                FalseRow2 = .RowCount - 7
+            End If
+
+            If FalseRow2 > FalseRow1 Then
+                .Rows.Remove(FalseRow2, 7)
+            ' The first witness block, right under the 立会人 header, is never removed.
+            ElseIf .Cells(FalseRow1 - 1, 1).Text <> "立会人" Then
+                .Rows.Remove(FalseRow2, 7)
+            End If
+
+        End With
+
+
+    End Sub
+
+    Private Sub cmdPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPDF.Click
+
+        Sub_調査報告書出力(True, False)
+
+    End Sub
+
+    Private Sub cmd印刷_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd印刷.Click
+
+        Sub_調査報告書出力(False, True)
+
+    End Sub
+
+    Private Sub txt報告書番号_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt報告書番号.KeyPress
+
+        If (e.KeyChar < "0"c OrElse "9"c < e.KeyChar) AndAlso e.KeyChar <> ControlChars.Back Then
+
+            '押されたキーが 0～9 でなく、かつBackSpaceキーでもない場合は、
+            'イベントをキャンセルする
+            e.Handled = True
+        End If
+    End Sub
+
+End Class

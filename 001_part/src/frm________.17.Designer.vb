@@ -1,0 +1,51 @@
+Partial Class frm調査報告書_建物
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents txtタイトル As System.Windows.Forms.TextBox
+    Private WithEvents mnu所在入力 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents 右クリックメニューToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnu地番入力 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnu地積入力 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnuカレンダー入力 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnu文章入力 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnuStrip As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents mnuコピー As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnu貼付け As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnuStrip2 As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents mnu行挿入 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents mnu行削除 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents lblタイトル As System.Windows.Forms.Label
+    Private WithEvents tab03目的04登記原因 As System.Windows.Forms.TabPage
+    Private WithEvents lbl04登記原因及びその日付 As System.Windows.Forms.Label
+    Private WithEvents lbl03所有権登記名義人等 As System.Windows.Forms.Label
+    Private WithEvents cmd閉じる As System.Windows.Forms.Button
+    Private WithEvents cmd出力 As System.Windows.Forms.Button
+    Private WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Private WithEvents imd報告年月日 As GrapeCity.Win.Editors.GcDate
+    Private WithEvents DropDownButton1 As GrapeCity.Win.Editors.DropDownButton
+    Private WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Private WithEvents MinetiaOcx21 As AxCyneZa.AxMinetiaOcx2
+    Private WithEvents cmd行追加02_調査した建物 As System.Windows.Forms.Button
+    Private WithEvents cmd行追加01_登記の目的 As System.Windows.Forms.Button
+    Private WithEvents spr報告書02_調査した建物 As FarPoint.Win.Spread.FpSpread
+    Private WithEvents spr報告書02_調査した建物_Sheet1 As FarPoint.Win.Spread.SheetView
+    Private WithEvents Label2 As System.Windows.Forms.Label
+    Private WithEvents Label1 As System.Windows.Forms.Label
+    Private WithEvents spr報告書01_登記の目的 As FarPoint.Win.Spread.FpSpread
+    Private WithEvents spr報告書01_登記の目的_Sheet1 As FarPoint.Win.Spread.SheetView
+    Private WithEvents cmd登録 As System.Windows.Forms.Button
+    Private WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Private WithEvents tab報告書 As System.Windows.Forms.TabControl
+    Private WithEvents lbl報告書番号 As System.Windows.Forms.Label
+    Private WithEvents lbl報告年月日 As System.Windows.Forms.Label
+    Private WithEvents tab01目的_02建物 As System.Windows.Forms.TabPage
+    Private WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Private WithEvents Label7 As System.Windows.Forms.Label
+    Private WithEvents spr報告書07_現地の状況 As FarPoint.Win.Spread.FpSpread
+    Private WithEvents spr報告書07_現地の状況_Sheet1 As FarPoint.Win.Spread.SheetView
+    Private WithEvents cmd07申請建物の状況_項目追加 As System.Windows.Forms.Button
+    Private WithEvents cmd07申請敷地内の状況_項目追加 As System.Windows.Forms.Button
+    Private WithEvents cmd07滅失建物の特定_項目追加 As System.Windows.Forms.Button
+    Private WithEvents chk07_現地の状況_別紙のとおり As System.Windows.Forms.CheckBox
+    Private WithEvents Label8 As System.Windows.Forms.Label
+End Class

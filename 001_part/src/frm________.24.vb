@@ -1,0 +1,456 @@
+Imports FarPoint.Win.Spread
+Imports FarPoint.Win.Spread.CellType
+
+Partial Public Class frm調査報告書_建物
+    Inherits System.Windows.Forms.Form
+
+
+#Region "SQL作成"
+    ''' <summary>
+    ''' 現地の状況のデータ登録用SQL作成
+    ''' </summary>
+    ''' <param name="strSQL">SQL格納List</param>
+    Private Sub Sub_調査報告書登録SQL作成_7章(ByRef strSQL As List(Of String))
+
+        Dim strData As String = ""
+        Dim intNo As Integer = 0
+        Dim i As Integer = 0
+
+        '敷地及び地盤の状況
+        strData = IIf(chk07_現地の状況_別紙のとおり.Checked = True, "1", "0")
+        strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", 0, strData))
+
+        With spr報告書07_現地の状況.Sheets(0)
+
+            Dim intNo7_1 As Integer = 0
+            Dim intNo7_2 As Integer = 0
+
+            If .RowCount > 0 Then
+
+                strData = .Cells(.RowCount - 1, 2).Text
+                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", 0, strData))
+            End If
+
+            Dim intRowNoSt7_1 As Integer = 0
+
+            For intRow = 0 To .RowCount - 1
+
+                i = 0
+
+                'タイトル設定
+                If .Cells(intRow, 0).Text = E_07区分.敷地内の状況.GetHashCode.ToString AndAlso .Cells(intRow, 1).Text = ROW_07_敷地内の状況.雛形開始行.GetHashCode.ToString Then
+                    intNo7_1 += 1
+                    intRowNoSt7_1 = intRow
+                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "調査内容", intNo7_1, .Cells(intRow, 0).Text))
+
+                ElseIf .Cells(intRow, 0).Text = E_07区分.滅失建物の特定.GetHashCode.ToString AndAlso .Cells(intRow, 1).Text = ROW_07_滅失建物の特定.タイトル.GetHashCode.ToString Then
+                    intNo7_1 += 1
+                    intRowNoSt7_1 = intRow
+                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "調査内容", intNo7_1, .Cells(intRow, 0).Text))
+
+                ElseIf .Cells(intRow, 0).Text = E_07区分.建物の状況.GetHashCode.ToString AndAlso .Cells(intRow, 1).Text = ROW_07_建物の状況.タイトル.GetHashCode.ToString Then
+                    intNo7_1 += 1
+                    intRowNoSt7_1 = intRow
+                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "調査内容", intNo7_1, .Cells(intRow, 0).Text))
+
+                Else
+
+                    Select Case CInt(Val(.Cells(intRow, 0).Text))
+                        Case 1
+
+                            Select Case CInt(Val(.Cells(intRow, 1).Text))
+                                Case 1
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 2
+
+                                Case 3
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 4
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 5
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 6
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                            End Select
+
+                        Case 2
+
+                            Select Case CInt(Val(.Cells(intRow, 1).Text))
+                                Case 1
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 2
+
+                                Case 3
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 4
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 5
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 6
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 7
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                            End Select
+
+                        Case 3
+
+                            Select Case CInt(Val(.Cells(intRow, 1).Text))
+                                Case 1
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 16).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 2
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 4
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 5
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 6
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 7
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 8
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0").ToString
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 9
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0").ToString
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 10
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0").ToString
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 11
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0").ToString
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 12
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 13
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 15
+
+
+                                    intNo7_2 = Val(.GetText(intRow, 4))
+                                    Dim strNo As String = intNo7_2.ToString.PadLeft(3, "0")
+
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "種類_" & strNo, intNo7_1, strData))
+                                    strData = .Cells(intRow, 12).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "種類_割合_" & strNo, intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "種類_報告事項_" & strNo, intNo7_1, strData))
+
+                                    If intRow >= .RowCount - 1 Then
+                                        Continue For
+                                    Else
+                                        If CInt(Val(.Cells(intRow, 1).Text)) = CInt(Val(.Cells(intRow + 1, 1).Text)) Then
+                                            Continue For
+                                        Else
+                                            strData = .Cells(intRow, 4).Text
+                                            strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                            Continue For
+                                        End If
+                                    End If
+
+                                Case 16
+
+
+                                    intNo7_2 = Val(.GetText(intRow, 4))
+                                    Dim strNo As String = intNo7_2.ToString.PadLeft(3, "0")
+
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_構成材料_" & strNo, intNo7_1, strData))
+                                    strData = .Cells(intRow, 12).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_構成材料_割合_" & strNo, intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_構成材料_報告事項_" & strNo, intNo7_1, strData))
+
+                                    If intRow >= .RowCount - 1 Then
+                                        Continue For
+                                    Else
+                                        If CInt(Val(.Cells(intRow, 1).Text)) = CInt(Val(.Cells(intRow + 1, 1).Text)) Then
+                                            Continue For
+                                        Else
+                                            strData = .Cells(intRow, 4).Text
+                                            strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                            Continue For
+                                        End If
+                                    End If
+
+                                Case 17
+
+
+                                    intNo7_2 = Val(.GetText(intRow, 4))
+                                    Dim strNo As String = intNo7_2.ToString.PadLeft(3, "0")
+
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_屋根の種類_" & strNo, intNo7_1, strData))
+                                    strData = .Cells(intRow, 12).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_屋根の種類_割合_" & strNo, intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_屋根の種類_報告事項_" & strNo, intNo7_1, strData))
+
+                                    If intRow >= .RowCount - 1 Then
+                                        Continue For
+                                    Else
+                                        If CInt(Val(.Cells(intRow, 1).Text)) = CInt(Val(.Cells(intRow + 1, 1).Text)) Then
+                                            Continue For
+                                        Else
+                                            strData = .Cells(intRow, 4).Text
+                                            strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                            Continue For
+                                        End If
+                                    End If
+
+                                Case 18
+                                    strData = .Cells(intRow, 11).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 19
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 15).Value, "1", "0").ToString
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 20
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 15).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 16).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 19).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 20).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 21
+                                    strData = IIf(.Cells(intRow, 15).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 16).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 22
+                                    strData = .Cells(intRow, 14).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 23
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 15).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 16).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 24
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 15).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 16).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 19).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 20).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 25
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 15).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 16).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 19).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 20).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 26
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 15).Value, "1", "0").ToString
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 27
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 15).Value, "1", "0").ToString
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 28
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = .Cells(intRow, 13).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 15).Value, "1", "0").ToString
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 29
+                                    strData = .Cells(intRow, 9).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 15).Value, "1", "0").ToString
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+                                Case 30
+                                    intNo7_2 = Val(.GetText(intRow, 4))
+                                    Dim strNo As String = intNo7_2.ToString.PadLeft(3, "0")
+
+                                    strData = .Cells(intRow, 8).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_その他_詳細_" & strNo, intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 11).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_その他_有_" & strNo, intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 12).Value, "1", "0")
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_その他_無_" & strNo, intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 15).Value, "1", "0").ToString
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_その他_床面積_算入_" & strNo, intNo7_1, strData))
+                                    strData = IIf(.Cells(intRow, 16).Value, "1", "0").ToString
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_その他_床面積_不算入_" & strNo, intNo7_1, strData))
+
+                                Case 31
+                                    intNo7_2 = Val(.GetText(intRow, 4))
+                                    Dim strNo As String = intNo7_2.ToString.PadLeft(3, "0")
+
+                                    strData = .Cells(intRow, 14).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_その他_報告事項_" & strNo, intNo7_1, strData))
+
+
+                                Case 32
+                                    strData = .Cells(intRow - 1, 4).Text
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intNo7_1, strData))
+
+
+                                Case 33
+                                    'I_07は雛形からの引き継ぎ入力がないため未実装
+
+                            End Select
+
+                    End Select
+
+                End If
+
+            Next intRow
+
+        End With
+
+        '現地の状況画像サイズデータ登録
+        intNo = cmb画像出力サイズ.SelectedIndex
+        strData = intNo.ToString
+        strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", 0, strData))
+
+    End Sub
+
+#End Region
+
+End Class
