@@ -348,7 +348,7 @@ Friend Function Fun_GetTableDataMDB(ByVal prmTargetSQL As String) As DataTable
         ' Each call opens and disposes its own connection through Using. The Jet 4.0 OLE DB
         ' provider runs only in a 32-bit process.
         Using dac As New DA11_MdbAccess("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & G_DBPath & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;", Nothing)
-            Return dac.GetData(prmTargetSQL, Nothing)
+            Return dac.GetData(prmTargetSQL)
         End Using
         
     Catch ex As Exception
@@ -379,7 +379,7 @@ Friend Function Fun_ExcuteNonQuery(ByVal prmStrSQL As String) As Integer
     
     Try
         Using dac As New DA11_MdbAccess("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & G_DBPath & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;", Nothing)
-            Return dac.Execute(prmStrSQL, Nothing)
+            Return dac.Execute(prmStrSQL)
         End Using
         
     Catch ex As Exception

@@ -574,7 +574,7 @@ Friend Class frm調査報告書検索
     '-----------------------------------------------------------------------------
     '   新規作成処理
     '-----------------------------------------------------------------------------
-    Private Sub cmd新規_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Friend Sub cmd新規_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Dim result As Integer
         result = frm種類選択.ShowDialog()

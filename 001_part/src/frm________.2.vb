@@ -19,11 +19,11 @@ Friend Class frmユーザー情報登録
 		Else
 			strValue = "0"
 		End If
-		Call Fun_設定値保存("", strValue)
+		Call Fun_設定値保存("法人", strValue)
 
 
 		strValue = txt保存先.Text
-		Call Fun_設定値保存("", strValue)
+		Call Fun_設定値保存("報告書保存先", strValue)
 
 
 		If Fun_基本部登録(tab土地家屋調査士.SelectedIndex) = False Then Exit Sub

@@ -23,26 +23,6 @@ Partial Public Class frm調査報告書_土地
     Private WithEvents spr報告書03_行高取得用_Sheet1 As FarPoint.Win.Spread.SheetView
     Private WithEvents cmd行追加09_6 As System.Windows.Forms.Button
 
-    Private Property MinetiaOcx21 As AxCyneZa.AxMinetiaOcx2
-
-    Private Property spr報告書09_1 As FarPoint.Win.Spread.FpSpread
-
-    Private Property spr報告書09_2 As FarPoint.Win.Spread.FpSpread
-
-    Private Property spr報告書09_4 As FarPoint.Win.Spread.FpSpread
-
-    Private Property spr報告書09_3 As FarPoint.Win.Spread.FpSpread
-    Private Property spr報告書09_5 As FarPoint.Win.Spread.FpSpread
-    Private Property spr報告書09_6 As FarPoint.Win.Spread.FpSpread
-    Private Property spr報告書08 As FarPoint.Win.Spread.FpSpread
-    Private Property spr報告書01 As FarPoint.Win.Spread.FpSpread
-    Private Property spr報告書02 As FarPoint.Win.Spread.FpSpread
-    Private Property spr報告書03 As FarPoint.Win.Spread.FpSpread
-    Private Property spr報告書04 As FarPoint.Win.Spread.FpSpread
-    Private Property spr報告書05 As FarPoint.Win.Spread.FpSpread
-    Private Property spr報告書06 As FarPoint.Win.Spread.FpSpread
-    Private Property spr報告書07 As FarPoint.Win.Spread.FpSpread
-
     Private Sub cmd閉じる_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd閉じる.Click
 
         Me.Close()

@@ -11,7 +11,6 @@ Partial Public Class frm調査報告書_区分建物
     ''' <summary>
     ''' The fixed row height for the chapter 4 cause sheet.
     ''' </summary>
-    Private Const INT_基本行高さ As Int32 = 20
 
 #Region " 報告書読込 "
 

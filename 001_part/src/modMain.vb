@@ -5,6 +5,26 @@ Module modMain
 #Region "共通処理"
 
     '============================================================
+    '   処理名  ：Main
+    '   機能    ：起動（初期設定、データベース確認、資格者の初回登録、ログイン、メイン画面）
+    '============================================================
+    <STAThread()> Public Sub Main()
+
+        System.Windows.Forms.Application.EnableVisualStyles()
+        Call Sub_Init()
+
+        If Not Fun_不動産MDBチェック(G_DBPath) Then Call Sub_データベース指定(True)
+
+        If Not Fun_資格者存在判定(G_DBPath) Then frmユーザー情報登録.ShowDialog()
+
+        frmログイン.ShowDialog()
+        If G_選択土地家屋調査士 = 0 Then End
+
+        System.Windows.Forms.Application.Run(mdiMain)
+
+    End Sub
+
+    '============================================================
     '   処理名  ：Sub_Init
     '   機能    ：アプリケーション初期設定
     '   戻り値  ：なし
@@ -237,7 +257,7 @@ ErrorExit:
 
 
     ''' <summary>
-    ''' True only when 代理人基本台帳 has at least one row. Any failure to open or read the database gives
+    ''' True only when 土地家屋調査士台帳 has at least one row. Any failure to open or read the database gives
     ''' False.
     ''' </summary>
     Private Function Fun_資格者存在判定(ByVal strDBPath As String) As Boolean
@@ -247,7 +267,7 @@ ErrorExit:
 
         Try
             dbData = DAODBEngine_definst.Workspaces(0).OpenDatabase(strDBPath, False, False, "; pwd=DB_PASSWORD")
-            Dim rsData As DAO.Recordset = dbData.OpenRecordset("代理人基本台帳")
+            Dim rsData As DAO.Recordset = dbData.OpenRecordset("土地家屋調査士台帳")
             If Not rsData.EOF Then blnExists = True
             rsData.Close()
             dbData.Close()

@@ -30,7 +30,15 @@ namespace AxCyneZa {
         /// </summary>
         public AxMinetiaOcx2() : 
                 base("35ff7c48-d92c-40e7-a076-37bc9113a9ca") {
+            if (StandIn != null) this.ocx = (CyneZa._DMinetiaOcx2)global::System.Activator.CreateInstance(StandIn);
         }
+        
+        // Off Windows no ActiveX host exists: the wrapper stays windowless and its members reach the managed class beside the program whose Guid is the control's CLSID.
+        private static readonly bool Windowless = global::System.Environment.OSVersion.Platform != global::System.PlatformID.Win32NT;
+        private static readonly global::System.Type StandIn = Windowless ? global::System.Linq.Enumerable.FirstOrDefault(global::System.Linq.Enumerable.SelectMany(global::System.IO.Directory.GetFiles(global::System.AppDomain.CurrentDomain.BaseDirectory, "*.dll"), ExportedTypes), t => t.IsClass && !t.IsImport && t.GUID == new global::System.Guid("35ff7c48-d92c-40e7-a076-37bc9113a9ca")) : null;
+        private static global::System.Type[] ExportedTypes(string file) { try { return global::System.Reflection.Assembly.LoadFrom(file).GetExportedTypes(); } catch (global::System.Exception) { return global::System.Type.EmptyTypes; } }
+        protected override void CreateHandle() { if (!Windowless) base.CreateHandle(); }
+        protected override bool ProcessMnemonic(char charCode) { return !Windowless && base.ProcessMnemonic(charCode); }
         
         /// <summary>
         /// The DispId ties this property to the member with the same id on the control's dispatch

@@ -100,5 +100,6 @@ namespace PRINTPKGLib {
             this.Finalize();
             System.GC.SuppressFinalize(this);
         }
+        private void Finalize() { }
     }
 }

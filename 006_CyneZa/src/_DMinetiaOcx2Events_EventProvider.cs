@@ -21,6 +21,7 @@ namespace CyneZa
             this.Finalize();
             GC.SuppressFinalize(this);
         }
+        private void Finalize() { }
 
         private void Init()
         {
