@@ -143,7 +143,6 @@ Public Class DatabaseTests
 
 End Class
 
-#If PROGRAM Then
 ''' <summary>
 ''' The database through the program's own helpers (mod共通関数), on G_DBPath as the program writes it.
 ''' Needs the reference to 001 and InternalsVisibleTo("Tests") in part.vbproj.
@@ -178,4 +177,3 @@ Public Class DatabaseProgramTests
     End Sub
 
 End Class
-#End If

@@ -714,4 +714,52 @@ Partial Public Class frm調査報告書_建物
 
         Fun_右クリックメニュー設定04 = cms
     End Function
+
+    Private Function Fun_右クリックメニュー設定05(ByVal Row As Integer, ByVal Col As Integer) As ContextMenuStrip
+        cms.Items.Clear()
+        ' Row 34 takes sentences in every column, the other rows in column 4.
+        If Row = ROW_05資料等_原本確認結果 Or Col = 4 Then
+            cms.Items.Add(mnu文章入力)
+            cms.Items.Add(mnuStrip)
+        End If
+        cms.Items.Add(mnuコピー)
+        cms.Items.Add(mnu貼付け)
+
+        Fun_右クリックメニュー設定05 = cms
+    End Function
+
+    Private Function Fun_右クリックメニュー設定06(ByVal Row As Integer, ByVal Col As Integer) As ContextMenuStrip
+        cms.Items.Clear()
+        ' A negative column (the row header) gets only row insert and delete.
+        If Col >= 0 Then
+            If Col = 2 Or Col = 3 Then
+                cms.Items.Add(mnu文章入力)
+                cms.Items.Add(mnuStrip)
+            End If
+            cms.Items.Add(mnuコピー)
+            cms.Items.Add(mnu貼付け)
+            cms.Items.Add(mnuStrip2)
+        End If
+        mnu行挿入.Text = "行挿入"
+        cms.Items.Add(mnu行挿入)
+        mnu行削除.Text = "行削除"
+        cms.Items.Add(mnu行削除)
+
+        Fun_右クリックメニュー設定06 = cms
+    End Function
+
+    Private Function Fun_右クリックメニュー設定07(ByVal Row As Integer, ByVal Col As Integer) As ContextMenuStrip
+        cms.Items.Clear()
+        ' The result and report text columns take sentences.
+        If Col = COL_07現地の状況.調査結果Text Or Col = COL_07現地の状況.報告事項Text Then
+            cms.Items.Add(mnu文章入力)
+            cms.Items.Add(mnuStrip)
+        End If
+        cms.Items.Add(mnuコピー)
+        cms.Items.Add(mnu貼付け)
+        cms.Items.Add(mnuStrip2)
+        cms.Items.Add(mnu項目削除)
+
+        Fun_右クリックメニュー設定07 = cms
+    End Function
 End Class

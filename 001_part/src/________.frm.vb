@@ -698,6 +698,33 @@ Partial Public Class frm調査報告書_土地
     End Sub
 
     ''' <summary>
+    ''' intRow is 1-based; it clears every column of row intRow - 1 of a chapter 9 grid.
+    ''' </summary>
+    Private Sub Sub_行クリア09(ByVal spr As FarPoint.Win.Spread.FpSpread, ByVal intRow As Integer)
+        With spr.Sheets(0)
+            For intCol As Integer = 0 To .ColumnCount - 1
+                .Cells.Item(intRow - 1, intCol).Text = ""
+            Next
+        End With
+    End Sub
+
+    Private Sub Sub_行クリア09_2(ByVal intRow As Integer)
+        Call Sub_行クリア09(Me.spr報告書09_2, intRow)
+    End Sub
+
+    Private Sub Sub_行クリア09_3(ByVal intRow As Integer)
+        Call Sub_行クリア09(Me.spr報告書09_3, intRow)
+    End Sub
+
+    Private Sub Sub_行クリア09_4(ByVal intRow As Integer)
+        Call Sub_行クリア09(Me.spr報告書09_4, intRow)
+    End Sub
+
+    Private Sub Sub_行クリア09_6(ByVal intRow As Integer)
+        Call Sub_行クリア09(Me.spr報告書09_6, intRow)
+    End Sub
+
+    ''' <summary>
     ''' intRow is 1-based; it clears row intRow - 1 and resets its height to 40.
     ''' </summary>
     Private Sub Sub_行クリア07(ByVal intRow As Integer)

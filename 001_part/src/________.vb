@@ -471,6 +471,23 @@ Partial Public Class frm調査報告書_土地
         Call Sub_spr報告書03_IME設定(e.NewRow, e.NewColumn)
     End Sub
 
+    Private Sub spr報告書04_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+        ' Alt+Enter breaks the line; Enter alone moves on.
+        If e.Alt = True And e.KeyCode = Keys.Enter Then
+            Call Sub_SprTextAltEnter(spr報告書04, e)
+        End If
+    End Sub
+
+    Private Sub Sub_spr報告書04_IME設定(ByVal Row As Integer, ByVal Col As Integer)
+        ' The cause columns take Japanese; the numbers, lot numbers and dates are half-width.
+        Select Case Col
+            Case COL_04_原因, COL_04_登記原因
+                Call ChangeIMEMode(spr報告書04, 1)
+            Case Else
+                Call ChangeIMEMode(spr報告書04, 0)
+        End Select
+    End Sub
+
     Private Sub Sub_spr報告書03_IME設定(ByVal Row As Integer, ByVal Col As Integer)
         ' True means the IME is forced off, and it starts as True. Any cell not matched below,
         ' including those set to True explicitly, gets Japanese input switched off.

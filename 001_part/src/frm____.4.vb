@@ -827,7 +827,7 @@ Public Class frm画像登録
         Try
             strSelectFile = ListView1.Items(ListView1.SelectedItems(0).Index).Text
             ' The path is quoted so that a folder with spaces reaches the editor as one argument.
-            prcs = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\ImgEdition.exe ", _
+            prcs = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\ImgEdition.exe", _
                     """" & P_保存先パス & "\" & strSelectFile & """")
             ' The form waits until the editor exits, then reloads every thumbnail from disk so the
             ' edits show. The reload selects the first image again.

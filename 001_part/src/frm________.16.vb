@@ -27,6 +27,21 @@ Partial Class frm調査報告書_建物
 
     Friend G_報告書番号 As String = ""
     Private P_処理対象SPR As String = ""
+    ' Input columns of the grids 04 to 06, in column order.
+    Private Const Def_Inp_Column01 As Integer = 0
+    Private Const Def_Inp_Column02 As Integer = 1
+    Private Const Def_Inp_Column03 As Integer = 2
+    Private Const Def_Inp_Column04 As Integer = 3
+
+    ''' <summary>
+    ''' The grid named by P_処理対象SPR; Nothing when it names none.
+    ''' </summary>
+    Private Function Fun_Spread選択() As FarPoint.Win.Spread.FpSpread
+        For Each spr As FarPoint.Win.Spread.FpSpread In New FarPoint.Win.Spread.FpSpread() {spr報告書01_登記の目的, spr報告書02_調査した建物, spr報告書03_登記名義人等, spr報告書04_登記原因, spr報告書05_資料, spr報告書06_資料分析, spr報告書07_現地の状況}
+            If spr.Name = P_処理対象SPR Then Return spr
+        Next
+        Return Nothing
+    End Function
     ''' <summary>
     ''' With no initializer this starts as False, the same as P_UpdateFlg.
     ''' </summary>

@@ -291,7 +291,7 @@ Partial Public Class frm調査報告書_建物
                     If Not objSheet_PDF Is Nothing Then
                         Try
                         Finally
-                            System.Runtime.InteropServices.Marshal.ReleaseComObject(objSheet_PDF)
+                            Sub_MRComObject(objSheet_PDF)
                         End Try
                     End If
 
@@ -299,14 +299,14 @@ Partial Public Class frm調査報告書_建物
                         Try
                             objBook_PDF.Close()
                         Finally
-                            System.Runtime.InteropServices.Marshal.ReleaseComObject(objBook_PDF)
+                            Sub_MRComObject(objBook_PDF)
                         End Try
                     End If
 
                     If Not objBooks_PDF Is Nothing Then
                         Try
                         Finally
-                            System.Runtime.InteropServices.Marshal.ReleaseComObject(objBooks_PDF)
+                            Sub_MRComObject(objBooks_PDF)
                         End Try
                     End If
                 Catch ex As Exception
@@ -320,7 +320,7 @@ Partial Public Class frm調査報告書_建物
                         Try
                             objExcel.Quit()
                         Finally
-                            System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
+                            Sub_MRComObject(objExcel)
                         End Try
                     End If
                 End Try

@@ -248,7 +248,7 @@ Partial Public Class frm調査報告書_建物
 
     ''' <summary>
     ''' Values equal the chapter numbers and start at 1, not 0. A zero-based position is the value
-    ''' minus 1, and there are nine chapters in all.
+    ''' minus 1. 章10 is the sentence library's chapter of the supplementary notes (8).
     ''' </summary>
     Private Enum enm章
         章1 = 1
@@ -260,6 +260,7 @@ Partial Public Class frm調査報告書_建物
         章7 = 7
         章8 = 8
         章9 = 9
+        章10 = 10
     End Enum
 
 End Class

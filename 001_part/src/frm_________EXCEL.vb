@@ -27,7 +27,7 @@ Partial Public Class frm調査報告書_建物
         With spr報告書07_現地の状況.Sheets(0)
             ' Val turns an empty or non-numeric location cell into 0, and 0 is then used in the
             ' query as the location number.
-            i = Val(.GetText(Row, EnuSpr07_現地の状況.調査箇所))
+            i = Val(.GetText(Row, COL_07現地の状況.データ番号))
         End With
 
         Dim intCmb画像出力サイズ As Integer

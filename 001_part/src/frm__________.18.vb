@@ -327,20 +327,20 @@ Partial Public Class frm調査報告書_区分建物
                         If xlSheet IsNot Nothing Then
                             Try
                             Finally
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(xlSheet)
+                                Sub_MRComObject(xlSheet)
                             End Try
                         End If
                         If xlBook IsNot Nothing Then
                             Try
                                 xlBook.Close()
                             Finally
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(xlBook)
+                                Sub_MRComObject(xlBook)
                             End Try
                         End If
                         If xlBooks IsNot Nothing Then
                             Try
                             Finally
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(xlBooks)
+                                Sub_MRComObject(xlBooks)
                             End Try
                         End If
 
@@ -354,7 +354,7 @@ Partial Public Class frm調査報告書_区分建物
                             Try
                                 objExcel.Quit()
                             Finally
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
+                                Sub_MRComObject(objExcel)
                             End Try
                         End If
                     End Try

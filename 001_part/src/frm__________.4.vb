@@ -450,7 +450,7 @@ spr報告書02_建物敷地.Change, spr報告書02_一棟の建物の形態.Chan
         P_UpdateFlg = True
     End Sub
 
-    Private Sub Sub_入力補助表示_床面積_SpreadCell(ByVal frmCall As Form, ByRef sprWork As FarPoint.Win.Spread.FpSpread, ByVal intRow1 As Integer, ByVal intCol1 As Integer, Optional ByVal blnIs専有部分 As Boolean = False, Optional ByVal int物件種類 As Integer = frm入力補助床面積.G_enm不動産区分.Kubun)
+    Private Sub Sub_入力補助表示_床面積_SpreadCell(ByVal frmCall As Form, ByRef sprWork As FarPoint.Win.Spread.FpSpread, ByVal intRow1 As Integer, ByVal intCol1 As Integer, Optional ByVal blnIs専有部分 As Boolean = False, Optional ByVal int物件種類 As Integer = frm入力補助床面積.G_enm不動産区分.区分建物)
         Dim frm As New frm入力補助床面積
         Try
             With sprWork.Sheets(0)

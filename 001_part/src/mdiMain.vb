@@ -26,7 +26,9 @@ Public Class mdiMain
             frmDB書類保存通知.ShowDialog()
         End If
         If Fun_設定値取得("終了時最適化") = "1" Then
-            DAODBEngine_definst.CompactDatabase(G_DBPath)
+            DAODBEngine_definst.CompactDatabase(G_DBPath, G_DBPath & ".tmp")
+            IO.File.Delete(G_DBPath)
+            IO.File.Move(G_DBPath & ".tmp", G_DBPath)
         End If
         If Me.WindowState = FormWindowState.Normal Then
             G_メインH = VB6.PixelsToTwipsY(Me.Height)

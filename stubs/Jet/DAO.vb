@@ -25,6 +25,19 @@ Namespace DAO
             Jet.JetFactory.Register()
         End Sub
 
+        ''' <summary>
+        ''' Writes a compacted copy of SrcName to DstName, which must not exist yet, as Jet does.
+        ''' </summary>
+        Public Sub CompactDatabase(ByVal SrcName As String, ByVal DstName As String)
+            Using db As New Database(SrcName), cmd As DbCommand = db.Connection.CreateCommand()
+                cmd.CommandText = "VACUUM INTO ?"
+                Dim prm As DbParameter = cmd.CreateParameter()
+                prm.Value = DstName.Replace("\", "/")
+                cmd.Parameters.Add(prm)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Sub
+
     End Class
 
     Public Class Workspace
@@ -40,8 +53,19 @@ Namespace DAO
     End Class
 
     Public Class Database
+        Implements IDisposable
 
         Private ReadOnly m_Conn As New Jet.JetConnection
+
+        Friend ReadOnly Property Connection As Jet.JetConnection
+            Get
+                Return m_Conn
+            End Get
+        End Property
+
+        Private Sub Dispose() Implements IDisposable.Dispose
+            Close()
+        End Sub
 
         Friend Sub New(ByVal name As String)
             Dim builder As New DbConnectionStringBuilder
