@@ -702,7 +702,12 @@ Namespace FarPoint.Win.Spread
 
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             MyBase.OnGotFocus(e)
-            If EditModePermanent AndAlso Not editing AndAlso Not ending Then BeginEditing(Nothing)
+            ' Checked once the focus has settled: taking the editor away can pass the focus through the grid.
+            If EditModePermanent AndAlso Not editing AndAlso Not ending Then
+                BeginInvoke(New MethodInvoker(Sub()
+                                                  If Focused AndAlso Not editing Then BeginEditing(Nothing)
+                                              End Sub))
+            End If
             Invalidate()
         End Sub
         Protected Overrides Sub OnLostFocus(e As EventArgs)

@@ -99,23 +99,24 @@ Namespace FarPoint.Win
         Inherits ComboBox
         Public Shadows Event DropDown(sender As Object, e As DropDownEventArgs)
         Friend Owner As Spread.FpSpread
-        Private cancelling As Boolean
+        Private cancelling, open As Boolean
 
-        ' Asks the handlers; True when the list may open.
-        Friend Function AskDropDown() As Boolean
-            Dim e As New DropDownEventArgs
-            RaiseEvent DropDown(Me, e)
-            Return Not e.Cancel
-        End Function
+        Protected Overrides Sub OnDropDownClosed(e As EventArgs)
+            MyBase.OnDropDownClosed(e)
+            open = False
+        End Sub
 
         Protected Overrides Sub OnDropDown(e As EventArgs)
             MyBase.OnDropDown(e)
-            If cancelling Then Return
-            If Not AskDropDown() Then
+            If cancelling OrElse open Then Return
+            open = True
+            Dim a As New DropDownEventArgs
+            RaiseEvent DropDown(Me, a)
+            If a.Cancel Then
                 cancelling = True
                 BeginInvoke(New MethodInvoker(Sub()
                                                   DroppedDown = False
-                                                  cancelling = False
+                                                  cancelling = False : open = False
                                               End Sub))
             End If
         End Sub
@@ -128,20 +129,18 @@ Namespace FarPoint.Win
         End Function
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            Dim wasOpen As Boolean = DroppedDown
             MyBase.OnKeyDown(e)
             If e.Handled OrElse Owner Is Nothing Then Return
             If e.KeyCode = Keys.Enter AndAlso e.Modifiers = Keys.None Then
                 ' Enter opens the list (and the handler may refuse); an open list takes it itself.
-                If Not DroppedDown Then
-                    e.Handled = True
-                    If AskDropDown() Then cancelling = True : DroppedDown = True : cancelling = False
-                End If
+                If Not wasOpen Then e.Handled = True : DroppedDown = True
                 Return
             End If
-            If DroppedDown AndAlso (e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down) Then Return
+            ' Up and Down choose in the list; Left and Right move the caret while there is text to move over.
             If e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down Then Return
-            If (e.KeyCode = Keys.Left AndAlso SelectionStart > 0) OrElse
-               (e.KeyCode = Keys.Right AndAlso SelectionStart < Text.Length) Then Return
+            If DropDownStyle = ComboBoxStyle.DropDown AndAlso ((e.KeyCode = Keys.Left AndAlso SelectionStart > 0) OrElse
+               (e.KeyCode = Keys.Right AndAlso SelectionStart < Text.Length)) Then Return
             If Owner.EditorKey(e.KeyData) Then e.Handled = True : e.SuppressKeyPress = True
         End Sub
     End Class
