@@ -234,15 +234,15 @@ Namespace FarPoint.Win.Spread
 
     ''' <summary>A colour scheme; the stand-in keeps the grid-line colour and header colours it gives.</summary>
     Public Class SheetSkin
-        Friend BackColor, CellBackColor, CellForeColor, GridLineColor, HeaderBackColor, HeaderForeColor, SelectionBackColor As Color
+        Friend CellBackColor, CellForeColor, GridLineColor, HeaderBackColor, HeaderForeColor As Color
         Friend GridLines As GridLines
         Public Sub New(name As String, backColor As Color, cellBackColor As Color, cellForeColor As Color, gridLineColor As Color, gridLines As GridLines,
                        headerBackColor As Color, headerForeColor As Color, selectionBackColor As Color, selectionForeColor As Color, scrollBarBackColor As Color, scrollBarTrackColor As Color,
                        a As Color, b As Color, c As Boolean, d As Boolean, e As Boolean, f As Boolean, g As Boolean, h As Boolean, i As Boolean, j As Boolean,
                        s1 As String, s2 As String, s3 As String, s4 As String, s5 As String)
-            Me.BackColor = backColor : Me.CellBackColor = cellBackColor : Me.CellForeColor = cellForeColor
+            Me.CellBackColor = cellBackColor : Me.CellForeColor = cellForeColor
             Me.GridLineColor = gridLineColor : Me.GridLines = gridLines
-            Me.HeaderBackColor = headerBackColor : Me.HeaderForeColor = headerForeColor : Me.SelectionBackColor = selectionBackColor
+            Me.HeaderBackColor = headerBackColor : Me.HeaderForeColor = headerForeColor
         End Sub
     End Class
 
