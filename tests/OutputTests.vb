@@ -50,4 +50,121 @@ Public Class OutputTests
         Assert.StartsWith("■表題", Cell(xlsx, "土地", 14, 6))
     End Sub
 
+    <Fact>
+    Public Sub ABuildingReportIsOutputToItsWorkbook()
+        Dim folder As String = NewOutputFolder()
+        SaveReport("建物", {{"1", "行数", "0", "1"}, {"1", "申請番号", "1", "建-202"}, {"1", "表題", "1", "1"}})
+        Using frm As New frm調査報告書_建物
+            frm.G_報告書番号 = "2400001"
+            frm.Show()
+            CallPrivate(frm, "Sub_調査報告書出力", False, False)
+        End Using
+        Dim xlsx As String = Path.Combine(folder, "01山田太郎", "2400001", "調査報告書_建物.xlsx")
+        Assert.Equal("報告書No.　2400001", Cell(xlsx, "普通建物", 6, 26))
+        Assert.Equal("土地家屋調査士　山田　太郎", Cell(xlsx, "普通建物", 9, 24))
+        Assert.Equal("建-202", Cell(xlsx, "普通建物", 14, 2))
+        Assert.StartsWith("■表題", Cell(xlsx, "普通建物", 14, 6))
+    End Sub
+
+    <Fact>
+    Public Sub AUnitBuildingReportIsOutputToItsWorkbook()
+        Dim folder As String = NewOutputFolder()
+        SaveReport("区分建物", {{"1", "一棟", "1", "1"}, {"1", "表題", "1", "1"}})
+        Using frm As New frm調査報告書_区分建物
+            frm.G_報告書番号 = "2400001"
+            frm.Show()
+            CallPrivate(frm, "Sub_調査報告書出力", False, False)
+        End Using
+        Dim xlsx As String = Path.Combine(folder, "01山田太郎", "2400001", "調査報告書_区分建物.xlsx")
+        Assert.Equal("報告書No.　2400001", Cell(xlsx, "区分建物", 6, 26))
+        Assert.StartsWith("■一棟　□専有部分　■表題", Cell(xlsx, "区分建物", 14, 2))
+    End Sub
+
+    ''' <summary>A copy of a report template opened through Excel automation as the program opens it; gives its sheet.</summary>
+    Private Function OpenTemplate(ByVal kind As String, ByVal sheetName As String, ByRef book As Object) As Object
+        Dim copy As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xlsx")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "原紙", "調査報告書改定様式_" & kind & ".xlsx"), copy)
+        Dim app As Object = CreateObject("Excel.Application")
+        book = app.Workbooks.Open(Filename:=copy)
+        Return book.Worksheets(sheetName)
+    End Function
+
+    Private Function SaveAndRead(ByVal book As Object) As XLWorkbook
+        Dim name As String = book.FullName
+        book.Save()
+        book.Close()
+        Return New XLWorkbook(name)
+    End Function
+
+    <Fact>
+    Public Sub TheCellWriterRaisesTheRowToFitItsMergedCellButNeverLowersIt()
+        Dim book As Object = Nothing
+        Dim sheet As Object = OpenTemplate("土地", "土地", book)
+        ' M28:AO28 is 29 columns of 1.75 characters; at font size 10, 100 full-width characters wrap to three lines of 11.25 points.
+        Sub_EXCELCell(sheet, 28, 13, StrDup(100, "あ"))
+        Sub_EXCELCell(sheet, 29, 13, "一行目" & vbCr & "二行目")
+        sheet.Rows(30).RowHeight = 100
+        Sub_EXCELCell(sheet, 30, 13, "短い")
+        Sub_EXCELCell(sheet, 31, 13, StrDup(120, "あ"), 1)
+        Sub_EXCELCell(sheet, 32, 13, StrDup(5000, "あ"))
+        Using written As XLWorkbook = SaveAndRead(book)
+            Dim ws As IXLWorksheet = written.Worksheet("土地")
+            Assert.Equal(4.5 + 3 * 11.25, ws.Row(28).Height)
+            Assert.Equal(4.5 + 2 * 11.25, ws.Row(29).Height)
+            Assert.Equal(100, ws.Row(30).Height)
+            Assert.Equal(13.5, ws.Row(31).Height)
+            Assert.Equal(StrDup(120, "あ"), ws.Cell(31, 13).GetString())
+            Assert.Equal(409.5, ws.Row(32).Height)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheBorderWriterDrawsTheTopOrBottomEdgeOfTheRange()
+        Dim book As Object = Nothing
+        Dim sheet As Object = OpenTemplate("普通建物", "普通建物", book)
+        Using frm As New frm調査報告書_建物
+            CallPrivate(frm, "Sub_ExcelBorder", sheet, 20, 2, 22, 41, 9, 1, -4138)
+            CallPrivate(frm, "Sub_ExcelBorder", sheet, 20, 2, 22, 41, 8, 1, 2)
+        End Using
+        Using written As XLWorkbook = SaveAndRead(book)
+            Dim ws As IXLWorksheet = written.Worksheet("普通建物")
+            Assert.Equal(XLBorderStyleValues.Medium, ws.Cell(22, 41).Style.Border.BottomBorder)
+            Assert.Equal(XLBorderStyleValues.None, ws.Cell(20, 41).Style.Border.BottomBorder)
+            Assert.Equal(XLBorderStyleValues.Thin, ws.Cell(20, 2).Style.Border.TopBorder)
+            Assert.Equal(XLBorderStyleValues.None, ws.Cell(22, 2).Style.Border.TopBorder)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub APictureIsFittedIntoItsCellsKeepingItsShapeAndCentred()
+        Dim image As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".png")
+        Using bmp As New Drawing.Bitmap(400, 100)
+            bmp.Save(image, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim book As Object = Nothing
+        Dim sheet As Object = OpenTemplate("土地", "土地", book)
+        ' Rows 5-7 (40.5 points, less a 2-point margin) by columns C-Q (15 columns of 12.75 points).
+        Sub_Excel画像挿入2(sheet, 5, 3, 3, 15, image, 0)
+        Sub_Excel画像挿入2(sheet, 10, 3, 3, 15, image & ".missing", 0)
+        Using written As XLWorkbook = SaveAndRead(book)
+            Dim pic As Drawings.IXLPicture = written.Worksheet("土地").Pictures.Single()
+            ' Scaled to the height (38.5 points = 51 pixels), a quarter as high as wide, moved right by half the space left (18.6 points, into D).
+            Assert.InRange(pic.Height, 50, 52)
+            Assert.InRange(pic.Width, 204, 206)
+            Assert.Equal("D5", pic.TopLeftCell.Address.ToStringRelative())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PageBreaksUpToTheLastRowAreFixedAndThoseAfterItLeft()
+        Dim book As Object = Nothing
+        Dim sheet As Object = OpenTemplate("土地", "土地", book)
+        ' The template's 192 rows of 13.5 points make pages that begin at rows 59, 117 and 175.
+        Assert.Equal(3, sheet.HPageBreaks.Count)
+        Sub_Excel改ページ調整(sheet, 100)
+        Using written As XLWorkbook = SaveAndRead(book)
+            Assert.Equal(New Integer() {58}, written.Worksheet("土地").PageSetup.RowBreaks.ToArray())
+        End Using
+    End Sub
+
 End Class

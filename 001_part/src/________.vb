@@ -738,4 +738,243 @@ Partial Public Class frm調査報告書_土地
 
     End Sub
 
+    '1・2・5・6・7・8頁、3頁・9頁の残り
+
+    Private Sub spr報告書_Change(sender As System.Object, e As FarPoint.Win.Spread.ChangeEventArgs) Handles spr報告書01.Change, spr報告書02.Change, spr報告書03.Change, spr報告書05.Change, spr報告書06.Change, spr報告書07.Change, spr報告書08.Change, spr報告書09_1.Change
+        ' Any edit in these grids marks the report as changed, as grid 4 and grids 09_2 to 09_6 do.
+        P_UpdateFlg = True
+    End Sub
+
+    ''' <summary>
+    ''' Grids 1, 2, 3, 5, 6 and 7 open their menu on right-click of a body cell, as grid 4 does.
+    ''' </summary>
+    Private Sub spr報告書_CellClick(sender As System.Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles spr報告書01.CellClick, spr報告書02.CellClick, spr報告書03.CellClick, spr報告書05.CellClick, spr報告書06.CellClick, spr報告書07.CellClick
+        If e.ColumnHeader Or e.Button <> MouseButtons.Right Or e.Column < 0 Or e.Row < 0 Then
+            Exit Sub
+        End If
+
+        Dim spr As FpSpread = DirectCast(sender, FpSpread)
+        P_処理対象SPR = CInt(spr.Name.Substring(6))
+        Call Sub_右クリックメニュー設定(P_処理対象SPR, e.Row, e.Column)
+
+        spr.Sheets(0).SetActiveCell(e.Row, e.Column)
+        Dim apos As Point = Me.PointToClient(Cursor.Position)
+        cms.Show(Me, apos.X, apos.Y)
+    End Sub
+
+    Private Sub spr報告書_EditModeOn(sender As System.Object, e As System.EventArgs) Handles spr報告書01.EditModeOn, spr報告書02.EditModeOn, spr報告書05.EditModeOn, spr報告書06.EditModeOn, spr報告書07.EditModeOn
+        Dim spr As FpSpread = DirectCast(sender, FpSpread)
+        P_処理対象SPR = CInt(spr.Name.Substring(6))
+        With spr.Sheets(0)
+            Call Sub_spr報告書_IME設定(spr, .ActiveColumnIndex)
+            Call Sub_右クリックメニュー設定(P_処理対象SPR, .ActiveRowIndex, .ActiveColumnIndex)
+        End With
+        spr.EditingControl.ContextMenuStrip = cms  ' コピー、貼付け
+    End Sub
+
+    Private Sub spr報告書_EditModeOff(sender As System.Object, e As System.EventArgs) Handles spr報告書01.EditModeOff, spr報告書02.EditModeOff, spr報告書05.EditModeOff, spr報告書06.EditModeOff, spr報告書07.EditModeOff
+        Dim spr As FpSpread = DirectCast(sender, FpSpread)
+        With spr.Sheets(0)
+            ' As in grid 4, a text cell's row grows to show all of its text.
+            If TypeOf .GetCellType(.ActiveRowIndex, .ActiveColumnIndex) Is CellType.TextCellType Then
+                If .GetPreferredRowHeight(.ActiveRowIndex) > .Rows(.ActiveRowIndex).Height Then
+                    .Rows(.ActiveRowIndex).Height = .GetPreferredRowHeight(.ActiveRowIndex)
+                End If
+            End If
+        End With
+    End Sub
+
+    Private Sub spr報告書_LeaveCell(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.LeaveCellEventArgs) Handles spr報告書01.LeaveCell, spr報告書02.LeaveCell, spr報告書04.LeaveCell, spr報告書05.LeaveCell, spr報告書06.LeaveCell, spr報告書07.LeaveCell
+        If e.NewColumn < 0 Or e.NewRow < 0 Then
+            Exit Sub
+        End If
+
+        If sender Is spr報告書04 Then
+            Call Sub_spr報告書04_IME設定(e.NewRow, e.NewColumn)
+        Else
+            Call Sub_spr報告書_IME設定(DirectCast(sender, FpSpread), e.NewColumn)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A record of grid 1 takes two rows, so the view always starts on a record's first row.
+    ''' </summary>
+    Private Sub spr報告書01_TopChange(sender As Object, e As FarPoint.Win.Spread.TopChangeEventArgs) Handles spr報告書01.TopChange
+        If e.NewTop Mod 2 = 1 Then
+            If e.OldTop < e.NewTop Then
+                spr報告書01.SetViewportTopRow(0, e.NewTop + 1)
+            Else
+                spr報告書01.SetViewportTopRow(0, e.NewTop - 1)
+            End If
+        End If
+    End Sub
+
+    Private Sub spr報告書03_EditModeOff(sender As System.Object, e As System.EventArgs) Handles spr報告書03.EditModeOff
+        ' Pairs with the AddHandler in EditModeOn so that each edit session has one subscription.
+        RemoveHandler spr報告書03.EditingControl.KeyDown, AddressOf spr報告書03_KeyDown
+    End Sub
+
+    Private Sub spr報告書09_1_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles spr報告書09_1.CellClick
+        If e.ColumnHeader Or e.Button <> MouseButtons.Right Or e.Column < 0 Or e.Row < 0 Then
+            Exit Sub
+        End If
+
+        P_処理対象SPR = 9
+        cms.Items.Clear()
+        ' The observation dates of row 4 take the calendar, as in spr報告書09_1_EditModeOn.
+        If e.Row = 4 And (e.Column = 0 Or e.Column = 4) Then
+            cms.Items.Add(Me.mnuカレンダー入力)
+            cms.Items.Add(Me.mnuStrip)
+        End If
+        cms.Items.Add(Me.mnuコピー)
+        cms.Items.Add(Me.mnu貼付け)
+
+        spr報告書09_1.Sheets(0).SetActiveCell(e.Row, e.Column)
+        Dim pos As Point = Me.PointToClient(Cursor.Position)
+        cms.Show(Me, pos.X, pos.Y)
+    End Sub
+
+    ''' <summary>
+    ''' The menu of grids 1, 2, 3, 5, 6 and 7: the cell's input helper, copy and paste, and the
+    ''' insert and delete of the grids that have them (grid 5 is a fixed list).
+    ''' </summary>
+    Private Sub Sub_右クリックメニュー設定(ByVal intSPR As Integer, ByVal Row As Integer, ByVal Col As Integer)
+        Dim mnu入力 As ToolStripMenuItem = Nothing
+
+        Select Case intSPR
+            Case 2
+                Select Case Col
+                    Case COL_02_所在 : mnu入力 = mnu所在入力
+                    Case COL_02_地番 : mnu入力 = mnu地番入力
+                    Case COL_02_地積 : mnu入力 = mnu地積入力
+                    Case COL_02_利用状況 : mnu入力 = mnu文章入力
+                End Select
+            Case 5
+                If Col = COL_05_資料等名 Or Col = COL_05_補足事項 Or Row = 38 Then mnu入力 = mnu文章入力
+            Case 6
+                Select Case Col
+                    Case COL_06_地番 : mnu入力 = mnu地番入力
+                    Case COL_06_作成年月日 : mnu入力 = mnuカレンダー入力
+                    Case COL_06_分析手法, COL_06_補足 : mnu入力 = mnu文章入力
+                End Select
+            Case 7
+                If Col = COL_07_確認状況 Then mnu入力 = mnu文章入力
+        End Select
+
+        cms.Items.Clear()
+        If mnu入力 IsNot Nothing Then
+            cms.Items.Add(mnu入力)
+            cms.Items.Add(mnuStrip)
+        End If
+        cms.Items.Add(mnuコピー)
+        cms.Items.Add(mnu貼付け)
+        If intSPR = 3 Then
+            cms.Items.Add(mnuStrip2)
+            cms.Items.Add(mnu項目挿入)
+            cms.Items.Add(mnu項目削除)
+        ElseIf intSPR <> 5 Then
+            cms.Items.Add(mnuStrip2)
+            cms.Items.Add(mnu行挿入)
+            cms.Items.Add(mnu行削除)
+        End If
+    End Sub
+
+    Private Sub Sub_spr報告書_IME設定(ByVal spr As FpSpread, ByVal Col As Integer)
+        ' Numbers, lot numbers, areas, dates and point names are half-width; the rest takes
+        ' Japanese.
+        Dim intMode As Integer = 1
+        Select Case spr.Name
+            Case spr報告書01.Name
+                If Col = COL_01_申請番号 Then intMode = 0
+            Case spr報告書02.Name
+                If Col = COL_02_申請番号 Or Col = COL_02_地番 Or Col = COL_02_地積 Then intMode = 0
+            Case spr報告書05.Name
+                If Col = COL_05_資料等番号 Then intMode = 0
+            Case spr報告書06.Name
+                If Col = COL_06_資料等番号 Or Col = COL_06_地番 Or Col = COL_06_作成年月日 Then intMode = 0
+            Case spr報告書07.Name
+                If Col = COL_07_点名 Then intMode = 0
+        End Select
+        Call ChangeIMEMode(spr, intMode)
+        If spr.EditingControl IsNot Nothing Then
+            Call ChangeIMEMode(spr.EditingControl, intMode)
+        End If
+    End Sub
+
+    Private Sub spr報告書02_ButtonClicked(sender As Object, e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles spr報告書02.ButtonClicked
+        ' 同上 is not saved itself: checking it copies the place of the row above, which is.
+        If e.Column <> COL_02_同上 Or e.Row = 0 Then Exit Sub
+        With spr報告書02.Sheets(0)
+            If .Cells(e.Row, COL_02_同上).Value = True Then
+                .Cells(e.Row, COL_02_所在).Text = .Cells(e.Row - 1, COL_02_所在).Text
+            End If
+        End With
+    End Sub
+
+    Private Sub spr報告書03_ButtonClicked(sender As Object, e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles spr報告書03.ButtonClicked
+        ' In a 持分 row, 単有 (column 2) and 共有 (column 3) exclude each other.
+        With spr報告書03.Sheets(0)
+            If .Cells(e.Row, 1).Text = "持分" And .Cells(e.Row, e.Column).Value = True Then
+                If e.Column = 2 Then
+                    .Cells(e.Row, 3).Value = False
+                ElseIf e.Column = 3 Then
+                    .Cells(e.Row, 2).Value = False
+                End If
+            End If
+        End With
+    End Sub
+
+    Private Sub spr報告書05_ButtonClicked(sender As Object, e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles spr報告書05.ButtonClicked
+        Dim i As Integer
+        Dim m_DatNo As Integer = 0
+        If e.Column <> COL_05_資料等選択 Then Exit Sub
+
+        With spr報告書05.Sheets(0)
+            ' A checked document gets the next number and unchecking closes the gap, as in the
+            ' building forms. The last row (原本確認結果) is left out.
+            If .Cells(e.Row, e.Column).Value = True Then
+                If Val(.Cells(e.Row, COL_05_資料等番号).Text) = 0 Then
+                    For i = 0 To .RowCount - 2
+                        If Val(.Cells(i, COL_05_資料等番号).Text) > m_DatNo Then
+                            m_DatNo = Val(.Cells(i, COL_05_資料等番号).Text)
+                        End If
+                    Next
+                    .Cells(e.Row, COL_05_資料等番号).Text = m_DatNo + 1
+                End If
+            Else
+                m_DatNo = Val(.Cells(e.Row, COL_05_資料等番号).Text)
+                .Cells(e.Row, COL_05_資料等番号).Text = ""
+                If m_DatNo > 0 Then
+                    For i = 0 To .RowCount - 2
+                        If Val(.Cells(i, COL_05_資料等番号).Text) > m_DatNo Then
+                            .Cells(i, COL_05_資料等番号).Text = Val(.Cells(i, COL_05_資料等番号).Text) - 1
+                        End If
+                    Next
+                End If
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' The image button of a point opens the image registration of that point (chapter 7, the
+    ''' row's number) and then shows the number of its files.
+    ''' </summary>
+    Private Sub spr報告書07_ButtonClicked(sender As Object, e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles spr報告書07.ButtonClicked
+        If e.Column <> COL_07_画像登録 Then Exit Sub
+
+        Try
+            Dim objBtn As CellType.ButtonCellType
+            Dim img枚数 As Integer
+            My.Forms.frm画像登録.G_点名 = spr報告書07.Sheets(0).Cells(e.Row, COL_07_点名).Text
+            img枚数 = Fun_画像登録画面起動(7, e.Row + 1)
+
+            objBtn = New CellType.ButtonCellType
+            objBtn.Text = IIf(img枚数 = 0, "ファイルなし", img枚数.ToString & "ファイル")
+            objBtn.UseVisualStyleBackColor = False
+            spr報告書07.Sheets(0).Cells(e.Row, COL_07_画像登録).CellType = objBtn
+        Catch ex As Exception
+            Call Sub_ErrMsg("spr報告書07_ButtonClicked", Err)
+        End Try
+    End Sub
+
 End Class

@@ -11,7 +11,7 @@ Partial Public Class frm調査報告書_区分建物
         Dim strResult As String = ""
 
         strResult = CStr(IIf(chk07_現地の状況_別紙のとおり.Checked = True, "1", "0"))
-        strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", 0, strResult))
+        strSQL.Add(Fun_調査報告書詳細登録SQL(7, "別紙のとおり", 0, strResult))
 
         With spr報告書07_現地の状況.Sheets(0)
 
@@ -31,7 +31,7 @@ Partial Public Class frm調査報告書_区分建物
 
                 strResult = .Cells(.RowCount - 1, 2).Text
 
-                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", 0, strResult))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "行数", 0, strResult))
 
             End If
 
@@ -139,40 +139,40 @@ Partial Public Class frm調査報告書_区分建物
                             Case 2
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "未登記建物_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "未登記建物_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "未登記建物_報告事項", intGyousuu, strResult))
 
                             Case 3
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "既登記建物_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "既登記建物_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 11).Text
                                 strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "既登記建物_報告事項", intGyousuu, strResult))
 
                             Case 4
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "種類_構造_所有者等_調査結果", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "種類_構造_所有者等_報告事項", intGyousuu, strResult))
 
                             Case 5
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "注意点_問題点等", intGyousuu, strResult))
 
                         End Select
 
@@ -185,51 +185,51 @@ Partial Public Class frm調査報告書_区分建物
                             Case 2
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "所在地番変更_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "所在地番変更_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "所在地番変更_報告事項", intGyousuu, strResult))
 
                             Case 3
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "増築_一部取壊_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "増築_一部取壊_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "増築_一部取壊_報告事項", intGyousuu, strResult))
 
                             Case 4
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "曳行移転_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "曳行移転_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "曳行移転_報告事項", intGyousuu, strResult))
 
                             Case 5
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "種類_構造変更_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "種類_構造変更_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "種類_構造変更_報告事項", intGyousuu, strResult))
 
                             Case 6
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "注意点_問題点等", intGyousuu, strResult))
 
                         End Select
 
@@ -241,70 +241,70 @@ Partial Public Class frm調査報告書_区分建物
                             Case 1
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "調査期間_開始", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 16).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "調査期間_終了", intGyousuu, strResult))
 
                             Case 3
 
                                 strResult = IIf(CBool(.Cells(i, 11).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_定着性_有", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 12).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_定着性_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_定着性_報告事項", intGyousuu, strResult))
 
                             Case 4
 
                                 strResult = IIf(CBool(.Cells(i, 11).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_外気分断性_有", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 12).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_外気分断性_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_外気分断性_報告事項", intGyousuu, strResult))
 
                             Case 5
 
                                 strResult = IIf(CBool(.Cells(i, 11).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_用途性_人貨滞留性_有", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 12).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_用途性_人貨滞留性_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_用途性_人貨滞留性_報告事項", intGyousuu, strResult))
 
                             Case 6
 
                                 strResult = IIf(CBool(.Cells(i, 11).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_取引性_有", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 12).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_取引性_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_取引性_報告事項", intGyousuu, strResult))
 
                             Case 7
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_建物の完成度_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_建物の完成度_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_建物の完成度_報告事項", intGyousuu, strResult))
 
                             Case 8
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "建物の認定_注意点_問題点等", intGyousuu, strResult))
 
                             Case 9
 
@@ -326,7 +326,7 @@ Partial Public Class frm調査報告書_区分建物
                                 Else
 
                                     strResult = .Cells(i, 4).Text
-                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_構成材料_行数", intGyousuu, strResult))
 
                                 End If
 
@@ -350,180 +350,180 @@ Partial Public Class frm調査報告書_区分建物
                                 Else
 
                                     strResult = .Cells(i, 4).Text
-                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_屋根の種類_行数", intGyousuu, strResult))
 
                                 End If
 
                             Case 11
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_階数_調査結果", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_階数_報告事項", intGyousuu, strResult))
 
                             Case 12
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_吹抜_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_吹抜_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 14).Text
                                 strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 15).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_吹抜_床面積_不算入", intGyousuu, strResult))
 
                             Case 13
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_無", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 15).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_床面積_算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 16).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_床面積_不算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 19).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_高さ1.5m以上", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, INT_基本行高さ).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_高さ1.5m未満", intGyousuu, strResult))
 
                             Case 14
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 15).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_床面位置_同一面", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 16).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_床面位置_非同一面", intGyousuu, strResult))
 
                             Case 15
 
                                 strResult = .Cells(i, 14).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_その他", intGyousuu, strResult))
 
                             Case 16
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_階段室_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_階段室_無", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 15).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_階段室_床面積_算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 16).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_階段室_床面積_不算入", intGyousuu, strResult))
 
                             Case 17
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_無", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 15).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_床面積_算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 16).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_床面積_不算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 19).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_外気分断性_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, INT_基本行高さ).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_外気分断性_無", intGyousuu, strResult))
 
                             Case 18
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_無", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 15).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_床面積_算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 16).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_床面積_不算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 19).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_外気分断性_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, INT_基本行高さ).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_外気分断性_無", intGyousuu, strResult))
 
                             Case 19
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_ロフト_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_ロフト_無", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 15).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_ロフト_床面積_不算入", intGyousuu, strResult))
 
                                 strResult = .Cells(i, INT_基本行高さ).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_ロフト_高さ1.5m未満", intGyousuu, strResult))
 
                             Case 20
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_小屋裏_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_小屋裏_無", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 15).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_小屋裏_床面積_不算入", intGyousuu, strResult))
 
                                 strResult = .Cells(i, INT_基本行高さ).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_小屋裏_高さ1.5m未満", intGyousuu, strResult))
 
                             Case 21
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_床下収納_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_床下収納_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
                                 strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 15).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_床下収納_床面積_不算入", intGyousuu, strResult))
 
                                 strResult = .Cells(i, INT_基本行高さ).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_床下収納_高さ1.5m未満", intGyousuu, strResult))
 
                             Case 22
 
                                 strResult = .Cells(i, 9).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_その他_サブタイトル", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_その他_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_その他_無", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 15).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_その他_床面積_不算入", intGyousuu, strResult))
 
                                 strResult = .Cells(i, INT_基本行高さ).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_その他_高さ1.5m未満", intGyousuu, strResult))
 
                             Case 23
 
@@ -554,7 +554,7 @@ Partial Public Class frm調査報告書_区分建物
                             Case 25
 
                                 strResult = .Cells(i - 1, 4).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_その他_行数", intGyousuu, strResult))
 
                             Case 26
 
@@ -569,51 +569,51 @@ Partial Public Class frm調査報告書_区分建物
                             Case 1
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "調査期間_開始", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 16).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "調査期間_終了", intGyousuu, strResult))
 
                             Case 3
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "家屋番号", intGyousuu, strResult))
 
                             Case 4
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "主附の別及び符号_調査結果", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "主附の別及び符号_報告事項", intGyousuu, strResult))
 
                             Case 5
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "附属建物_利用状況", intGyousuu, strResult))
 
                             Case 6
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "附属建物_位置", intGyousuu, strResult))
 
                             Case 7
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "附属建物_意志確認", intGyousuu, strResult))
 
                             Case 8
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "附属建物_建物の完成度_完成", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "附属建物_建物の完成度_工事途中", intGyousuu, strResult))
 
                             Case 9
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "注意点_問題点等", intGyousuu, strResult))
 
                             Case 11
 
@@ -635,7 +635,7 @@ Partial Public Class frm調査報告書_区分建物
                                 Else
 
                                     strResult = .Cells(i, 4).Text
-                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "種類_行数", intGyousuu, strResult))
 
                                 End If
 
@@ -659,7 +659,7 @@ Partial Public Class frm調査報告書_区分建物
                                 Else
 
                                     strResult = .Cells(i, 4).Text
-                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_構成材料_行数", intGyousuu, strResult))
 
                                 End If
 
@@ -683,181 +683,181 @@ Partial Public Class frm調査報告書_区分建物
                                 Else
 
                                     strResult = .Cells(i, 4).Text
-                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                    strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_屋根の種類_行数", intGyousuu, strResult))
 
                                 End If
 
                             Case 14
 
                                 strResult = .Cells(i, 11).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_階数_調査結果", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "構造_階数_報告事項", intGyousuu, strResult))
 
                             Case 15
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_吹抜_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_吹抜_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
                                 strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
                                 strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 15).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_吹抜_床面積_不算入", intGyousuu, strResult))
 
                             Case 16
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_無", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 15).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_床面積_算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 16).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_床面積_不算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 19).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_高さ1.5m以上", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, INT_基本行高さ).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_高さ1.5m未満", intGyousuu, strResult))
 
                             Case 17
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 15).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_床面位置_同一面", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 16).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_床面位置_非同一面", intGyousuu, strResult))
 
                             Case 18
 
                                 strResult = .Cells(i, 14).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_出窓_その他", intGyousuu, strResult))
 
                             Case 19
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_階段室_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_階段室_無", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 15).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_階段室_床面積_算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 16).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_階段室_床面積_不算入", intGyousuu, strResult))
 
                             Case 20
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_無", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 15).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_床面積_算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 16).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_床面積_不算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 19).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_外気分断性_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, INT_基本行高さ).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ピロティ_外気分断性_無", intGyousuu, strResult))
 
                             Case 21
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_無", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 15).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_床面積_算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 16).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_床面積_不算入", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 19).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_外気分断性_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, INT_基本行高さ).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_ベランダ等_外気分断性_無", intGyousuu, strResult))
 
                             Case 22
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_ロフト_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_ロフト_無", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 15).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_ロフト_床面積_不算入", intGyousuu, strResult))
 
-                                strResult = .Cells(i, INT_基本行高さ).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strResult = .Cells(i, 18).Text
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_ロフト_高さ1.5m未満", intGyousuu, strResult))
 
                             Case 23
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_小屋裏_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_小屋裏_無", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 15).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_小屋裏_床面積_不算入", intGyousuu, strResult))
 
-                                strResult = .Cells(i, INT_基本行高さ).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strResult = .Cells(i, 18).Text
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_小屋裏_高さ1.5m未満", intGyousuu, strResult))
 
                             Case 24
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_床下収納_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_床下収納_無", intGyousuu, strResult))
 
                                 strResult = .Cells(i, 13).Text
                                 strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 15).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_床下収納_床面積_不算入", intGyousuu, strResult))
 
-                                strResult = .Cells(i, INT_基本行高さ).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strResult = .Cells(i, 18).Text
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_床下収納_高さ1.5m未満", intGyousuu, strResult))
 
                             Case 25
 
                                 strResult = .Cells(i, 9).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_その他_サブタイトル", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 11).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_その他_有", intGyousuu, strResult))
 
                                 strResult = CStr(IIf(CBool(.Cells(i, 12).Value), "1", "0"))
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_その他_無", intGyousuu, strResult))
 
                                 strResult = IIf(CBool(.Cells(i, 15).Value), "1", "0").ToString
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_その他_床面積_不算入", intGyousuu, strResult))
 
-                                strResult = .Cells(i, INT_基本行高さ).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strResult = .Cells(i, 18).Text
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_特殊階_その他_高さ1.5m未満", intGyousuu, strResult))
 
                             Case 26
 
@@ -888,7 +888,7 @@ Partial Public Class frm調査報告書_区分建物
                             Case 28
 
                                 strResult = .Cells(i - 1, 4).Text
-                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intGyousuu, strResult))
+                                strSQL.Add(Fun_調査報告書詳細登録SQL(7, "床面積_その他_行数", intGyousuu, strResult))
 
                             Case 29
 

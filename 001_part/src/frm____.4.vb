@@ -212,7 +212,7 @@ Public Class frm画像登録
 
                         ' The source image is disposed right after the thumbnail is made, which
                         ' releases the lock Image.FromFile holds on the file.
-                        image = Image.FromFile(P_保存先パス & "\" & strFilename)
+                        image = Image.FromFile((P_保存先パス & "\" & strFilename).Replace("\"c, System.IO.Path.DirectorySeparatorChar))
                         thumbnail = Fun_サムネイル作成(image, thumbnailwidth, thumbnailheight)
                         ImageList1.Images.Add(thumbnail)
                         ListView1.Items.Add(strFilename, lngCnt)
@@ -327,7 +327,7 @@ Public Class frm画像登録
                 If System.IO.File.Exists(strFullpath) Then
                     ' Only the file name is kept, so files with the same name from different
                     ' folders land on the same target and count as duplicates.
-                    strFilename = strFullpath.Substring(strFullpath.LastIndexOf("\") + 1)
+                    strFilename = System.IO.Path.GetFileName(strFullpath)
 
                     ' The creation time becomes the default shooting date, written in the Japanese
                     ' era calendar as era name, two-digit era year, month and day.
@@ -375,7 +375,7 @@ Public Class frm画像登録
                         ' Image.FromFile keeps the file locked until the image is disposed, so
                         ' both images are disposed once the thumbnail is drawn. Otherwise a later
                         ' overwrite or the external editor could not write the file.
-                        image = Image.FromFile(P_保存先パス & "\" & strFilename)
+                        image = Image.FromFile((P_保存先パス & "\" & strFilename).Replace("\"c, System.IO.Path.DirectorySeparatorChar))
                         thumbnail = Fun_サムネイル作成(image, thumbnailwidth, thumbnailheight)
 
                         Flg_FileExists = False

@@ -13,7 +13,7 @@ Partial Friend Class frm入力補助日付
 		txt日付.Number = Long.Parse(String.Format("{0}", G_選択日) & "000000")
 		Sub_カレンダー表示(G_選択日)
 		txt日付2.Text = txt日付.Text
-		' Only these four eras are recognised. For any other text, lbl元号 keeps its previous value.
+		' Only these five eras are recognised. For any other text, lbl元号 keeps its previous value.
 		If InStr(txt日付.Text, "明治") > 0 Then
 			lbl元号.Text = "明治"
 		ElseIf InStr(txt日付.Text, "大正") > 0 Then
@@ -22,6 +22,8 @@ Partial Friend Class frm入力補助日付
 			lbl元号.Text = "昭和"
 		ElseIf InStr(txt日付.Text, "平成") > 0 Then
 			lbl元号.Text = "平成"
+		ElseIf InStr(txt日付.Text, "令和") > 0 Then
+			lbl元号.Text = "令和"
 		End If
 		txt和暦年.Text = VB6.Format(txt日付.Text, "ee")
 		txt月.Text = VB6.Format(txt日付.Text, "mm")
@@ -142,7 +144,7 @@ Partial Friend Class frm入力補助日付
 			' calls need and one that ParseExact rejects.
 			Try
 
-				If G_選択日.Substring(0, 2) = "明治" Or G_選択日.Substring(0, 2) = "大正" Or G_選択日.Substring(0, 2) = "昭和" Or G_選択日.Substring(0, 2) = "平成" Then
+				If G_選択日.Substring(0, 2) = "明治" Or G_選択日.Substring(0, 2) = "大正" Or G_選択日.Substring(0, 2) = "昭和" Or G_選択日.Substring(0, 2) = "平成" Or G_選択日.Substring(0, 2) = "令和" Then
 					Dim jpCulture As System.Globalization.CultureInfo = New CultureInfo("ja-JP", True)
 					jpCulture.DateTimeFormat.Calendar = New JapaneseCalendar
 					If str選択日.Substring(0, 2) = "平成" Then
@@ -263,6 +265,8 @@ Partial Friend Class frm入力補助日付
 			lbl元号.Text = "昭和"
 		ElseIf Mid(strWork, 1, 2) = "平成" Then
 			lbl元号.Text = "平成"
+		ElseIf Mid(strWork, 1, 2) = "令和" Then
+			lbl元号.Text = "令和"
 		End If
 
 		If InStr(strWork, "年") > 0 Then

@@ -577,9 +577,11 @@ Friend Class frm調査報告書検索
     Friend Sub cmd新規_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Dim result As Integer
+        G_選択種類 = ""
         result = frm種類選択.ShowDialog()
 
-        ' The chosen type is read from G_選択種類, not from the dialog's return value.
+        ' The chosen type is read from G_選択種類, not from the dialog's return value; closing the
+        ' dialog without a choice leaves it empty and opens nothing.
         Select Case G_選択種類
             Case "土地"
                 frm調査報告書_土地.G_報告書番号 = ""

@@ -114,6 +114,12 @@ Partial Public Class frm調査報告書_土地
 #End Region
 
 #Region "Excel処理"
+    Private Sub cmd出力_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd出力.Click
+
+        Sub_調査報告書出力(False, False)
+
+    End Sub
+
     ''' <summary>
     ''' flgPrint takes priority over flgPDF. With neither flag set, the filled workbook is saved and
     ''' left open in Excel for the user.

@@ -344,4 +344,213 @@ Partial Public Class frm調査報告書_土地
         End If
     End Sub
 
+    ''' <summary>
+    ''' The image buttons of chapters 9, 11 and 12 (the chapter is the end of the button's name).
+    ''' </summary>
+    Private Sub cmd画像登録_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd画像登録09.Click, cmd画像登録11.Click, cmd画像登録12.Click
+        Dim cmd As Button = DirectCast(sender, Button)
+        Try
+            Dim img枚数 As Integer = Fun_画像登録画面起動(CInt(Strings.Right(cmd.Name, 2)), 0)
+            If img枚数 = 0 Then
+                cmd.Text = "画像登録（ファイルなし）"
+            Else
+                cmd.Text = "画像登録（" & img枚数.ToString & "ファイル）"
+            End If
+        Catch ex As Exception
+            Call Sub_ErrMsg("cmd画像登録_Click", Err)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' 画像登録画面を開き、登録されている画像ファイル数を返す. The report is saved first; if that fails, 0
+    ''' is returned without opening the dialog.
+    ''' </summary>
+    Private Function Fun_画像登録画面起動(ByVal int章 As Integer, Optional ByVal int行番号 As Integer = 0) As Integer
+        If Fun_調査報告書登録() = False Then
+            Return 0
+        End If
+
+        With My.Forms.frm画像登録
+            .G_種類 = "土地"
+            .G_報告書番号 = G_報告書番号
+            .G_章 = int章
+            .G_行番号 = int行番号
+            .ShowDialog()
+            ' Disposing the default instance means the next call gets a new form.
+            .Dispose()
+        End With
+
+        Return Fun_画像ファイル数(int章, int行番号)
+    End Function
+
+    Private Function Fun_画像ファイル数(ByVal int章 As Integer, Optional ByVal int行番号 As Integer = 0) As Integer
+        Dim intファイル数 As Integer = 0
+        Dim sb As New System.Text.StringBuilder
+
+        sb.AppendLine("SELECT COUNT(表示順) AS ファイル数 FROM 調査報告書画像情報 ")
+        sb.AppendLine("WHERE ID = " & G_選択土地家屋調査士 & " ")
+        sb.AppendLine("AND 報告書番号 = '" & Replace(G_報告書番号, "'", "''") & "' ")
+        sb.AppendLine("AND 章 = " & int章.ToString & " ")
+        sb.AppendLine("AND 行番号 = " & int行番号.ToString)
+        Using dt As DataTable = Fun_GetTableDataMDB(sb.ToString)
+            If (dt IsNot Nothing) AndAlso (dt.Rows.Count > 0) Then
+                intファイル数 = Val(dt.Rows(0).Item("ファイル数").ToString)
+            End If
+        End Using
+
+        Return intファイル数
+    End Function
+
+    ''' <summary>
+    ''' The grid the right-click menu was built for (P_処理対象SPR, numbered as in mnuコピー_Click).
+    ''' </summary>
+    Private Function Fun_処理対象Spread() As FarPoint.Win.Spread.FpSpread
+        Select Case P_処理対象SPR
+            Case 1 : Return spr報告書01
+            Case 2 : Return spr報告書02
+            Case 3 : Return spr報告書03
+            Case 4 : Return spr報告書04
+            Case 5 : Return spr報告書05
+            Case 6 : Return spr報告書06
+            Case 7 : Return spr報告書07
+            Case 9 : Return spr報告書09_1
+            Case 10 : Return spr報告書09_2
+            Case 11 : Return spr報告書09_3
+            Case 12 : Return spr報告書09_4
+            Case 13 : Return spr報告書09_5
+            Case 14 : Return spr報告書09_6
+        End Select
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Writes an input helper's result into the active cell of the menu's grid and moves on.
+    ''' </summary>
+    Private Sub Sub_入力補助結果設定(ByVal P_Spr As FarPoint.Win.Spread.FpSpread, ByVal wk_str As String)
+        With P_Spr.Sheets(0)
+            .Cells(.ActiveRowIndex, .ActiveColumnIndex).Text = wk_str
+        End With
+        P_Spr.Focus()
+        P_UpdateFlg = True
+    End Sub
+
+    ''' <summary>
+    ''' 所在 and 住所 take a place name from the Minetia dictionary; the next lot number input
+    ''' (mnu地番入力) is then appended to it.
+    ''' </summary>
+    Private Sub mnu所在入力_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu所在入力.Click, mnu住所入力.Click
+        Dim P_Spr As FarPoint.Win.Spread.FpSpread = Fun_処理対象Spread()
+        If P_Spr Is Nothing Then Exit Sub
+
+        MinetiaOcx21.AddressStr = ""
+        MinetiaOcx21.ChimeiNoKen = False
+        Dim address As String = MinetiaOcx21.InputAddress
+        If address = "" Then Exit Sub
+
+        ' 丁目前の漢数字を数字に
+        Call Sub_入力補助結果設定(P_Spr, StrConv(TyoumeMaeKanSuuzi(address), VbStrConv.Wide))
+        P_住所入力 = True
+    End Sub
+
+    Private Sub mnu地番入力_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu地番入力.Click
+        Dim P_Spr As FarPoint.Win.Spread.FpSpread = Fun_処理対象Spread()
+        If P_Spr Is Nothing Then Exit Sub
+        Dim wk_str As String
+        With P_Spr.Sheets(0)
+            wk_str = .Cells(.ActiveRowIndex, .ActiveColumnIndex).Text
+        End With
+
+        Sub_入力支援座標設定(Int入力支援Type.住所)
+        With frm入力補助住所
+            ' When appending to a place name, the dialog starts empty.
+            G_貼付文字列 = IIf(P_住所入力, "", wk_str)
+            .G_bol連続転記Flg = False
+            .G_str元画面 = ""
+            .ShowDialog()
+            .Dispose()
+        End With
+        If G_FlgCancel = True Then Exit Sub
+
+        If P_住所入力 = True Then
+            P_住所入力 = False
+            wk_str = wk_str & G_貼付文字列
+        Else
+            wk_str = G_貼付文字列
+        End If
+        Call Sub_入力補助結果設定(P_Spr, StrConv(TyoumeMaeKanSuuzi(wk_str), VbStrConv.Wide))
+    End Sub
+
+    Private Sub mnu地積入力_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu地積入力.Click
+        Dim P_Spr As FarPoint.Win.Spread.FpSpread = Fun_処理対象Spread()
+        If P_Spr Is Nothing Then Exit Sub
+        With P_Spr.Sheets(0)
+            G_貼付文字列 = .Cells(.ActiveRowIndex, .ActiveColumnIndex).Text
+        End With
+
+        Sub_入力支援座標設定(Int入力支援Type.数字)
+        With frm入力補助数字
+            .G_小数点表示 = True
+            .ShowDialog()
+            .Dispose()
+        End With
+        If G_FlgCancel = True Then Exit Sub
+
+        Call Sub_入力補助結果設定(P_Spr, G_貼付文字列)
+    End Sub
+
+    Private Sub mnuカレンダー入力_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuカレンダー入力.Click
+        Dim P_Spr As FarPoint.Win.Spread.FpSpread = Fun_処理対象Spread()
+        If P_Spr Is Nothing Then Exit Sub
+        Dim wk_str As String
+        With P_Spr.Sheets(0)
+            wk_str = .Cells(.ActiveRowIndex, .ActiveColumnIndex).Text
+        End With
+
+        ' The dialog is seeded only when the cell already holds a date.
+        If IsDate(wk_str) Then frm入力補助日付.G_選択日 = wk_str
+        Sub_入力支援座標設定(Int入力支援Type.日付)
+        frm入力補助日付.Disp_Type = 5
+        frm入力補助日付.ShowDialog()
+        frm入力補助日付.Dispose()
+        If G_FlgCancel = True Then Exit Sub
+
+        Call Sub_入力補助結果設定(P_Spr, G_貼付文字列)
+    End Sub
+
+    ''' <summary>
+    ''' The sentence library for the active cell of grids 2 to 7 (the cells whose menu offers it).
+    ''' </summary>
+    Private Sub mnu文章入力_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu文章入力.Click
+        Dim P_Spr As FarPoint.Win.Spread.FpSpread = Fun_処理対象Spread()
+        If P_Spr Is Nothing Then Exit Sub
+        Dim wk_koumoku_name As String
+
+        With P_Spr.Sheets(0)
+            ' The items are named as the report saves them; in grid 3 by the row's heading.
+            Select Case P_処理対象SPR
+                Case 2 : wk_koumoku_name = "利用状況"
+                Case 3 : wk_koumoku_name = IIf(.Cells(.ActiveRowIndex, 1).Text = "", "立会確認方法", .Cells(.ActiveRowIndex, 1).Text)
+                Case 4 : wk_koumoku_name = "登記原因"
+                Case 5 : wk_koumoku_name = IIf(.ActiveRowIndex = 38, "原本確認結果", IIf(.ActiveColumnIndex = COL_05_資料等名, "資料等名", "補足事項"))
+                Case 6 : wk_koumoku_name = IIf(.ActiveColumnIndex = COL_06_分析手法, "分析手法", "補足")
+                Case Else : wk_koumoku_name = "確認状況"
+            End Select
+            With frm入力補助報告書文章
+                .G_種類 = "土地"
+                .G_章 = P_処理対象SPR
+                .G_項目 = wk_koumoku_name
+                .txt内容.Text = P_Spr.Sheets(0).Cells(P_Spr.Sheets(0).ActiveRowIndex, P_Spr.Sheets(0).ActiveColumnIndex).Text
+            End With
+        End With
+
+        Call Sub_入力支援座標設定(Int入力支援Type.文章)
+        Call Sub_入力補助画面座標設定(Me, frm入力補助報告書文章, mnu文章入力.Name)   '画面座標設定
+        frm入力補助報告書文章.ShowDialog()
+        Call Sub_入力補助画面座標保持(Me, frm入力補助報告書文章, mnu文章入力.Name)   '画面座標保持
+        frm入力補助報告書文章.Dispose()
+        If G_FlgCancel = True Then Exit Sub
+
+        Call Sub_入力補助結果設定(P_Spr, G_貼付文字列)
+    End Sub
+
 End Class

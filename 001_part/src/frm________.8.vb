@@ -111,48 +111,48 @@ Partial Public Class frm調査報告書_土地
             For intDanNo = 1 To shtDanCount
                 '申請番号
                 strBuf = .Cells((intDanNo - 1) * 2, COL_01_申請番号).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "申請番号", intDanNo, strBuf))
 
                 strBuf = IIf(.Cells((intDanNo - 1) * 2, 1).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "表題", intDanNo, strBuf))
 
                 strBuf = IIf(.Cells((intDanNo - 1) * 2, 2).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "分筆", intDanNo, strBuf))
 
                 strBuf = IIf(.Cells((intDanNo - 1) * 2, 3).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "合筆", intDanNo, strBuf))
 
                 strBuf = IIf(.Cells((intDanNo - 1) * 2, 4).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "所在", intDanNo, strBuf))
 
                 strBuf = IIf(.Cells((intDanNo - 1) * 2, 5).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "地目", intDanNo, strBuf))
 
                 strBuf = IIf(.Cells((intDanNo - 1) * 2, 6).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "地積", intDanNo, strBuf))
 
                 strBuf = IIf(.Cells((intDanNo - 1) * 2, 8).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "地図訂正", intDanNo, strBuf))
 
                 strBuf = IIf(.Cells((intDanNo - 1) * 2 + 1, 1).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "測量図訂正", intDanNo, strBuf))
 
                 strBuf = IIf(.Cells((intDanNo - 1) * 2 + 1, 3).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "所在図訂正", intDanNo, strBuf))
 
                 strBuf = IIf(.Cells((intDanNo - 1) * 2 + 1, 5).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "その他", intDanNo, strBuf))
 
                 strBuf = .Cells((intDanNo - 1) * 2 + 1, 7).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "その他内容", intDanNo, strBuf))
 
                 '変更更正
                 strBuf = IIf(.Cells((intDanNo - 1) * 2, COL_01_変更更正).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "変更", intDanNo, strBuf))
 
                 '変更更正(書面添付)
                 strBuf = IIf(.Cells((intDanNo - 1) * 2 + 1, COL_01_変更更正).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(1, "更正", intDanNo, strBuf))
             Next
         End With
 
@@ -162,28 +162,28 @@ Partial Public Class frm調査報告書_土地
             varSQL.Add(Fun_調査報告書詳細登録SQL(2, "行数", 0, shtDanCount.ToString))
             For intDanNo = 1 To shtDanCount
                 strBuf = .Cells(intDanNo - 1, COL_02_申請番号).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "申請番号", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_02_所在).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "所在", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_02_地番).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "地番", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_02_地目).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "地目", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_02_地積).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "地積", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_02_第三者).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "第三者", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_02_利用状況).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "利用状況", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_02_測量図).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(2, "測量図", intDanNo, strBuf))
             Next
         End With
 
@@ -212,11 +212,11 @@ Partial Public Class frm調査報告書_土地
 
                 '立会の要否
                 strBuf = IIf(.Cells(shtKakuninGyo, 3).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(3, "立会人", intDanNo, strBuf))
 
                 '申請人
                 strBuf = .Cells(shtKakuninGyo + 1, 0).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(3, "地番", intDanNo, strBuf))
 
                 '名義人数
                 intMeigininCount = 0
@@ -398,19 +398,19 @@ Partial Public Class frm調査報告書_土地
             varSQL.Add(Fun_調査報告書詳細登録SQL(4, "行数", 0, shtDanCount.ToString))
             For intDanNo = 1 To shtDanCount
                 strBuf = .Cells(intDanNo - 1, COL_04_申請番号).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(4, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(4, "申請番号", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_04_地番).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(4, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(4, "地番", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_04_原因日付).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(4, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(4, "原因日付", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_04_原因).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(4, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(4, "原因", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_04_登記原因).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(4, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(4, "登記原因", intDanNo, strBuf))
             Next
         End With
 
@@ -418,19 +418,19 @@ Partial Public Class frm調査報告書_土地
         With spr報告書05.Sheets(0)
             For intDanNo = 1 To 38
                 strBuf = .Cells(intDanNo - 1, COL_05_資料等番号).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(5, "資料等番号", intDanNo, strBuf))
 
                 strBuf = IIf(.Cells(intDanNo - 1, COL_05_資料等選択).Value = True, "1", "0")
-                varSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(5, "資料選択", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_05_資料等名).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(5, "資料等名", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_05_補足事項).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(5, "補足事項", intDanNo, strBuf))
             Next
             strBuf = .Cells(38, 1).Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(5, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(5, "原本確認結果", 0, strBuf))
         End With
 
         '***** 詳細レコード(調査報告書台帳⑤) *****
@@ -440,47 +440,47 @@ Partial Public Class frm調査報告書_土地
             varSQL.Add(Fun_調査報告書詳細登録SQL(6, "行数", 0, shtDanCount.ToString))
             For intDanNo = 1 To shtDanCount
                 strBuf = .Cells(intDanNo - 1, COL_06_資料等番号).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "資料等番号", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_06_地番).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "地番", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_06_分析手法).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "分析手法", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_06_作成年月日).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "作成年月日", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_06_求積方法).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "求積方法", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_06_証言者).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "証言者", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_06_補足).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(6, "補足", intDanNo, strBuf))
             Next
         End With
 
         '***** 詳細レコード(発見字図面) *****
         strBuf = IIf(chk別紙のとおり07.Checked = True, "1", "0")
-        varSQL.Add(Fun_調査報告書詳細登録SQL(7, "", 0, strBuf))
+        varSQL.Add(Fun_調査報告書詳細登録SQL(7, "別紙", 0, strBuf))
         With spr報告書07.Sheets(0)
             '件数の取得
             shtDanCount = .RowCount
             varSQL.Add(Fun_調査報告書詳細登録SQL(7, "行数", 0, shtDanCount.ToString))
             For intDanNo = 1 To shtDanCount
                 strBuf = .Cells(intDanNo - 1, COL_07_点名).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(7, "点名", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_07_境界標).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(7, "境界標", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_07_境界標区分).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(7, "境界標区分", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_07_確認状況).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(7, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(7, "確認状況", intDanNo, strBuf))
 
                 If .Cells(intDanNo - 1, COL_07_変更前行番号).Text <> "" Then
                     howCount = Val(.Cells(intDanNo - 1, COL_07_変更前行番号).Text)
@@ -494,124 +494,124 @@ Partial Public Class frm調査報告書_土地
 
             '画像出力サイズ
             strBuf = cmb画像出力サイズ07.SelectedIndex.ToString
-            varSQL.Add(Fun_調査報告書詳細登録SQL(7, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(7, "画像出力サイズ", 0, strBuf))
 
             'その他事項
             strBuf = txtその他事項.Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(7, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(7, "その他事項", 0, strBuf))
         End With
 
         With spr報告書08.Sheets(0)
             strBuf = IIf(.Cells(0, 0).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "市街地地域", 0, strBuf))
 
             strBuf = IIf(.Cells(0, 2).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "村落農地地域", 0, strBuf))
 
             strBuf = IIf(.Cells(0, 4).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "山林原野地域", 0, strBuf))
 
             strBuf = IIf(.Cells(1, 0).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "甲１", 0, strBuf))
 
             strBuf = IIf(.Cells(1, 1).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "甲２", 0, strBuf))
 
             strBuf = IIf(.Cells(1, 2).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "甲３", 0, strBuf))
 
             strBuf = IIf(.Cells(1, 3).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "乙１", 0, strBuf))
 
             strBuf = IIf(.Cells(1, 4).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "乙２", 0, strBuf))
 
             strBuf = IIf(.Cells(1, 5).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "乙３", 0, strBuf))
 
             strBuf = IIf(.Cells(1, 6).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(8, "なし", 0, strBuf))
         End With
 
         '***** 詳細レコード(土地境界確認書) *****
         With spr報告書09_1.Sheets(0)
             strBuf = IIf(.Cells(0, 0).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "世界測地系", 0, strBuf))
 
             strBuf = IIf(.Cells(0, 2).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "変換パラメータ", 0, strBuf))
 
             strBuf = .Cells(0, 4).Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "変換パラメータ内容", 0, strBuf))
 
             strBuf = IIf(.Cells(0, 7).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "任意座標", 0, strBuf))
 
             strBuf = .Cells(0, 8).Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "任意座標内容", 0, strBuf))
 
             strBuf = IIf(.Cells(1, 0).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "TS", 0, strBuf))
 
             strBuf = IIf(.Cells(1, 1).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "GNSS", 0, strBuf))
 
             strBuf = IIf(.Cells(1, 2).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "使用機器その他", 0, strBuf))
 
             strBuf = .Cells(1, 3).Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "使用機器その他内容", 0, strBuf))
 
             strBuf = IIf(.Cells(2, 0).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "放射", 0, strBuf))
 
             strBuf = IIf(.Cells(2, 1).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "結合", 0, strBuf))
 
             strBuf = IIf(.Cells(2, 2).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "閉合", 0, strBuf))
 
             strBuf = IIf(.Cells(2, 3).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "交会", 0, strBuf))
 
             strBuf = IIf(.Cells(2, 4).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "単回", 0, strBuf))
 
             strBuf = IIf(.Cells(2, 5).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "対回", 0, strBuf))
 
             strBuf = IIf(.Cells(2, 6).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "平均", 0, strBuf))
 
             strBuf = IIf(.Cells(2, 7).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "観測方法1その他", 0, strBuf))
 
             strBuf = .Cells(2, 8).Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "観測方法1その他内容", 0, strBuf))
 
             strBuf = IIf(.Cells(3, 0).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "スタティック", 0, strBuf))
 
             strBuf = IIf(.Cells(3, 2).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "短縮スタティック", 0, strBuf))
 
             strBuf = IIf(.Cells(3, 4).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "RTK", 0, strBuf))
 
             strBuf = IIf(.Cells(3, 5).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "ネットワーク型RTK", 0, strBuf))
 
             strBuf = IIf(.Cells(3, 7).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "観測方法2その他", 0, strBuf))
 
             strBuf = .Cells(3, 8).Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "観測方法2その他内容", 0, strBuf))
 
             strBuf = .Cells(4, 0).Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "観測日1", 0, strBuf))
 
             strBuf = .Cells(4, 4).Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "観測日2", 0, strBuf))
         End With
 
         '***** 詳細レコード(土地境界確認書:北東) *****
@@ -621,13 +621,13 @@ Partial Public Class frm調査報告書_土地
             varSQL.Add(Fun_調査報告書詳細登録SQL(9, "行数1", 0, shtDanCount.ToString))
             For intDanNo = 1 To shtDanCount
                 strBuf = .Cells(intDanNo - 1, COL_09_点名).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "点名1", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_09_種別).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "種別1", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_09_標識).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "標識1", intDanNo, strBuf))
             Next
         End With
 
@@ -638,13 +638,13 @@ Partial Public Class frm調査報告書_土地
             varSQL.Add(Fun_調査報告書詳細登録SQL(9, "行数2", 0, shtDanCount.ToString))
             For intDanNo = 1 To shtDanCount
                 strBuf = .Cells(intDanNo - 1, COL_09_点名).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "点名2", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_09_種別).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "種別2", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_09_標識).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "標識2", intDanNo, strBuf))
             Next
         End With
 
@@ -655,43 +655,43 @@ Partial Public Class frm調査報告書_土地
             varSQL.Add(Fun_調査報告書詳細登録SQL(9, "行数3", 0, shtDanCount.ToString))
             For intDanNo = 1 To shtDanCount
                 strBuf = .Cells(intDanNo - 1, COL_09_点名).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "点名3", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_09_種別).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "種別3", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, COL_09_標識).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "標識3", intDanNo, strBuf))
             Next
         End With
 
         '***** 詳細レコード(土地境界確認書図面) *****
         strBuf = cmb画像出力サイズ09.SelectedIndex.ToString
-        varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+        varSQL.Add(Fun_調査報告書詳細登録SQL(9, "画像出力サイズ", 0, strBuf))
 
         strBuf = txt測量不能理由.Text
-        varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+        varSQL.Add(Fun_調査報告書詳細登録SQL(9, "測量不能理由", 0, strBuf))
 
         With spr報告書09_5.Sheets(0)
             '授受の状況
             strBuf = IIf(.Cells(0, 0).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "一筆地TS", 0, strBuf))
 
             strBuf = IIf(.Cells(0, 1).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "一筆地GNSS", 0, strBuf))
 
             strBuf = IIf(.Cells(0, 2).Value = True, "1", "0")
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "一筆地その他", 0, strBuf))
 
             strBuf = .Cells(0, 4).Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "一筆地その他内容", 0, strBuf))
 
             'その他
             strBuf = .Cells(1, 0).Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "一筆地観測日1", 0, strBuf))
 
             strBuf = .Cells(1, 4).Text
-            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, strBuf))
+            varSQL.Add(Fun_調査報告書詳細登録SQL(9, "一筆地観測日2", 0, strBuf))
         End With
 
         With spr報告書09_6.Sheets(0)
@@ -700,39 +700,39 @@ Partial Public Class frm調査報告書_土地
             varSQL.Add(Fun_調査報告書詳細登録SQL(9, "行数4", 0, shtDanCount.ToString))
             For intDanNo = 1 To shtDanCount
                 strBuf = .Cells(intDanNo - 1, 0).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "地番", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, 1).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "登記地積", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, 2).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "実測面積", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, 3).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "較差", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, 4).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "公差", intDanNo, strBuf))
 
                 strBuf = .Cells(intDanNo - 1, 5).Text
-                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intDanNo, strBuf))
+                varSQL.Add(Fun_調査報告書詳細登録SQL(9, "地積更正", intDanNo, strBuf))
             Next
         End With
 
         '***** 詳細レコード(土地境界確認書:補足特記事項) *****
         strBuf = txt補足特記事項.Text
-        varSQL.Add(Fun_調査報告書詳細登録SQL(10, "", 0, strBuf))
+        varSQL.Add(Fun_調査報告書詳細登録SQL(10, "補足特記事項", 0, strBuf))
 
         '***** 詳細レコード(発見字図面:境界紛争なし) *****
         strBuf = IIf(chk別紙のとおり11.Checked = True, "1", "0")
-        varSQL.Add(Fun_調査報告書詳細登録SQL(11, "", 0, strBuf))
+        varSQL.Add(Fun_調査報告書詳細登録SQL(11, "別紙", 0, strBuf))
 
         strBuf = cmb画像出力サイズ11.SelectedIndex.ToString
-        varSQL.Add(Fun_調査報告書詳細登録SQL(11, "", 0, strBuf))
+        varSQL.Add(Fun_調査報告書詳細登録SQL(11, "画像出力サイズ", 0, strBuf))
 
         '***** 詳細レコード(処理困難な土地：処理困難である旨の報告) *****
         strBuf = IIf(chk別紙のとおり12.Checked = True, "1", "0")
-        varSQL.Add(Fun_調査報告書詳細登録SQL(12, "", 0, strBuf))
+        varSQL.Add(Fun_調査報告書詳細登録SQL(12, "別紙", 0, strBuf))
 
         cntUpdate = Fun_ExcuteNonQuery(varSQL)
 

@@ -23,7 +23,7 @@ Partial Public Class frm調査報告書_区分建物
         With Me.spr報告書02_専有部分.Sheets(0)
             Dim lngRowCnt As Integer = 0    '行数
             strValue = IIf(CType(.Cells(0, 8).Value, Boolean) = True, "1", "0")
-            strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", 0, strValue))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_別紙のとおり", 0, strValue))
 
             If .RowCount > 0 Then
                 lngRowCnt = CInt(Val(.GetText(.RowCount - 1, 0)))
@@ -37,27 +37,27 @@ Partial Public Class frm調査報告書_区分建物
                 Select Case lngIndex
                     Case 0
                         strValue = .Cells(intRowIndex, 5).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_家屋番号", lngBun, strValue))
                     Case 1
                         strValue = .Cells(intRowIndex, 5).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_主附の別及び符号", lngBun, strValue))
                     Case 2
                         strValue = .Cells(intRowIndex, 5).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_建物名称", lngBun, strValue))
                     Case 3
                         strValue = .Cells(intRowIndex, 5).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_種類", lngBun, strValue))
                     Case 4
                         strValue = .Cells(intRowIndex, 5).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_構造", lngBun, strValue))
                     Case 5
                         strValue = .Cells(intRowIndex, 5).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_床面積", lngBun, strValue))
                     Case 6
                         strValue = .Cells(intRowIndex, 7).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_登記原因_日付", lngBun, strValue))
                         strValue = .Cells(intRowIndex, 14).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_登記原因", lngBun, strValue))
                     Case 7
                         Dim strIndex As String = CInt(Val(.GetText(intRowIndex, 2))).ToString.PadLeft(3, "0"c)
                         strValue = .Cells(intRowIndex, 5).Text
@@ -79,7 +79,7 @@ Partial Public Class frm調査報告書_区分建物
                         strValue = .Cells(intRowIndex, 7).Text
                         strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_敷地件の目的たる土地_原因日_" & strIndex, lngBun, strValue))
                         strValue = .Cells(intRowIndex, 14).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_敷地件の目的たる土地_原因" & strIndex, lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "専有_敷地件の目的たる土地_原因_" & strIndex, lngBun, strValue))
                     Case 11
                         Dim strIndex As String = CInt(Val(.GetText(intRowIndex, 2))).ToString.PadLeft(3, "0"c)
                         strValue = .Cells(intRowIndex, 5).Text
@@ -147,33 +147,33 @@ Partial Public Class frm調査報告書_区分建物
                 Select Case lngIndex
                     Case 1
                         strValue = .Cells(intRowIndex, 1).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "申請人符号", lngBun, strValue))
                         strValue = .Cells(intRowIndex, 3).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "住所", lngBun, strValue))
                     Case 2
                         strValue = .Cells(intRowIndex, 3).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "氏名", lngBun, strValue))
                     Case 3
                         strValue = IIf(CType(.Cells(intRowIndex, 3).Value, Boolean) = True, "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "本人確認方法_運転免許証", lngBun, strValue))
                         strValue = IIf(CType(.Cells(intRowIndex, 5).Value, Boolean) = True, "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "本人確認方法_個人番号カード", lngBun, strValue))
                         strValue = IIf(CType(.Cells(intRowIndex, 7).Value, Boolean) = True, "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
-                        strValue = IIf(CType(.Cells(intRowIndex, 7).Value, Boolean) = True, "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "本人確認方法_面識有り", lngBun, strValue))
+                        strValue = IIf(CType(.Cells(intRowIndex, 9).Value, Boolean) = True, "1", "0")
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "本人確認方法_その他", lngBun, strValue))
                         strValue = .Cells(intRowIndex, 10).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "本人確認方法_その他内容", lngBun, strValue))
                     Case 4
                         strValue = IIf(CType(.Cells(intRowIndex, 3).Value, Boolean) = True, "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "持分_単有", lngBun, strValue))
                         strValue = IIf(CType(.Cells(intRowIndex, 4).Value, Boolean) = True, "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "持分_共有", lngBun, strValue))
                         strValue = .Cells(intRowIndex, 6).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "持分", lngBun, strValue))
                     Case 5
                         strValue = .Cells(intRowIndex, 3).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", lngBun, strValue))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "連絡先", lngBun, strValue))
                 End Select
             Next
         End With
@@ -222,25 +222,25 @@ Partial Public Class frm調査報告書_区分建物
         Dim strValue As String = ""
 
         With Me.spr報告書05_資料.Sheets(0)
-            For intRowIndex As Integer = 1 To .RowCount - 2
+            For intRowIndex As Integer = 1 To .RowCount - 1
                 '資料_資料名称
                 strValue = .Cells(intRowIndex - 1, 1).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intRowIndex, strValue))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "資料等番号", intRowIndex, strValue))
                 '資料_取得時効援用制度_有
                 strValue = IIf(.Cells(intRowIndex - 1, 2).Value = True, "1", "0")
-                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intRowIndex, strValue))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "資料選択", intRowIndex, strValue))
                 '資料_参照表
                 strValue = .Cells(intRowIndex - 1, 3).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intRowIndex, strValue))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "資料等名", intRowIndex, strValue))
                 '資料_備考
                 strValue = .Cells(intRowIndex - 1, 4).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intRowIndex, strValue))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "補足事項", intRowIndex, strValue))
 
             Next
 
             '帳票最下行の備考
             strValue = .Cells(.RowCount - 1, 1).Text
-            strSQL.Add(Fun_調査報告書詳細登録SQL(5, "", 0, strValue))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(5, "原本確認結果", 0, strValue))
 
         End With
     End Sub
@@ -261,12 +261,12 @@ Partial Public Class frm調査報告書_区分建物
 
             For intRowIndex As Integer = 1 To .RowCount
                 strValue = .Cells(intRowIndex - 1, 1).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intRowIndex, strValue))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "資料等番号", intRowIndex, strValue))
                 strValue = .Cells(intRowIndex - 1, 2).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intRowIndex, strValue))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "調査項目", intRowIndex, strValue))
 
                 strValue = .Cells(intRowIndex - 1, 3).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intRowIndex, strValue))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "調査結果及び報告事項", intRowIndex, strValue))
             Next
 
         End With

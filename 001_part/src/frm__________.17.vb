@@ -67,7 +67,7 @@ Partial Public Class frm調査報告書_区分建物
 
         tmp_調査内容 = IIf(chk09_調査図_別紙のとおり.Checked, "1", "0")
 
-        strSQL.Add(Fun_調査報告書詳細登録SQL(9, "", 0, tmp_調査内容))
+        strSQL.Add(Fun_調査報告書詳細登録SQL(9, "別紙のとおり", 0, tmp_調査内容))
 
     End Sub
 

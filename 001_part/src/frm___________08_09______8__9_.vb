@@ -276,48 +276,48 @@ Partial Public Class frm調査報告書_区分建物
         str値 = ""
         With Me.spr報告書01_登記の目的.Sheets(0)
             str値 = IIf(CBool(.Cells(1, 0).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "一棟", int行通番, str値))
             str値 = IIf(CBool(.Cells(1, 1).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "専有部分", int行通番, str値))
             str値 = IIf(CBool(.Cells(1, 3).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "表題", int行通番, str値))
             str値 = IIf(CBool(.Cells(1, 4).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "滅失", int行通番, str値))
             str値 = IIf(CBool(.Cells(2, 0).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "所在", int行通番, str値))
             str値 = IIf(CBool(.Cells(2, 1).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "種類", int行通番, str値))
             str値 = IIf(CBool(.Cells(2, 3).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "構造", int行通番, str値))
             str値 = IIf(CBool(.Cells(2, 4).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "床面積", int行通番, str値))
             str値 = IIf(CBool(.Cells(2, 5).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "附属建物", int行通番, str値))
             str値 = IIf(CBool(.Cells(2, 6).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "新築", int行通番, str値))
             str値 = IIf(CBool(.Cells(2, 7).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "取壊", int行通番, str値))
             str値 = IIf(CBool(.Cells(2, 11).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "変更", int行通番, str値))
             str値 = IIf(CBool(.Cells(3, 0).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "区分", int行通番, str値))
             str値 = IIf(CBool(.Cells(3, 1).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "分割", int行通番, str値))
             str値 = IIf(CBool(.Cells(3, 3).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "合併", int行通番, str値))
             str値 = IIf(CBool(.Cells(3, 4).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "合体", int行通番, str値))
             str値 = IIf(CBool(.Cells(3, 5).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "建物図面訂正", int行通番, str値))
             str値 = IIf(CBool(.Cells(3, 6).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "各階平面図訂正", int行通番, str値))
             str値 = IIf(CBool(.Cells(3, 11).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "更生", int行通番, str値))
             str値 = IIf(CBool(.Cells(4, 0).Value), "1", "0").ToString
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "その他", int行通番, str値))
             'その他の記載
             str値 = .Cells(4, 2).Text
-            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", int行通番, str値))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(1, "その他内容", int行通番, str値))
         End With
 
     End Sub
@@ -343,27 +343,27 @@ Partial Public Class frm調査報告書_区分建物
                 Select Case int項目
                     Case 1
                         str値 = IIf(CBool(.Cells(int行, 5).Value), "1", "0").ToString
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_区分形態_マンション", int行通番, str値))
                         str値 = IIf(CBool(.Cells(int行, 6).Value), "1", "0").ToString
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_区分形態_縦割", int行通番, str値))
                         str値 = IIf(CBool(.Cells(int行, 7).Value), "1", "0").ToString
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_区分形態_横割", int行通番, str値))
                         str値 = IIf(CBool(.Cells(int行, 8).Value), "1", "0").ToString
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_区分形態_その他", int行通番, str値))
                         str値 = .Cells(int行, 11).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_区分形態_その他内容", int行通番, str値))
                     Case 2
                         str値 = .Cells(int行, 5).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_所在", int行通番, str値))
                     Case 3
                         str値 = .Cells(int行, 5).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_建物の名称", int行通番, str値))
                     Case 4
                         str値 = .Cells(int行, 5).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_構造_構成材料", int行通番, str値))
                     Case 5
                         str値 = .Cells(int行, 5).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_構造_屋根の種類", int行通番, str値))
                     Case 7
                         str床面積行 = .Cells(int行, 1).Text.Trim.PadLeft(3, "0"c)
                         str値 = .Cells(int行, 6).Text
@@ -375,9 +375,9 @@ Partial Public Class frm調査報告書_区分建物
                         int床面積行数 = Val(str床面積行)
                     Case 8
                         str値 = .Cells(int行, 6).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_登記原因_日付", int行通番, str値))
                         str値 = .Cells(int行, 11).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_登記原因", int行通番, str値))
                 End Select
             Next int行
             strSQL.Add(Fun_調査報告書詳細登録SQL(2, "一棟_床面積行数", int行通番, int床面積行数.ToString))
@@ -418,31 +418,31 @@ Partial Public Class frm調査報告書_区分建物
                 Select Case int項目
                     Case 0
                         str値 = .Cells(int行, 7).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_符号", int行通番, str値))
                     Case 1
                         str値 = .Cells(int行, 7).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_所在地番", int行通番, str値))
                     Case 2
                         str値 = .Cells(int行, 7).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_地目", int行通番, str値))
                     Case 3
                         str値 = .Cells(int行, 7).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_地積", int行通番, str値))
                     Case 4
                         str値 = IIf(CBool(.Cells(int行, 7).Value), "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_敷地権の有無_有", int行通番, str値))
                         str値 = IIf(CBool(.Cells(int行, 8).Value), "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_敷地権の有無_無", int行通番, str値))
                     Case 5
                         str値 = IIf(CBool(.Cells(int行, 7).Value), "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_規約敷地", int行通番, str値))
                         str値 = IIf(CBool(.Cells(int行, 9).Value), "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_法定敷地", int行通番, str値))
                     Case 6
                         str値 = .Cells(int行, 9).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_登記原因_日付", int行通番, str値))
                         str値 = .Cells(int行, 14).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_登記原因", int行通番, str値))
                     Case 7
                         int所有者行数(int行通番) = Val(.GetText(int行, 2))
                         str住所_行数 = .GetText(int行, 2).PadLeft(3, "0"c)
@@ -462,14 +462,14 @@ Partial Public Class frm調査報告書_区分建物
                         strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_敷地所有者_持分_" & str持分_行数, int行通番, str値))
                     Case 10
                         str値 = .Cells(int行 - 1, 2).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_敷地所有者_行数", int行通番, str値))
                         str値 = .Cells(int行, 7).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_敷地の利用権原", int行通番, str値))
                     Case 11
                         str値 = IIf(CBool(.Cells(int行, 7).Value), "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_分離処分可能規約の有無_有", int行通番, str値))
                         str値 = IIf(CBool(.Cells(int行, 8).Value), "1", "0")
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", int行通番, str値))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地_分離処分可能規約の有無_無", int行通番, str値))
                 End Select
             Next int行
         End With

@@ -1128,6 +1128,7 @@ Partial Class frm調査報告書_区分建物
         Me.spr報告書01_登記の目的_Sheet1.SheetName = "Sheet1"
         Me.spr報告書01_登記の目的_Sheet1.ColumnCount = 12
         Me.spr報告書01_登記の目的_Sheet1.RowCount = 5
+        Me.spr報告書01_登記の目的_Sheet1.Cells(0, 0, 4, 11).CellType = TextCellType1
         Me.spr報告書01_登記の目的_Sheet1.Cells(0, 0, 4, 11).Locked = True
         Me.spr報告書01_登記の目的_Sheet1.Cells.Get(0, 0).BackColor = System.Drawing.Color.FromArgb(198, 215, 238)
         Me.spr報告書01_登記の目的_Sheet1.Cells.Get(0, 0).Value = "登記の目的（区分建物）"
@@ -1228,6 +1229,7 @@ Partial Class frm調査報告書_区分建物
         Me.spr報告書02_一棟の建物の形態_Sheet1.SheetName = "Sheet1"
         Me.spr報告書02_一棟の建物の形態_Sheet1.ColumnCount = 12
         Me.spr報告書02_一棟の建物の形態_Sheet1.RowCount = 9
+        Me.spr報告書02_一棟の建物の形態_Sheet1.Cells(0, 0, 8, 11).CellType = TextCellType2
         Me.spr報告書02_一棟の建物の形態_Sheet1.Cells(0, 0, 8, 11).Locked = True
         Me.spr報告書02_一棟の建物の形態_Sheet1.Cells.Get(0, 0).Value = "0"
         Me.spr報告書02_一棟の建物の形態_Sheet1.Cells.Get(1, 0).Value = "1"
@@ -1369,6 +1371,7 @@ Partial Class frm調査報告書_区分建物
         Me.spr報告書02_建物敷地_Sheet2.SheetName = "雛形"
         Me.spr報告書02_建物敷地_Sheet2.ColumnCount = 15
         Me.spr報告書02_建物敷地_Sheet2.RowCount = 13
+        Me.spr報告書02_建物敷地_Sheet2.Cells(0, 0, 12, 14).CellType = TextCellType4
         Me.spr報告書02_建物敷地_Sheet2.Cells(0, 0, 12, 14).Locked = True
         Me.spr報告書02_建物敷地_Sheet2.Cells.Get(0, 3).BackColor = System.Drawing.Color.FromArgb(198, 215, 238)
         Me.spr報告書02_建物敷地_Sheet2.Cells.Get(0, 3).Value = "敷地権の目的たる土地の表示"
@@ -1542,6 +1545,7 @@ Partial Class frm調査報告書_区分建物
         Me.spr報告書02_専有部分_Sheet2.SheetName = "雛形"
         Me.spr報告書02_専有部分_Sheet2.ColumnCount = 15
         Me.spr報告書02_専有部分_Sheet2.RowCount = 14
+        Me.spr報告書02_専有部分_Sheet2.Cells(0, 0, 13, 14).CellType = TextCellType6
         Me.spr報告書02_専有部分_Sheet2.Cells(0, 0, 13, 14).Locked = True
         Me.spr報告書02_専有部分_Sheet2.Cells.Get(0, 3).BackColor = System.Drawing.Color.FromArgb(198, 215, 238)
         Me.spr報告書02_専有部分_Sheet2.Cells.Get(0, 3).Value = "専有部分の建物の表示"
@@ -1708,6 +1712,7 @@ Partial Class frm調査報告書_区分建物
         Me.spr報告書03_登記名義人等_雛形.SheetName = "雛形"
         Me.spr報告書03_登記名義人等_雛形.ColumnCount = 11
         Me.spr報告書03_登記名義人等_雛形.RowCount = 6
+        Me.spr報告書03_登記名義人等_雛形.Cells(0, 0, 5, 10).CellType = TextCellType8
         Me.spr報告書03_登記名義人等_雛形.Cells(0, 0, 5, 10).Locked = True
         Me.spr報告書03_登記名義人等_雛形.Cells.Get(0, 0).Value = "0"
         Me.spr報告書03_登記名義人等_雛形.Cells.Get(1, 0).Value = "1"
@@ -1789,6 +1794,7 @@ Partial Class frm調査報告書_区分建物
         Me.spr報告書04_登記原因_Sheet1.SheetName = "Sheet1"
         Me.spr報告書04_登記原因_Sheet1.ColumnCount = 3
         Me.spr報告書04_登記原因_Sheet1.RowCount = 4
+        Me.spr報告書04_登記原因_Sheet1.Cells(0, 0, 3, 2).CellType = TextCellType9
         Me.spr報告書04_登記原因_Sheet1.Columns.Get(0).Label = "原因日付"
         Me.spr報告書04_登記原因_Sheet1.Columns.Get(1).Label = "原因"
         Me.spr報告書04_登記原因_Sheet1.Columns.Get(2).Label = "判断理由"
@@ -1807,6 +1813,8 @@ Partial Class frm調査報告書_区分建物
         Me.spr報告書05_資料_Sheet1.SheetName = "Sheet1"
         Me.spr報告書05_資料_Sheet1.ColumnCount = 5
         Me.spr報告書05_資料_Sheet1.RowCount = 35
+        Me.spr報告書05_資料_Sheet1.Cells(0, 0, 34, 1).CellType = TextCellType10
+        Me.spr報告書05_資料_Sheet1.Cells(0, 3, 34, 4).CellType = TextCellType10
         Me.spr報告書05_資料_Sheet1.Columns.Get(0).Locked = True
         Me.spr報告書05_資料_Sheet1.Cells.Get(0, 0).BackColor = System.Drawing.Color.FromArgb(198, 215, 238)
         Me.spr報告書05_資料_Sheet1.Cells.Get(0, 0).Value = "登記所資料"
@@ -1844,6 +1852,7 @@ Partial Class frm調査報告書_区分建物
         Me.spr報告書06_分析_Sheet1.SheetName = "Sheet1"
         Me.spr報告書06_分析_Sheet1.ColumnCount = 4
         Me.spr報告書06_分析_Sheet1.RowCount = 5
+        Me.spr報告書06_分析_Sheet1.Cells(0, 0, 4, 3).CellType = TextCellType11
         Me.spr報告書06_分析_Sheet1.Columns.Get(0).Visible = False
         Me.spr報告書06_分析_Sheet1.Columns.Get(0).Label = " "
         Me.spr報告書06_分析_Sheet1.Columns.Get(1).Label = "資料等番号"
@@ -1899,6 +1908,7 @@ Partial Class frm調査報告書_区分建物
         Me.spr報告書07_現地の状況_Sheet2.SheetName = "雛形"
         Me.spr報告書07_現地の状況_Sheet2.ColumnCount = 21
         Me.spr報告書07_現地の状況_Sheet2.RowCount = 68
+        Me.spr報告書07_現地の状況_Sheet2.Cells(0, 0, 67, 20).CellType = TextCellType13
         Me.spr報告書07_現地の状況_Sheet2.Cells(0, 0, 67, 20).Locked = True
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(0, 0).Value = "1"
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(0, 1).Value = "0"
@@ -2272,7 +2282,6 @@ Partial Class frm調査報告書_区分建物
         CheckBoxCellType82.Caption = "不算入"
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(29, 16).CellType = CheckBoxCellType82
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(29, 16).Locked = False
-        Me.spr報告書07_現地の状況_Sheet2.Cells.Get(29, 17).Locked = False
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(29, 17).ColumnSpan = 4
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(30, 0).Value = "3"
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(30, 1).Value = "17"
@@ -2558,7 +2567,6 @@ Partial Class frm調査報告書_区分建物
         CheckBoxCellType112.Caption = "無"
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(47, 12).CellType = CheckBoxCellType112
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(47, 12).Locked = False
-        Me.spr報告書07_現地の状況_Sheet2.Cells.Get(47, 13).Locked = False
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(47, 13).ColumnSpan = 8
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(48, 0).Value = "4"
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(48, 1).Value = "9"
@@ -2726,7 +2734,6 @@ Partial Class frm調査報告書_区分建物
         CheckBoxCellType127.Caption = "不算入"
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(58, 16).CellType = CheckBoxCellType127
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(58, 16).Locked = False
-        Me.spr報告書07_現地の状況_Sheet2.Cells.Get(58, 17).Locked = False
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(58, 17).ColumnSpan = 4
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(59, 0).Value = "4"
         Me.spr報告書07_現地の状況_Sheet2.Cells.Get(59, 1).Value = "20"

@@ -382,12 +382,13 @@ Partial Class frm調査報告書_建物
         Me.spr報告書02_調査した建物.Size = New Size(937, 227)
         Me.spr報告書02_調査した建物_Sheet1.ColumnCount = 11
         Me.spr報告書02_調査した建物_Sheet1.RowCount = 5
+        Me.spr報告書02_調査した建物_Sheet1.ColumnHeader.Rows.Get(0).Height = 36.0!
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(0).CellType = TextCellType1
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(0).Label = "申請番号"
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(0).Width = 60.0!
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(1).CellType = TextCellType1
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(1).Label = "所在"
-        Me.spr報告書02_調査した建物_Sheet1.Columns.Get(1).Width = 150.0!
+        Me.spr報告書02_調査した建物_Sheet1.Columns.Get(1).Width = 130.0!
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(2).CellType = CheckBoxCellType12
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(2).Label = "同上"
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(2).Width = 40.0!
@@ -400,18 +401,18 @@ Partial Class frm調査報告書_建物
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(5).Width = 90.0!
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(6).CellType = TextCellType1
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(6).Label = "構造"
-        Me.spr報告書02_調査した建物_Sheet1.Columns.Get(6).Width = 120.0!
+        Me.spr報告書02_調査した建物_Sheet1.Columns.Get(6).Width = 110.0!
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(7).CellType = TextCellType1
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(7).Label = "床面積（階）"
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(7).Width = 50.0!
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(8).CellType = TextCellType1
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(8).Label = "床面積（㎡）"
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(8).Width = 80.0!
-        Me.spr報告書02_調査した建物_Sheet1.Columns.Get(9).Label = "第三者の権利の有無"
+        Me.spr報告書02_調査した建物_Sheet1.Columns.Get(9).Label = "第三者の権利"
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(9).Width = 60.0!
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(10).CellType = TextCellType1
         Me.spr報告書02_調査した建物_Sheet1.Columns.Get(10).Label = "敷地の利用権限"
-        Me.spr報告書02_調査した建物_Sheet1.Columns.Get(10).Width = 110.0!
+        Me.spr報告書02_調査した建物_Sheet1.Columns.Get(10).Width = 100.0!
         Me.spr報告書02_調査した建物_Sheet1.Rows.Get(0).Height = 42.0!
         Me.spr報告書02_調査した建物_Sheet1.Rows.Get(1).Height = 42.0!
         Me.spr報告書02_調査した建物_Sheet1.Rows.Get(2).Height = 42.0!
@@ -736,7 +737,7 @@ Partial Class frm調査報告書_建物
         Me.spr報告書07_現地の状況_雛形.Columns.Get(3).Width = 20.0!
         Me.spr報告書07_現地の状況_雛形.Columns.Get(4).Width = 20.0!
         Me.spr報告書07_現地の状況_雛形.Columns.Get(5).Width = 60.0!
-        Me.spr報告書07_現地の状況_雛形.Columns.Get(6).Width = 75.0!
+        Me.spr報告書07_現地の状況_雛形.Columns.Get(6).Width = 90.0!
         Me.spr報告書07_現地の状況_雛形.Columns.Get(7).Width = 55.0!
         Me.spr報告書07_現地の状況_雛形.Columns.Get(8).Width = 55.0!
         Me.spr報告書07_現地の状況_雛形.Columns.Get(9).Width = 55.0!
@@ -747,8 +748,8 @@ Partial Class frm調査報告書_建物
         Me.spr報告書07_現地の状況_雛形.Columns.Get(14).Width = 60.0!
         Me.spr報告書07_現地の状況_雛形.Columns.Get(15).Width = 75.0!
         Me.spr報告書07_現地の状況_雛形.Columns.Get(16).Width = 75.0!
-        Me.spr報告書07_現地の状況_雛形.Columns.Get(17).Width = 35.0!
-        Me.spr報告書07_現地の状況_雛形.Columns.Get(18).Width = 35.0!
+        Me.spr報告書07_現地の状況_雛形.Columns.Get(17).Width = 45.0!
+        Me.spr報告書07_現地の状況_雛形.Columns.Get(18).Width = 45.0!
         Me.spr報告書07_現地の状況_雛形.Columns.Get(19).Width = 75.0!
         Me.spr報告書07_現地の状況_雛形.Columns.Get(20).Width = 75.0!
         '   keys and label columns: locked and shaded; the inputs among them are unlocked below
@@ -966,12 +967,12 @@ Partial Class frm調査報告書_建物
         Me.spr報告書07_現地の状況_雛形.Cells.Get(27, 13).CellType = TextCellType1
         Me.spr報告書07_現地の状況_雛形.Cells.Get(27, 13).ColumnSpan = 8
         '   種類 / 構造: a ＋ button (column 10) adds a row; 11 entry (combo box from
-        '   Sub_画面初期設定), 12 割合, 13-20 報告事項; column 4 is the detail number
+        '   Sub_画面初期設定), 12 割合, 13-20 報告事項; column 4 is the detail number. Their
+        '   labels in column 6 stay one column wide: the code stretches them down over added rows.
         ButtonCellType1.Text = "＋"
         Me.spr報告書07_現地の状況_雛形.Cells.Get(30, 1).Value = 15
         Me.spr報告書07_現地の状況_雛形.Cells.Get(30, 4).Value = 1
         Me.spr報告書07_現地の状況_雛形.Cells.Get(30, 5).Value = "種類"
-        Me.spr報告書07_現地の状況_雛形.Cells.Get(30, 6).ColumnSpan = 4
         Me.spr報告書07_現地の状況_雛形.Cells.Get(30, 10).CellType = ButtonCellType1
         Me.spr報告書07_現地の状況_雛形.Cells.Get(30, 10).Locked = False
         Me.spr報告書07_現地の状況_雛形.Cells.Get(30, 11).CellType = TextCellType1
@@ -982,7 +983,6 @@ Partial Class frm調査報告書_建物
         Me.spr報告書07_現地の状況_雛形.Cells.Get(31, 4).Value = 1
         Me.spr報告書07_現地の状況_雛形.Cells.Get(31, 5).RowSpan = 3
         Me.spr報告書07_現地の状況_雛形.Cells.Get(31, 5).Value = "構造"
-        Me.spr報告書07_現地の状況_雛形.Cells.Get(31, 6).ColumnSpan = 4
         Me.spr報告書07_現地の状況_雛形.Cells.Get(31, 6).Value = "構成材料"
         Me.spr報告書07_現地の状況_雛形.Cells.Get(31, 10).CellType = ButtonCellType1
         Me.spr報告書07_現地の状況_雛形.Cells.Get(31, 10).Locked = False
@@ -992,7 +992,6 @@ Partial Class frm調査報告書_建物
         Me.spr報告書07_現地の状況_雛形.Cells.Get(31, 13).ColumnSpan = 8
         Me.spr報告書07_現地の状況_雛形.Cells.Get(32, 1).Value = 17
         Me.spr報告書07_現地の状況_雛形.Cells.Get(32, 4).Value = 1
-        Me.spr報告書07_現地の状況_雛形.Cells.Get(32, 6).ColumnSpan = 4
         Me.spr報告書07_現地の状況_雛形.Cells.Get(32, 6).Value = "屋根の種類"
         Me.spr報告書07_現地の状況_雛形.Cells.Get(32, 10).CellType = ButtonCellType1
         Me.spr報告書07_現地の状況_雛形.Cells.Get(32, 10).Locked = False
@@ -1231,6 +1230,7 @@ Partial Class frm調査報告書_建物
         Me.右クリックメニューToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {Me.mnu所在入力, Me.mnu地番入力, Me.mnu地積入力, Me.mnu構造入力, Me.mnu床面積入力, Me.mnu床面積その他挿入, Me.mnuカレンダー入力, Me.mnu文章入力, Me.mnuStrip, Me.mnuコピー, Me.mnu貼付け, Me.mnuStrip2, Me.mnu行挿入, Me.mnu行削除, Me.mnu行削除07, Me.mnuStrip3, Me.mnu項目挿入_敷地内の状況, Me.mnu項目挿入_滅失建物の特定, Me.mnu項目挿入_建物の状況, Me.mnu項目削除, Me.mnuStrip4})
         Me.右クリックメニューToolStripMenuItem.Name = "右クリックメニューToolStripMenuItem"
         Me.右クリックメニューToolStripMenuItem.Text = "右クリックメニュー"
+        Me.右クリックメニューToolStripMenuItem.Visible = False
         Me.mnu所在入力.Name = "mnu所在入力"
         Me.mnu所在入力.Text = "所在入力"
         Me.mnu地番入力.Name = "mnu地番入力"

@@ -93,7 +93,7 @@ Partial Module mod共通関数
         Dim 二字空白 As String = "0"
         Call Fun_設定値取得("二字空白", 二字空白)
 
-        SQL = "SELECT * FROM 項目 WHERE 種別 = '土地地目' ORDER BY 表示順"
+        SQL = "SELECT * FROM 項目 WHERE 種別 = '【土地】地目' ORDER BY 表示順"
 
 
         ' Database rows always win. The built-in list is used only when the query returns Nothing

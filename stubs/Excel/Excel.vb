@@ -647,7 +647,8 @@ Namespace Excel
         End Property
     End Class
 
-    ' Manual page breaks above rows (Excel's Location is the first row of the new page).
+    ' The page breaks of the print area, automatic (page full) and manual, as the PDF is paged;
+    ' Excel's Location is the first row of the new page. Add sets a manual break.
     Public Class HPageBreaks
         Private ReadOnly _ws As Worksheet
 
@@ -657,14 +658,13 @@ Namespace Excel
 
         Public ReadOnly Property Count As Integer
             Get
-                Return _ws.Sheet.PageSetup.RowBreaks.Count
+                Return PdfExport.PageBreakRows(_ws).Count
             End Get
         End Property
 
         Default Public ReadOnly Property Item(Index As Integer) As HPageBreak
             Get
-                Dim rows = _ws.Sheet.PageSetup.RowBreaks.OrderBy(Function(r) r).ToList()
-                Return New HPageBreak With {.Location = CType(_ws.Cells(rows(Index - 1) + 1, 1), Range)}
+                Return New HPageBreak With {.Location = CType(_ws.Cells(PdfExport.PageBreakRows(_ws)(Index - 1), 1), Range)}
             End Get
         End Property
 

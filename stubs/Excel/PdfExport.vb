@@ -44,8 +44,26 @@ Namespace Excel
         End Sub
 
         Private Shared Sub DrawSheet(doc As PdfDocument, s As Worksheet, usePrintArea As Boolean)
+            Dim r1, c1, r2, c2 As Integer, xs As Double(), scale As Double
+            Dim starts = Pages(s, usePrintArea, r1, c1, r2, c2, xs, scale)
+            For i = 0 To starts.Count - 1
+                DrawPage(doc.AddPage(), s, starts(i), If(i + 1 < starts.Count, starts(i + 1) - 1, r2), c1, c2, xs, scale)
+            Next
+        End Sub
+
+        ' The first row of each page after the first, as Excel's HPageBreaks gives them (automatic and manual).
+        Friend Shared Function PageBreakRows(s As Worksheet) As List(Of Integer)
+            Dim r1, c1, r2, c2 As Integer, xs As Double(), scale As Double
+            Return Pages(s, True, r1, c1, r2, c2, xs, scale).Skip(1).ToList()
+        End Function
+
+        ' The first row of each page: the print area (or the used cells, merges and pictures) is scaled to the
+        ' page width and cut where the page is full or a manual break is set. Also gives the area, its column edges and the scale.
+        Private Shared Function Pages(s As Worksheet, usePrintArea As Boolean, ByRef r1 As Integer, ByRef c1 As Integer, ByRef r2 As Integer, ByRef c2 As Integer,
+                                      ByRef xs As Double(), ByRef scale As Double) As List(Of Integer)
             Dim ws = s.Sheet
-            Dim r1 = 1, c1 = 1, r2 = 0, c2 = 0
+            Dim starts As New List(Of Integer)
+            r1 = 1 : c1 = 1 : r2 = 0 : c2 = 0
             Dim area = ws.PageSetup.PrintAreas.FirstOrDefault()
             If usePrintArea AndAlso area IsNot Nothing Then
                 r1 = area.RangeAddress.FirstAddress.RowNumber : c1 = area.RangeAddress.FirstAddress.ColumnNumber
@@ -62,18 +80,19 @@ Namespace Excel
                     r2 = Math.Max(r2, sh.Row) : c2 = Math.Max(c2, sh.Column)
                 Next
             End If
-            If r2 = 0 OrElse c2 = 0 Then Return
+            If r2 = 0 OrElse c2 = 0 Then Return starts
 
-            ' Column edges and row edges in points from the area's corner; the area is scaled to the page width.
-            Dim xs(c2 - c1 + 1) As Double
+            ' Column edges in points from the area's corner; the area is scaled to the page width.
+            ReDim xs(c2 - c1 + 1)
             For c = c1 To c2
                 xs(c - c1 + 1) = xs(c - c1) + s.ColumnWidthPt(c)
             Next
-            Dim scale = Math.Min(1.0, (PageWidth - 2 * Margin) / Math.Max(1, xs(c2 - c1 + 1)))
+            scale = Math.Min(1.0, (PageWidth - 2 * Margin) / Math.Max(1, xs(c2 - c1 + 1)))
             Dim breaks = ws.PageSetup.RowBreaks
 
             Dim pageFirst = r1
             Do While pageFirst <= r2
+                starts.Add(pageFirst)
                 Dim y As Double = 0
                 Dim pageLast = pageFirst
                 Do While pageLast <= r2
@@ -83,11 +102,10 @@ Namespace Excel
                     pageLast += 1
                     If breaks.Contains(pageLast - 1) Then Exit Do
                 Loop
-                pageLast -= 1
-                DrawPage(doc.AddPage(), s, pageFirst, pageLast, c1, c2, xs, scale)
-                pageFirst = pageLast + 1
+                pageFirst = pageLast
             Loop
-        End Sub
+            Return starts
+        End Function
 
         Private Shared Sub DrawPage(page As PdfPage, s As Worksheet, rFirst As Integer, rLast As Integer, c1 As Integer, c2 As Integer, xs As Double(), scale As Double)
             page.Width = XUnit.FromPoint(PageWidth)
