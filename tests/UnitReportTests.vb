@@ -1,19 +1,17 @@
+Imports System.Reflection
 Imports System.Windows.Forms
 Imports FarPoint.Win.Spread
 Imports 調査報告書作成ソフト
 
 ''' <summary>
-''' The unit-building report (frm調査報告書_区分建物): open, edit, save and reopen.
+''' The unit-building report (frm調査報告書_区分建物): a new report, its chapters edited with the
+''' input helpers its right-click menus and buttons open, photos, save and reopen.
 ''' </summary>
 <Collection("Program")>
 Public Class UnitReportTests
 
-    Private Shared Function NewForm(Optional ByVal number As String = "") As frm調査報告書_区分建物
-        Dim frm As New frm調査報告書_区分建物
-        frm.G_報告書番号 = number
-        frm.Show()
-        Return frm
-    End Function
+    Private Shared ReadOnly Grids As String() = {"spr報告書01_登記の目的", "spr報告書02_一棟の建物の形態", "spr報告書02_建物敷地",
+        "spr報告書02_専有部分", "spr報告書03_登記名義人等", "spr報告書04_登記原因", "spr報告書05_資料", "spr報告書06_分析", "spr報告書07_現地の状況"}
 
     Private Shared Sub UseDatabaseWithPerson()
         UseNewDatabase()
@@ -21,118 +19,264 @@ Public Class UnitReportTests
         G_選択土地家屋調査士 = 1
     End Sub
 
-    <Fact>
-    Public Sub Dump()
-        UseDatabaseWithPerson()
-        Using frm As frm調査報告書_区分建物 = NewForm()
-            Using w As New IO.StreamWriter("/tmp/u/dump.txt")
-                For Each spr As FpSpread In AllGrids(frm)
-                    Dim sh = spr.Sheets(0)
-                    w.WriteLine("== " & spr.Name & " " & sh.RowCount & "x" & sh.ColumnCount)
-                    For r = 0 To sh.RowCount - 1
-                        For c = 0 To sh.ColumnCount - 1
-                            Dim cell = sh.Cells(r, c)
-                            Dim ct = If(cell.CellType Is Nothing, "", cell.CellType.GetType().Name.Replace("CellType", ""))
-                            If cell.Text <> "" OrElse Not cell.Locked OrElse ct <> "" Then w.WriteLine(r & "," & c & " [" & ct & If(cell.Locked, " L", "") & If(cell.RowSpan > 1 OrElse cell.ColumnSpan > 1, " span" & cell.RowSpan & "x" & cell.ColumnSpan, "") & "] " & cell.Text.Replace(vbLf, "/"))
-                        Next
-                    Next
-                Next
-            End Using
-        End Using
-    End Sub
-
-    Private Shared Function AllGrids(ByVal frm As Form) As List(Of FpSpread)
-        Dim names = {"spr報告書01_登記の目的", "spr報告書02_一棟の建物の形態", "spr報告書02_建物敷地", "spr報告書02_専有部分", "spr報告書03_登記名義人等", "spr報告書04_登記原因", "spr報告書05_資料", "spr報告書06_分析", "spr報告書07_現地の状況"}
-        Return names.Select(Function(n) Ctl(Of FpSpread)(frm, n)).ToList()
+    ''' <summary>Opens the form as the search window does: a new report, or the report of that number.</summary>
+    Private Shared Function Open(Optional ByVal number As String = "") As frm調査報告書_区分建物
+        Dim frm As New frm調査報告書_区分建物
+        frm.G_報告書番号 = number
+        frm.Show()
+        Return frm
     End Function
 
-    Private Shared Function Editable(ByVal spr As FpSpread) As List(Of Tuple(Of Integer, Integer, Boolean))
-        Dim cells As New List(Of Tuple(Of Integer, Integer, Boolean))
-        Dim sh = spr.Sheets(0)
+    Private Shared Function Grid(ByVal frm As Form, ByVal name As String) As SheetView
+        Return Ctl(Of FpSpread)(frm, name).Sheets(0)
+    End Function
+
+    ''' <summary>Clicks 登録 and answers its message.</summary>
+    Private Shared Function Save(ByVal frm As Form) As List(Of String)
+        Return Answering("OK", Sub() Ctl(Of Button)(frm, "cmd登録").PerformClick())
+    End Function
+
+    ''' <summary>Raises an event of a grid as the grid does, so that the form's joined handlers run.</summary>
+    Private Shared Sub Raise(ByVal spr As FpSpread, ByVal name As String, ByVal e As EventArgs)
+        Dim d = TryCast(GetType(FpSpread).GetField(name & "Event", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(spr), [Delegate])
+        If d IsNot Nothing Then d.DynamicInvoke(spr, e)
+    End Sub
+
+    ''' <summary>Right-clicks a cell, then clicks the item of the menu that the form's CellClick handler shows.</summary>
+    Private Shared Sub MenuClick(ByVal frm As Form, ByVal grid As String, ByVal r As Integer, ByVal c As Integer, ByVal item As String)
+        Dim spr As FpSpread = Ctl(Of FpSpread)(frm, grid)
+        Raise(spr, "CellClick", New CellClickEventArgs(Nothing, r, c, 0, 0, MouseButtons.Right, False, False))
+        Dim cms = DirectCast(frm.GetType().GetField("cms", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), ContextMenuStrip)
+        Dim mi As ToolStripItem = cms.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = item)
+        cms.Close()
+        mi.PerformClick()
+    End Sub
+
+    ''' <summary>Clicks a button cell of a grid.</summary>
+    Private Shared Sub ButtonClick(ByVal frm As Form, ByVal grid As String, ByVal r As Integer, ByVal c As Integer)
+        Dim spr As FpSpread = Ctl(Of FpSpread)(frm, grid)
+        spr.Sheets(0).SetActiveCell(r, c)
+        Raise(spr, "ButtonClicked", CType(Activator.CreateInstance(GetType(EditorNotifyEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Object() {r, c}, Nothing), EventArgs))
+    End Sub
+
+    ''' <summary>Runs action; when a dialog of type T opens, hands it to drive (which must close it).</summary>
+    Private Shared Function Driving(Of T As Form)(ByVal drive As Action(Of T), ByVal action As Action) As Boolean
+        Dim seen As Boolean = False
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick,
+                Sub()
+                    Dim dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                    If dlg Is Nothing OrElse seen Then Return
+                    seen = True
+                    timer.Stop()
+                    drive(dlg)
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return seen
+    End Function
+
+    Private Shared Function Field(Of T)(ByVal target As Object, ByVal name As String) As T
+        Return CType(target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(target), T)
+    End Function
+
+    ''' <summary>The editable cells of a grid: unlocked, shown, not under a span, not buttons.</summary>
+    Private Shared Function EditableCells(ByVal sh As SheetView) As List(Of Tuple(Of Integer, Integer, Boolean))
+        Dim covered As New HashSet(Of Integer)
         For r = 0 To sh.RowCount - 1
             For c = 0 To sh.ColumnCount - 1
                 Dim cell = sh.Cells(r, c)
-                If cell.Locked OrElse TypeOf cell.CellType Is CellType.ButtonCellType Then Continue For
-                cells.Add(Tuple.Create(r, c, TypeOf If(cell.CellType, sh.Columns(c).CellType) Is CellType.CheckBoxCellType))
+                For rr = r To r + cell.RowSpan - 1
+                    For cc = c To c + cell.ColumnSpan - 1
+                        If rr <> r OrElse cc <> c Then covered.Add(rr * 1000 + cc)
+                    Next
+                Next
+            Next
+        Next
+        Dim cells As New List(Of Tuple(Of Integer, Integer, Boolean))
+        For r = 0 To sh.RowCount - 1
+            For c = 0 To sh.ColumnCount - 1
+                Dim cell = sh.Cells(r, c)
+                If cell.Locked OrElse Not sh.Columns(c).Visible OrElse covered.Contains(r * 1000 + c) Then Continue For
+                Dim type = If(cell.CellType, sh.Columns(c).CellType)
+                If TypeOf type Is CellType.ButtonCellType Then Continue For
+                cells.Add(Tuple.Create(r, c, TypeOf type Is CellType.CheckBoxCellType))
             Next
         Next
         Return cells
     End Function
 
+    ' ---- issue 8: the form opens on a saved report ----
+
     <Fact>
-    Public Sub Explore()
+    Public Sub OpensOnASavedReportAndShowsWhatItsLoaderRead()
+        UseDatabaseWithPerson()
+        Fun_ExcuteNonQuery("INSERT INTO 調査報告書台帳 (ID, 報告書番号, 報告年月日, 種類, タイトル, 所在, 地番家屋番号) VALUES (1, '0000042', '', '区分建物', '駅前マンション', '', '')")
+        Fun_ExcuteNonQuery("INSERT INTO 調査報告書詳細 (ID, 報告書番号, 章, 項目, 行番号, 内容) VALUES (1, '0000042', 2, '一棟_所在', 1, '中央区一丁目１番地')")
+        Using frm = Open("0000042")
+            Assert.Equal("中央区一丁目１番地", Grid(frm, "spr報告書02_一棟の建物の形態").Cells(2, 5).Text)
+            Assert.Equal("駅前マンション", Ctl(Of TextBox)(frm, "txtタイトル").Text)
+        End Using
+    End Sub
+
+    ' ---- jobs ----
+
+    <Fact>
+    Public Sub ANewReportIsNumberedAndGetsTheFourItemsOfChapter7()
+        UseDatabaseWithPerson()
+        Fun_ExcuteNonQuery("INSERT INTO 調査報告書台帳 (ID, 報告書番号, 報告年月日, 種類, タイトル, 所在, 地番家屋番号) VALUES (1, '0000007', '', '土地', '', '', '')")
+        Using frm = Open()
+            Assert.Equal("0000008", Ctl(Of TextBox)(frm, "txt報告書番号").Text)
+            Dim sh = Grid(frm, "spr報告書07_現地の状況")
+            Dim kinds = Enumerable.Range(0, sh.RowCount).Select(Function(r) sh.GetText(r, 0)).Distinct()
+            Assert.Equal({"1", "2", "3", "4"}, kinds)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EveryEditableCellIsSavedAndReadBackWhenTheReportIsReopened()
         UseDatabaseWithPerson()
         Dim number As String
-        Dim filled As New Dictionary(Of String, String)
-        Using frm As frm調査報告書_区分建物 = NewForm()
+        Dim typed As New Dictionary(Of String, String)
+        Using frm = Open()
             number = frm.G_報告書番号
-            For Each spr In AllGrids(frm)
-                For Each t In Editable(spr)
-                    Dim key = spr.Name & " " & t.Item1 & "," & t.Item2
-                    If t.Item3 Then
-                        spr.Sheets(0).Cells(t.Item1, t.Item2).Value = True
-                        filled(key) = "True"
-                    Else
-                        spr.Sheets(0).Cells(t.Item1, t.Item2).Text = "v" & t.Item1 & "_" & t.Item2
-                        filled(key) = "v" & t.Item1 & "_" & t.Item2
-                    End If
+            For Each name In Grids
+                Dim sh = Grid(frm, name)
+                For Each t In EditableCells(sh)
+                    Dim v As String = If(t.Item3, "True", "v" & t.Item1 & "_" & t.Item2)
+                    If t.Item3 Then sh.Cells(t.Item1, t.Item2).Value = True Else sh.Cells(t.Item1, t.Item2).Text = v
+                    typed(name & " " & t.Item1 & "," & t.Item2) = v
                 Next
             Next
-            Assert.True(CBool(CallPrivate(frm, "Fun_調査報告書登録")))
+            Ctl(Of CheckBox)(frm, "chk09_調査図_別紙のとおり").Checked = True
+            Ctl(Of TextBox)(frm, "txt08補足_特記事項").Text = "特記事項あり"
+            Assert.Equal({"登録しました"}, Save(frm))
         End Using
-        Using frm As frm調査報告書_区分建物 = NewForm(number), w As New IO.StreamWriter("/tmp/u/explore.txt")
-            For Each spr In AllGrids(frm)
-                w.WriteLine("== " & spr.Name & " " & spr.Sheets(0).RowCount)
-                For Each kv In filled.Where(Function(k) k.Key.StartsWith(spr.Name & " "))
-                    Dim rc = kv.Key.Split(" "c)(1).Split(","c)
-                    Dim cell = spr.Sheets(0).Cells(CInt(rc(0)), CInt(rc(1)))
-                    Dim now = If(kv.Value = "True", CBool(If(cell.Value, False)).ToString, cell.Text)
-                    If now <> kv.Value Then w.WriteLine(kv.Key & " want " & kv.Value & " got " & now)
-                Next
+        Using frm = Open(number)
+            Dim lost As New List(Of String)
+            For Each kv In typed
+                Dim parts = kv.Key.Split(" "c, ","c)
+                Dim cell = Grid(frm, parts(0)).Cells(CInt(parts(1)), CInt(parts(2)))
+                Dim now As String = If(kv.Value = "True", CBool(If(cell.Value, False)).ToString, cell.Text)
+                If now <> kv.Value Then lost.Add(kv.Key)
             Next
-        End Using
-    End Sub
-
-    ''' <summary>Raises an event of a grid as the grid does, so the form's joined handlers run.</summary>
-    Private Shared Sub Raise(ByVal spr As FpSpread, ByVal name As String, ByVal e As EventArgs)
-        Dim d = TryCast(GetType(FpSpread).GetField(name & "Event", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(spr), [Delegate])
-        If d IsNot Nothing Then d.DynamicInvoke(spr, e)
-    End Sub
-
-    ''' <summary>Right-clicks a cell: the form's CellClick handler builds and shows its menu.</summary>
-    Private Shared Function RightClick(ByVal frm As Form, ByVal spr As FpSpread, ByVal r As Integer, ByVal c As Integer) As ContextMenuStrip
-        Raise(spr, "CellClick", New CellClickEventArgs(Nothing, r, c, 0, 0, MouseButtons.Right, False, False))
-        Return DirectCast(frm.GetType().GetField("cms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), ContextMenuStrip)
-    End Function
-
-    <Fact>
-    Public Sub Menus()
-        UseDatabaseWithPerson()
-        Using frm As frm調査報告書_区分建物 = NewForm(), w As New IO.StreamWriter("/tmp/u/menus.txt")
-            For Each spr In AllGrids(frm)
-                w.WriteLine("== " & spr.Name)
-                For Each t In Editable(spr)
-                    Dim cms = RightClick(frm, spr, t.Item1, t.Item2)
-                    w.WriteLine(t.Item1 & "," & t.Item2 & ": " & String.Join(" ", cms.Items.Cast(Of ToolStripItem).Where(Function(i) TypeOf i Is ToolStripMenuItem).Select(Function(i) i.Text)))
-                    cms.Close()
-                Next
-            Next
+            Assert.Empty(lost)
+            Assert.True(typed.Count > 500)
+            Assert.True(Ctl(Of CheckBox)(frm, "chk09_調査図_別紙のとおり").Checked)
+            Assert.Equal("特記事項あり", Ctl(Of TextBox)(frm, "txt08補足_特記事項").Text)
         End Using
     End Sub
 
     <Fact>
-    Public Sub Smoke()
+    Public Sub RowsAddedToAChapterAreSavedAndReopened()
         UseDatabaseWithPerson()
-        Using frm As frm調査報告書_区分建物 = NewForm()
-            Dim spr As FpSpread = Ctl(Of FpSpread)(frm, "spr報告書01_登記の目的")
-            Console.WriteLine("rows " & spr.Sheets(0).RowCount & " cols " & spr.Sheets(0).ColumnCount)
-            spr.Sheets(0).Cells(1, 0).Value = True
-            Dim ok = CallPrivate(frm, "Fun_調査報告書登録")
-            Console.WriteLine("saved " & ok.ToString)
-            Dim dt = Fun_GetTableDataMDB("SELECT 章, 項目, 行番号, 内容 FROM 調査報告書詳細")
-            For Each r As DataRow In dt.Rows
-                Console.WriteLine(String.Join("|", r.ItemArray))
-            Next
+        Dim number As String
+        Using frm = Open()
+            number = frm.G_報告書番号
+            Ctl(Of TextBox)(frm, "txt04登記原因行数").Text = "6"
+            Ctl(Of Button)(frm, "cmd04登記原因行数反映").PerformClick()
+            Dim sh = Grid(frm, "spr報告書04_登記原因")
+            Assert.Equal(6, sh.RowCount)
+            sh.Cells(4, 1).Text = "新築"
+            sh.Cells(5, 1).Text = "増築"
+            Save(frm)
+        End Using
+        Using frm = Open(number)
+            Dim sh = Grid(frm, "spr報告書04_登記原因")
+            Assert.Equal(6, sh.RowCount)
+            Assert.Equal({"新築", "増築"}, {sh.Cells(4, 1).Text, sh.Cells(5, 1).Text})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheStructureHelperWritesTheComposedStructure()
+        UseDatabaseWithPerson()
+        Using frm = Open()
+            Driving(Of frm構造)(
+                Sub(d)
+                    Ctl(Of ComboBox)(d, "cmb構成材料").Text = "鉄筋コンクリート造"
+                    Ctl(Of ComboBox)(d, "cmb屋根の種類").Text = "陸屋根"
+                    Field(Of Object)(d, "txt地上地下")(0).Text = "5"
+                    Field(Of Object)(d, "txt地上地下")(1).Text = "1"
+                    Ctl(Of Button)(d, "cmd決定").PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書02_専有部分", 5, 5, "構造入力"))
+            Assert.Equal("鉄筋コンクリート造陸屋根地下１階付５階建", Grid(frm, "spr報告書02_専有部分").Cells(5, 5).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheFloorAreaHelperFillsTheFloorRows()
+        UseDatabaseWithPerson()
+        Using frm = Open()
+            Driving(Of frm入力補助床面積)(
+                Sub(d)
+                    Dim sh = Ctl(Of FpSpread)(d, "spr床面積").Sheets(0)
+                    sh.Cells(0, 0).Text = "1階" : sh.Cells(0, 1).Text = "120.5"
+                    sh.Cells(1, 0).Text = "2階" : sh.Cells(1, 1).Text = "100"
+                    Ctl(Of Button)(d, "btn決定").PerformClick()
+                End Sub,
+                Sub() ButtonClick(frm, "spr報告書02_一棟の建物の形態", 6, 5))
+            Dim g = Grid(frm, "spr報告書02_一棟の建物の形態")
+            Assert.Equal({"1階", "120.50", "2階", "100.00"}, {g.GetText(7, 6), g.GetText(7, 10), g.GetText(8, 6), g.GetText(8, 10)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PlaceNameThenLotNumberFillTheSiteAddress()
+        UseDatabaseWithPerson()
+        Using frm = Open()
+            Dim sh = Grid(frm, "spr報告書02_建物敷地")
+            Driving(Of frm入力補助住所)(
+                Sub(d)
+                    Ctl(Of TextBox)(d, "txt補助").Text = "１２３番４"
+                    Ctl(Of Button)(d, "cmd決定").PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書02_建物敷地", 2, 7, "地番入力"))
+            Assert.Equal("１２３番４", sh.Cells(2, 7).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheKeypadWritesTheLandArea()
+        UseDatabaseWithPerson()
+        Using frm = Open()
+            Driving(Of frm入力補助数字)(
+                Sub(d)
+                    Ctl(Of TextBox)(d, "txt補助").Text = "250.33"
+                    Ctl(Of Button)(d, "cmd決定").PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書02_建物敷地", 4, 7, "地積入力"))
+            Assert.Equal("250.33", Grid(frm, "spr報告書02_建物敷地").Cells(4, 7).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheCalendarWritesTheCauseDate()
+        UseDatabaseWithPerson()
+        Using frm = Open()
+            Driving(Of frm入力補助日付)(
+                Sub(d)
+                    Ctl(Of Button)(d, "cmd本日").PerformClick()
+                    Ctl(Of Button)(d, "cmd決定").PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書02_一棟の建物の形態", 8, 6, "カレンダー入力"))
+            Assert.NotEqual("", Grid(frm, "spr報告書02_一棟の建物の形態").Cells(8, 6).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSentenceLibraryWritesTheChosenSentence()
+        UseDatabaseWithPerson()
+        Using frm = Open()
+            Driving(Of frm入力補助報告書文章)(
+                Sub(d)
+                    Ctl(Of TextBox)(d, "txt内容").Text = "現地で確認した。"
+                    Ctl(Of Button)(d, "cmd転記").PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書06_分析", 0, 3, "文章入力"))
+            Assert.Equal("現地で確認した。", Grid(frm, "spr報告書06_分析").Cells(0, 3).Text)
         End Using
     End Sub
 

@@ -211,7 +211,8 @@ Public Class frm画像登録
                         ListView1.LargeImageList = ImageList1
 
                         ' The source image is disposed right after the thumbnail is made, which
-                        ' releases the lock Image.FromFile holds on the file.
+                        ' releases the lock Image.FromFile holds on the file. The thumbnail stays
+                        ' alive: ImageList1 may draw from it later (it does on Mono).
                         image = Image.FromFile((P_保存先パス & "\" & strFilename).Replace("\"c, System.IO.Path.DirectorySeparatorChar))
                         thumbnail = Fun_サムネイル作成(image, thumbnailwidth, thumbnailheight)
                         ImageList1.Images.Add(thumbnail)
@@ -219,7 +220,6 @@ Public Class frm画像登録
 
                         'オブジェクト破棄
                         image.Dispose()
-                        thumbnail.Dispose()
                     End If
                 Next
             End If
@@ -373,8 +373,8 @@ Public Class frm画像登録
                         ListView1.LargeImageList = ImageList1
 
                         ' Image.FromFile keeps the file locked until the image is disposed, so
-                        ' both images are disposed once the thumbnail is drawn. Otherwise a later
-                        ' overwrite or the external editor could not write the file.
+                        ' the source image is disposed once the thumbnail is drawn. Otherwise a
+                        ' later overwrite or the external editor could not write the file.
                         image = Image.FromFile((P_保存先パス & "\" & strFilename).Replace("\"c, System.IO.Path.DirectorySeparatorChar))
                         thumbnail = Fun_サムネイル作成(image, thumbnailwidth, thumbnailheight)
 
@@ -430,7 +430,6 @@ Public Class frm画像登録
 
                         'オブジェクト破棄
                         image.Dispose()
-                        thumbnail.Dispose()
                     End If
                 End If
             Next

@@ -41,7 +41,6 @@ Partial Class frm調査報告書_土地
         '
         '右クリックメニューToolStripMenuItem
         '
-        Me.右クリックメニューToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu所在入力, Me.mnu住所入力, Me.mnu地番入力, Me.mnu地積入力, Me.mnu公差入力, Me.mnuカレンダー入力, Me.mnu文章入力, Me.mnuStrip, Me.mnuコピー, Me.mnu貼付け, Me.mnuStrip2, Me.mnu行挿入, Me.mnu行削除, Me.mnu項目挿入, Me.mnu項目削除, Me.mnu名義人追加, Me.mnu名義人削除, Me.mnu立会人追加, Me.mnu立会人削除})
         Me.右クリックメニューToolStripMenuItem.Name = "右クリックメニューToolStripMenuItem"
         Me.右クリックメニューToolStripMenuItem.Size = New System.Drawing.Size(128, 22)
         Me.右クリックメニューToolStripMenuItem.Text = "右クリックメニュー"

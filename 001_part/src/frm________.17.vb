@@ -579,4 +579,106 @@ Partial Public Class frm調査報告書_建物
 #End Region
 
 
+#Region "01登記の目的・02調査した建物・03登記名義人等"
+    ''' <summary>
+    ''' The right-click menu of a cell of grid 01, 02 or 03.
+    ''' </summary>
+    Private Function Fun_右クリックメニュー設定01_03(ByVal spr As FarPoint.Win.Spread.FpSpread, ByVal Row As Integer, ByVal Col As Integer) As ContextMenuStrip
+        If spr Is spr報告書01_登記の目的 Then Return Fun_右クリックメニュー設定01(Row, Col)
+        If spr Is spr報告書02_調査した建物 Then Return Fun_右クリックメニュー設定02(Row, Col)
+        Return Fun_右クリックメニュー設定03(Row, Col)
+    End Function
+
+    Private Sub spr報告書01_03_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles spr報告書01_登記の目的.CellClick, spr報告書02_調査した建物.CellClick, spr報告書03_登記名義人等.CellClick
+        Dim spr As FarPoint.Win.Spread.FpSpread = sender
+        Try
+            If e.ColumnHeader Or e.Button <> System.Windows.Forms.MouseButtons.Right Or e.Column < 0 Or e.Row < 0 Then Exit Sub
+            P_処理対象SPR = spr.Name
+            spr.Sheets(0).SetActiveCell(e.Row, e.Column)
+            cms = Fun_右クリックメニュー設定01_03(spr, e.Row, e.Column)
+            Dim p As Point = Me.PointToClient(Cursor.Position)
+            cms.Show(Me, p.X, p.Y)
+        Catch ex As Exception
+            Call Sub_ErrMsg(spr.Name & "_CellClick", Err)
+        End Try
+    End Sub
+
+    Private Sub spr報告書01_03_EditModeOn(sender As Object, e As EventArgs) Handles spr報告書01_登記の目的.EditModeOn, spr報告書02_調査した建物.EditModeOn, spr報告書03_登記名義人等.EditModeOn
+        Dim spr As FarPoint.Win.Spread.FpSpread = sender
+        Dim row As Integer = spr.Sheets(0).ActiveRowIndex
+        Dim col As Integer = spr.Sheets(0).ActiveColumnIndex
+        If Fun_SprCellIsTextCellTypeMultiline(spr.Sheets(0), row, col) Then
+            ' Enter ends the edit; Alt+Enter breaks the line through the KeyDown handler.
+            DirectCast(spr.EditingControl, FarPoint.Win.Spread.CellType.GeneralEditor).AcceptsReturn = False
+            AddHandler spr.EditingControl.KeyDown, AddressOf spr報告書01_03_KeyDown
+        End If
+        P_処理対象SPR = spr.Name
+        cms = Fun_右クリックメニュー設定01_03(spr, row, col)
+        spr.EditingControl.ContextMenuStrip = cms
+    End Sub
+
+    Private Sub spr報告書01_03_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.Alt = True And e.KeyCode = Keys.Enter Then
+            Call Sub_SprTextAltEnter(Fun_Spread選択(), e)
+        End If
+    End Sub
+
+    Private Sub spr報告書01_03_EditModeOff(sender As Object, e As EventArgs) Handles spr報告書01_登記の目的.EditModeOff, spr報告書02_調査した建物.EditModeOff, spr報告書03_登記名義人等.EditModeOff
+        Dim spr As FarPoint.Win.Spread.FpSpread = sender
+        RemoveHandler spr.EditingControl.KeyDown, AddressOf spr報告書01_03_KeyDown
+        ' The edited row fits its text, as the loaders set it: grid 02 at least 42 high, the others 21.
+        If spr Is spr報告書02_調査した建物 Then
+            Sub_Spread行高さ設定_結合なし(spr, spr.Sheets(0).ActiveRowIndex, ROW_02調査した建物.初期行高さ)
+        Else
+            Sub_Spread行高さ設定_結合あり(spr, spr.Sheets(0).ActiveRowIndex, INT_基本行高さ)
+        End If
+    End Sub
+
+    Private Sub spr報告書01_登記の目的_LeaveCell(sender As Object, e As LeaveCellEventArgs) Handles spr報告書01_登記の目的.LeaveCell
+        If e.NewColumn < 0 Or e.NewRow < 0 Then Exit Sub
+        ' 申請番号 takes half-width input, その他内容 full-width.
+        ChangeIMEMode(spr報告書01_登記の目的, If(e.NewColumn = COL_01登記の目的_上.申請番号, 0, 1))
+    End Sub
+
+    Private Sub spr報告書01_登記の目的_TopChange(sender As Object, e As TopChangeEventArgs) Handles spr報告書01_登記の目的.TopChange
+        ' A purpose takes two rows: an odd top row is pushed one further in the scroll direction,
+        ' so the view never starts in the middle of one.
+        If e.NewTop Mod 2 = 1 Then
+            spr報告書01_登記の目的.SetViewportTopRow(0, If(e.OldTop < e.NewTop, e.NewTop + 1, e.NewTop - 1))
+        End If
+    End Sub
+
+    Private Sub spr報告書02_調査した建物_ButtonClicked(sender As Object, e As EditorNotifyEventArgs) Handles spr報告書02_調査した建物.ButtonClicked
+        ' 同上 is not saved itself: checking it copies the place of the row above, which is.
+        If e.Column <> COL_02調査した建物.同上 Or e.Row = 0 Then Exit Sub
+        With spr報告書02_調査した建物.Sheets(0)
+            If .Cells(e.Row, e.Column).Value = True Then
+                .Cells(e.Row, COL_02調査した建物.所在).Text = .Cells(e.Row - 1, COL_02調査した建物.所在).Text
+            End If
+        End With
+    End Sub
+
+    Private Sub spr報告書02_調査した建物_LeaveCell(sender As Object, e As LeaveCellEventArgs) Handles spr報告書02_調査した建物.LeaveCell
+        If e.NewColumn < 0 Or e.NewRow < 0 Then Exit Sub
+        Select Case e.NewColumn
+            Case COL_02調査した建物.申請番号, COL_02調査した建物.家屋番号, COL_02調査した建物.床面積_階数, COL_02調査した建物.床面積_面積
+                ChangeIMEMode(spr報告書02_調査した建物, 0) '半角
+            Case Else
+                ChangeIMEMode(spr報告書02_調査した建物, 1) '全角
+        End Select
+    End Sub
+
+    Private Sub spr報告書03_登記名義人等_ButtonClicked(sender As Object, e As EditorNotifyEventArgs) Handles spr報告書03_登記名義人等.ButtonClicked
+        ' In a 持分 row, 単有 and 共有 exclude each other.
+        With spr報告書03_登記名義人等.Sheets(0)
+            If e.Row Mod ROW_03名義人等.項目単位の行数 <> ROW_03名義人等.持分 Or .Cells(e.Row, e.Column).Value <> True Then Exit Sub
+            If e.Column = COL_03名義人等.単有 Then
+                .Cells(e.Row, COL_03名義人等.共有).Value = False
+            ElseIf e.Column = COL_03名義人等.共有 Then
+                .Cells(e.Row, COL_03名義人等.単有).Value = False
+            End If
+        End With
+    End Sub
+#End Region
+
 End Class

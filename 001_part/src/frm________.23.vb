@@ -202,33 +202,33 @@ Partial Public Class frm調査報告書_建物
             strSQL.Add(Fun_調査報告書詳細登録SQL(1, "行数", 0, (.RowCount \ 2).ToString))
             For intNo As Integer = 1 To .RowCount \ 2
                 strMsg = .Cells(((intNo - 1) * 2), 0).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "申請番号", intNo, strMsg))
                 '１行目
                 strMsg = IIf(CBool(.Cells(((intNo - 1) * 2), 1).Value), "1", "0").ToString
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "表題", intNo, strMsg))
                 strMsg = IIf(CBool(.Cells(((intNo - 1) * 2), 2).Value), "1", "0").ToString
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "滅失", intNo, strMsg))
                 strMsg = IIf(CBool(.Cells(((intNo - 1) * 2), 3).Value), "1", "0").ToString
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "表題部", intNo, strMsg))
                 strMsg = IIf(CBool(.Cells(((intNo - 1) * 2), 9).Value), "1", "0").ToString
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "分割", intNo, strMsg))
                 strMsg = IIf(CBool(.Cells(((intNo - 1) * 2), 10).Value), "1", "0").ToString
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "合併", intNo, strMsg))
                 '２行目
                 strMsg = IIf(CBool(.Cells(((intNo - 1) * 2) + 1, 1).Value), "1", "0").ToString
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "合体", intNo, strMsg))
                 strMsg = IIf(CBool(.Cells(((intNo - 1) * 2) + 1, 2).Value), "1", "0").ToString
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "建物図面訂正", intNo, strMsg))
                 strMsg = IIf(CBool(.Cells(((intNo - 1) * 2) + 1, 4).Value), "1", "0").ToString
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "各階平面図訂正", intNo, strMsg))
                 strMsg = IIf(CBool(.Cells(((intNo - 1) * 2) + 1, 6).Value), "1", "0").ToString
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "その他", intNo, strMsg))
                 strMsg = .Cells(((intNo - 1) * 2) + 1, 8).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "その他内容", intNo, strMsg))
                 strMsg = IIf(CBool(.Cells(((intNo - 1) * 2), 12).Value), "1", "0").ToString
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "変更", intNo, strMsg))
                 strMsg = IIf(CBool(.Cells(((intNo - 1) * 2) + 1, 12).Value), "1", "0").ToString
-                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(1, "更正", intNo, strMsg))
             Next
         End With
     End Sub
@@ -239,25 +239,25 @@ Partial Public Class frm調査報告書_建物
             strSQL.Add(Fun_調査報告書詳細登録SQL(2, "行数", 0, .RowCount.ToString))
             For intNo As Integer = 1 To .RowCount
                 strMsg = .Cells(intNo - 1, 0).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "申請番号", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 1).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "所在", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 3).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "家屋番号", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 4).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "主附の別及び符号", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 5).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "種類", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 6).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "構造", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 7).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "床面積_階", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 8).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "床面積_面積", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 9).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "第三者の権利の有無", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 10).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(2, "敷地の利用権限", intNo, strMsg))
             Next
         End With
     End Sub
@@ -278,33 +278,33 @@ Partial Public Class frm調査報告書_建物
                 Select Case intWork
                     Case 1
                         strMsg = .Cells(intRowCount, 1).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "申請番号", intNo, strMsg))
                         strMsg = .Cells(intRowCount, 3).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "住所", intNo, strMsg))
                     Case 2
                         strMsg = .Cells(intRowCount, 3).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "氏名", intNo, strMsg))
                     Case 3
                         strMsg = IIf(CBool(.Cells(intRowCount, 3).Value), "1", "0").ToString
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "本人確認_運転免許証", intNo, strMsg))
                         strMsg = IIf(CBool(.Cells(intRowCount, 6).Value), "1", "0").ToString
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "本人確認_個人番号カード", intNo, strMsg))
                         strMsg = IIf(CBool(.Cells(intRowCount, 10).Value), "1", "0").ToString
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "本人確認_面識有り", intNo, strMsg))
                         strMsg = IIf(CBool(.Cells(intRowCount, 13).Value), "1", "0").ToString
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "本人確認_その他", intNo, strMsg))
                         strMsg = .Cells(intRowCount, 16).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "本人確認_その他_内容", intNo, strMsg))
                     Case 4
                         strMsg = CStr(IIf(CBool(.Cells(intRowCount, 3).Value), "1", "0"))
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "持分_単有", intNo, strMsg))
                         strMsg = CStr(IIf(CBool(.Cells(intRowCount, 5).Value), "1", "0"))
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "持分_共有", intNo, strMsg))
                         strMsg = .Cells(intRowCount, 8).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "持分", intNo, strMsg))
                     Case 5
                         strMsg = .Cells(intRowCount, 3).Text
-                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "", intNo, strMsg))
+                        strSQL.Add(Fun_調査報告書詳細登録SQL(3, "連絡先", intNo, strMsg))
                 End Select
             Next
         End With
@@ -316,13 +316,13 @@ Partial Public Class frm調査報告書_建物
             strSQL.Add(Fun_調査報告書詳細登録SQL(4, "行数", 0, .RowCount.ToString))
             For intNo As Integer = 1 To .RowCount
                 strMsg = .Cells(intNo - 1, 0).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(4, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(4, "申請番号", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 1).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(4, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(4, "原因日付", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 2).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(4, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(4, "原因", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 3).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(4, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(4, "判断理由", intNo, strMsg))
             Next
         End With
     End Sub
@@ -332,16 +332,16 @@ Partial Public Class frm調査報告書_建物
         With spr報告書05_資料.Sheets(0)
             For intNo As Integer = 1 To .RowCount - 2
                 strMsg = .Cells(intNo - 1, 1).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "資料等番号", intNo, strMsg))
                 strMsg = IIf(.Cells(intNo - 1, 2).Value = True, "1", "0")
-                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "資料選択", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 3).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "資料等名", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 4).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(5, "補足事項", intNo, strMsg))
             Next
             strMsg = .Cells(.RowCount - 1, 1).Text
-            strSQL.Add(Fun_調査報告書詳細登録SQL(5, "", 0, strMsg))
+            strSQL.Add(Fun_調査報告書詳細登録SQL(5, "原本確認結果", 0, strMsg))
         End With
     End Sub
 
@@ -351,13 +351,13 @@ Partial Public Class frm調査報告書_建物
             strSQL.Add(Fun_調査報告書詳細登録SQL(6, "行数", 0, .RowCount.ToString))
             For intNo As Integer = 1 To .RowCount
                 strMsg = .Cells(intNo - 1, 0).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "申請番号", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 1).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "資料等番号", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 2).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "調査項目", intNo, strMsg))
                 strMsg = .Cells(intNo - 1, 3).Text
-                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "", intNo, strMsg))
+                strSQL.Add(Fun_調査報告書詳細登録SQL(6, "調査結果及び報告事項", intNo, strMsg))
             Next
         End With
     End Sub

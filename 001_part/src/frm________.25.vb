@@ -97,7 +97,7 @@ Partial Public Class frm調査報告書_建物
 
         strStaff = IIf(chk09_調査図_別紙のとおり.Checked = True, "1", "0")
 
-        strSQL.Add(Fun_調査報告書詳細登録SQL(9, "", intCnt, strStaff))
+        strSQL.Add(Fun_調査報告書詳細登録SQL(9, "別紙のとおり", intCnt, strStaff))
 
     End Sub
 

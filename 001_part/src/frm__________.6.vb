@@ -192,6 +192,7 @@ Partial Public Class frm調査報告書_区分建物
                             ' text is reset each time it is added.
                             mnu所在入力.Text = "所在入力"
                             cms.Items.Add(mnu所在入力)
+                            cms.Items.Add(mnu地番入力)
                             cms.Items.Add(mnu文章入力)
                             cms.Items.Add(mnuStrip)
 

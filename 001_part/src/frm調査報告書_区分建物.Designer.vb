@@ -1090,7 +1090,6 @@ Partial Class frm調査報告書_区分建物
         '
         '右クリックメニューToolStripMenuItem
         '
-        Me.右クリックメニューToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu所在入力, Me.mnu地番入力, Me.mnu地積入力, Me.mnu床面積入力, Me.mnu構造入力, Me.mnuカレンダー入力, Me.mnu文章入力, Me.mnuStrip, Me.mnuコピー, Me.mnu貼付け, Me.mnuStrip2, Me.mnu行削除, Me.mnuStrip3, Me.mnu項目挿入, Me.mnuStrip4, Me.mnu項目削除})
         Me.右クリックメニューToolStripMenuItem.Name = "右クリックメニューToolStripMenuItem"
         Me.右クリックメニューToolStripMenuItem.Text = "右クリックメニュー"
         Me.mnu所在入力.Name = "mnu所在入力"

@@ -1227,7 +1227,6 @@ Partial Class frm調査報告書_建物
         Me.MenuStrip1.Items.AddRange(New ToolStripItem() {Me.右クリックメニューToolStripMenuItem})
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Visible = False
-        Me.右クリックメニューToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {Me.mnu所在入力, Me.mnu地番入力, Me.mnu地積入力, Me.mnu構造入力, Me.mnu床面積入力, Me.mnu床面積その他挿入, Me.mnuカレンダー入力, Me.mnu文章入力, Me.mnuStrip, Me.mnuコピー, Me.mnu貼付け, Me.mnuStrip2, Me.mnu行挿入, Me.mnu行削除, Me.mnu行削除07, Me.mnuStrip3, Me.mnu項目挿入_敷地内の状況, Me.mnu項目挿入_滅失建物の特定, Me.mnu項目挿入_建物の状況, Me.mnu項目削除, Me.mnuStrip4})
         Me.右クリックメニューToolStripMenuItem.Name = "右クリックメニューToolStripMenuItem"
         Me.右クリックメニューToolStripMenuItem.Text = "右クリックメニュー"
         Me.右クリックメニューToolStripMenuItem.Visible = False
