@@ -103,6 +103,24 @@ Public Class BuildingReportTests
         End Using
     End Sub
 
+    ''' <summary>Runs action while every message box is answered Yes, or OK where it has no Yes; returns their texts.</summary>
+    Private Shared Function Confirming(ByVal action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                        texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                        Dim buttons = box.Controls.OfType(Of Button).ToList()
+                        buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes" OrElse b.Text = "OK").PerformClick()
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return texts
+    End Function
+
     ''' <summary>The editable cells of a grid: unlocked, shown, not under a span, not buttons.</summary>
     Private Shared Function EditableCells(ByVal sh As SheetView) As List(Of Tuple(Of Integer, Integer, Boolean))
         Dim covered As New HashSet(Of Integer)
@@ -174,6 +192,302 @@ Public Class BuildingReportTests
             Assert.Equal("", String.Join(" ", lost))
             Assert.True(Ctl(Of CheckBox)(frm, "chk09_調査図_別紙のとおり").Checked)
             Assert.Equal("特記事項あり", Ctl(Of TextBox)(frm, "txt08補足_特記事項").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ANewReportIsNumberedAndStartsWithThreeHoldersAndTheThreeSiteItems()
+        UseDatabaseWithPerson()
+        Dim year As String = (Today.Year Mod 100).ToString("00")
+        Fun_ExcuteNonQuery("INSERT INTO 調査報告書台帳 (ID, 報告書番号, 報告年月日, 種類, タイトル, 所在, 地番家屋番号) VALUES (1, '" & year & "00007', '', '土地', '', '', '')")
+        Dim frm As New frm調査報告書_建物
+        frm.Show()
+        Using frm
+            Assert.Equal(year & "00008", Ctl(Of TextBox)(frm, "txt報告書番号").Text)
+            Dim holders = Grid(frm, "spr報告書03_登記名義人等")
+            Assert.Equal({"1", "2", "3"}, Enumerable.Range(0, holders.RowCount \ 6).Select(Function(i) holders.GetText(i * 6, 0)))
+            Dim sh = Grid(frm, "spr報告書07_現地の状況")
+            Assert.Equal({"1", "2", "3"}, Enumerable.Range(0, sh.RowCount).Select(Function(r) sh.GetText(r, 0)).Distinct())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RowsAddedToChapters1And2AreSavedAndReopened()
+        Dim number As String
+        Using frm = Open()
+            number = frm.G_報告書番号
+            Ctl(Of Button)(frm, "cmd行追加01_登記の目的").PerformClick()
+            Dim purposes = Grid(frm, "spr報告書01_登記の目的")
+            Assert.Equal(8, purposes.RowCount)
+            purposes.Cells(6, 0).Text = "A004"
+            purposes.Cells(7, 8).Text = "附属建物新築"
+            MenuClick(frm, "spr報告書02_調査した建物", 0, 1, "行挿入")
+            Dim buildings = Grid(frm, "spr報告書02_調査した建物")
+            Assert.Equal(6, buildings.RowCount)
+            buildings.Cells(4, 3).Text = "１２番"
+            buildings.Cells(5, 3).Text = "１２番の２"
+            Save(frm)
+        End Using
+        Using frm = Open(number)
+            Dim purposes = Grid(frm, "spr報告書01_登記の目的")
+            Assert.Equal({"A004", "附属建物新築"}, {purposes.Cells(6, 0).Text, purposes.Cells(7, 8).Text})
+            Dim buildings = Grid(frm, "spr報告書02_調査した建物")
+            Assert.Equal(6, buildings.RowCount)
+            Assert.Equal({"１２番", "１２番の２"}, {buildings.Cells(4, 3).Text, buildings.Cells(5, 3).Text})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheStructureHelperWritesTheComposedStructure()
+        Using frm = Open()
+            Driving(Of frm構造)(
+                Sub(d)
+                    Ctl(Of ComboBox)(d, "cmb構成材料").Text = "木造"
+                    Ctl(Of ComboBox)(d, "cmb屋根の種類").Text = "かわらぶき"
+                    Ctl(Of ComboBox)(d, "_txt地上地下_0").Text = "2"
+                    Ctl(Of Button)(d, "cmd決定").PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書02_調査した建物", 0, 6, "構造入力"))
+            Assert.Equal("木造かわらぶき２階建", Grid(frm, "spr報告書02_調査した建物").Cells(0, 6).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheFloorAreaHelperWritesOneLinePerFloor()
+        Using frm = Open()
+            Driving(Of frm入力補助床面積)(
+                Sub(d)
+                    Dim sh = Ctl(Of FpSpread)(d, "spr床面積").Sheets(0)
+                    sh.Cells(0, 0).Text = "1階" : sh.Cells(0, 1).Text = "120.5"
+                    sh.Cells(1, 0).Text = "2階" : sh.Cells(1, 1).Text = "100"
+                    Ctl(Of Button)(d, "btn決定").PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書02_調査した建物", 0, 7, "床面積入力"))
+            Dim g = Grid(frm, "spr報告書02_調査した建物")
+            Assert.Equal({"1階" & vbLf & "2階", "120.50" & vbLf & "100.00"}, {g.GetText(0, 7).Replace(vbCr, ""), g.GetText(0, 8).Replace(vbCr, "")})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ThePlaceNameLookupWritesThePlacePicked()
+        Using frm = Open()
+            DrivingWindow("地名の検索",
+                Sub(d)
+                    d.Controls.OfType(Of TextBox).First().Text = "丸の内"
+                    d.AcceptButton.PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書02_調査した建物", 1, 1, "所在入力"))
+            Assert.Equal("東京都千代田区丸の内", Grid(frm, "spr報告書02_調査した建物").Cells(1, 1).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheLotNumberHelperWritesTheHouseNumber()
+        Using frm = Open()
+            Driving(Of frm入力補助住所)(
+                Sub(d)
+                    Ctl(Of TextBox)(d, "txt補助").Text = "１２３番４"
+                    Ctl(Of Button)(d, "cmd決定").PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書02_調査した建物", 0, 3, "家屋番号入力"))
+            Assert.Equal("１２３番４", Grid(frm, "spr報告書02_調査した建物").Cells(0, 3).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheCalendarWritesTheCauseDate()
+        Using frm = Open()
+            Driving(Of frm入力補助日付)(
+                Sub(d)
+                    Ctl(Of Button)(d, "cmd本日").PerformClick()
+                    Ctl(Of Button)(d, "cmd決定").PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書04_登記原因", 0, 1, "カレンダー入力"))
+            Assert.NotEqual("", Grid(frm, "spr報告書04_登記原因").Cells(0, 1).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSentenceLibraryWritesTheChosenSentence()
+        Using frm = Open()
+            Driving(Of frm入力補助報告書文章)(
+                Sub(d)
+                    Ctl(Of TextBox)(d, "txt内容").Text = "所有者から聴取した。"
+                    Ctl(Of Button)(d, "cmd転記").PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書02_調査した建物", 0, 10, "文章入力"))
+            Assert.Equal("所有者から聴取した。", Grid(frm, "spr報告書02_調査した建物").Cells(0, 10).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheKeypadWritesTheNumberIntoTheCellRightClicked()
+        Using frm = Open()
+            RightClick(frm, "spr報告書02_調査した建物", 2, 8)
+            Driving(Of frm入力補助数字)(
+                Sub(d)
+                    Ctl(Of TextBox)(d, "txt補助").Text = "98.76"
+                    Ctl(Of Button)(d, "cmd決定").PerformClick()
+                End Sub,
+                Sub() DirectCast(frm.GetType().GetField("_mnu地積入力", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), ToolStripMenuItem).PerformClick())
+            Assert.Equal("98.76", Grid(frm, "spr報告書02_調査した建物").Cells(2, 8).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ThePhotoButtonOfChapter7SavesTheReportOpensItsPhotosAndSetsTheirDatesAtOnce()
+        Using frm = Open()
+            Dim number = frm.G_報告書番号
+            Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "建物写真" & Guid.NewGuid().ToString("N"))
+            Fun_設定値保存("報告書保存先", folder)
+            Dim sh = Grid(frm, "spr報告書07_現地の状況")
+            Dim row = Enumerable.Range(0, sh.RowCount).First(Function(r) sh.GetText(r, 0) = "3" AndAlso sh.GetText(r, 1) = "32")
+            Dim photos = IO.Path.Combine(folder, "01山田太郎", number, "7")
+            IO.Directory.CreateDirectory(photos)
+            Using bmp As New Drawing.Bitmap(16, 16)
+                bmp.Save(IO.Path.Combine(photos, "a.png"), Drawing.Imaging.ImageFormat.Png)
+            End Using
+            Fun_ExcuteNonQuery("INSERT INTO 調査報告書画像情報 (ID, 報告書番号, 章, 行番号, 表示順, ファイル名, 撮影年月日) VALUES (1, '" & number & "', 7, " & sh.GetText(row, 2) & ", 1, 'a.png', '令和05年01月01日')")
+            Dim messages As List(Of String) = Nothing
+            Driving(Of frm画像登録)(
+                Sub(d)
+                    Ctl(Of Control)(d, "imd撮影年月日").Text = "令和06年04月01日"
+                    messages = Confirming(
+                        Sub()
+                            Driving(Of frm撮影年月日一括設定)(Sub(b) Ctl(Of Button)(b, "cmd決定").PerformClick(), Sub() Ctl(Of Button)(d, "cmd一括設定").PerformClick())
+                            d.Close()
+                        End Sub)
+                End Sub,
+                Sub() CellButton(frm, "spr報告書07_現地の状況", row, 11))
+            IO.Directory.Delete(folder, True)
+            Assert.Equal("1ファイル", DirectCast(sh.Cells(row, 11).CellType, CellType.ButtonCellType).Text)
+            Assert.Equal(1, Fun_GetTableDataMDB("SELECT * FROM 調査報告書台帳 WHERE 報告書番号 = '" & number & "'").Rows.Count)
+            Assert.Contains("撮影年月日を変更しました", messages)
+            Assert.Equal("令和06年04月01日", Fun_GetTableDataMDB("SELECT 撮影年月日 FROM 調査報告書画像情報 WHERE 報告書番号 = '" & number & "'").Rows(0)(0).ToString)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheOutputButtonsAreJoined()
+        Using frm = Open()
+            For Each name In {"cmd出力", "cmdPDF", "cmd印刷"}
+                Dim events = CType(GetType(System.ComponentModel.Component).GetProperty("Events", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ctl(Of Button)(frm, name)), System.ComponentModel.EventHandlerList)
+                Assert.NotNull(events(GetType(Control).GetField("ClickEvent", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)))
+            Next
+        End Using
+    End Sub
+
+    ' ---- rules the handlers rest on ----
+
+    <Fact>
+    Public Sub EachColumnOfChapter2OffersItsOwnHelper()
+        Using frm = Open()
+            Dim texts = Function(c As Integer) RightClick(frm, "spr報告書02_調査した建物", 0, c).Select(Function(i) i.Text).ToList()
+            Assert.Contains("所在入力", texts(1))
+            Assert.Contains("家屋番号入力", texts(3))
+            Assert.Contains("構造入力", texts(6))
+            Assert.Contains("床面積入力", texts(8))
+            Assert.DoesNotContain("コピー", texts(2))
+            Assert.Equal({"行挿入", "行削除"}, texts(5).Skip(texts(5).Count - 2))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheFloorAreaHelperIsGivenTheFloorsAlreadyInTheRow()
+        Using frm = Open()
+            Dim g = Grid(frm, "spr報告書02_調査した建物")
+            g.Cells(0, 7).Text = "1階" & vbCrLf & "2階"
+            g.Cells(0, 8).Text = "60.00" & vbCrLf & "40.00"
+            Dim given As String = Nothing
+            Driving(Of frm入力補助床面積)(
+                Sub(d)
+                    given = G_貼付文字列
+                    Ctl(Of Button)(d, "btn決定").PerformClick()
+                End Sub,
+                Sub() MenuClick(frm, "spr報告書02_調査した建物", 0, 7, "床面積入力"))
+            Assert.Equal("1階" & vbTab & "60.00　2階" & vbTab & "40.00", given)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub APurposeInsertedAboveAnotherTakesTwoSpannedRows()
+        Using frm = Open()
+            Dim sh = Grid(frm, "spr報告書01_登記の目的")
+            sh.Cells(2, 0).Text = "A002"
+            MenuClick(frm, "spr報告書01_登記の目的", 3, 8, "行挿入")
+            Assert.Equal(8, sh.RowCount)
+            Assert.Equal({"", "A002"}, {sh.Cells(2, 0).Text, sh.Cells(4, 0).Text})
+            Assert.Equal({2, 2}, {sh.RowHeader.Cells(2, 0).RowSpan, sh.Cells(2, 0).RowSpan})
+
+            MenuClick(frm, "spr報告書01_登記の目的", 2, 0, "行削除")
+            Assert.Equal(6, sh.RowCount)
+            Assert.Equal("A002", sh.Cells(2, 0).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AHolderDeletedTakesItsSixRowsAndTheOthersAreRenumbered()
+        Using frm = Open()
+            Dim sh = Grid(frm, "spr報告書03_登記名義人等")
+            sh.Cells(14, 3).Text = "鈴木花子"
+            MenuClick(frm, "spr報告書03_登記名義人等", 8, 3, "項目削除")
+            Assert.Equal(12, sh.RowCount)
+            Assert.Equal("鈴木花子", sh.Cells(8, 3).Text)
+            Assert.Equal({"1", "2"}, {sh.GetText(0, 0), sh.GetText(11, 0)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SameAsAboveCopiesThePlaceOfTheRowAbove()
+        Using frm = Open()
+            Dim sh = Grid(frm, "spr報告書02_調査した建物")
+            sh.Cells(0, 1).Text = "千代田区丸の内一丁目"
+            CellButton(frm, "spr報告書02_調査した建物", 1, 2)
+            Assert.Equal("千代田区丸の内一丁目", sh.Cells(1, 1).Text)
+            CellButton(frm, "spr報告書02_調査した建物", 0, 2)
+            Assert.Equal("千代田区丸の内一丁目", sh.Cells(0, 1).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SoleAndSharedOwnershipExcludeEachOther()
+        Using frm = Open()
+            Dim sh = Grid(frm, "spr報告書03_登記名義人等")
+            CellButton(frm, "spr報告書03_登記名義人等", 4, 3)
+            CellButton(frm, "spr報告書03_登記名義人等", 4, 5)
+            Assert.Equal({False, True}, {CBool(sh.Cells(4, 3).Value), CBool(sh.Cells(4, 5).Value)})
+            CellButton(frm, "spr報告書03_登記名義人等", 3, 3)
+            CellButton(frm, "spr報告書03_登記名義人等", 3, 6)
+            Assert.Equal({True, True}, {CBool(sh.Cells(3, 3).Value), CBool(sh.Cells(3, 6).Value)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScrollingThePurposesNeverStopsInsideOne()
+        Using frm = Open()
+            For i = 1 To 4
+                Ctl(Of Button)(frm, "cmd行追加01_登記の目的").PerformClick()
+            Next
+            Dim s = Spr(frm, "spr報告書01_登記の目的")
+            s.SetViewportTopRow(0, 3)
+            Assert.Equal(4, s.GetViewportTopRow(0, 0))
+            s.SetViewportTopRow(0, 1)
+            Assert.Equal(0, s.GetViewportTopRow(0, 0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEditedNameCellGrowsWithItsLinesAndAltEnterBreaksTheLine()
+        Using frm = Open()
+            Dim s = Spr(frm, "spr報告書03_登記名義人等")
+            s.Sheets(0).SetActiveCell(2, 3)
+            s.EditMode = True
+            Dim ed = DirectCast(s.EditingControl, CellType.GeneralEditor)
+            ed.Text = "山田太郎" : ed.SelectionStart = 2
+            CallPrivate(ed, "OnKeyDown", New KeyEventArgs(Keys.Enter Or Keys.Alt))
+            Assert.Equal("山田" & vbCrLf & "太郎", ed.Text)
+            s.EditMode = False
+            Assert.True(s.Sheets(0).Rows(2).Height > 21)
         End Using
     End Sub
 

@@ -125,9 +125,10 @@ Public Class UnitReportTests
     <Fact>
     Public Sub ANewReportIsNumberedAndGetsTheFourItemsOfChapter7()
         UseDatabaseWithPerson()
-        Fun_ExcuteNonQuery("INSERT INTO 調査報告書台帳 (ID, 報告書番号, 報告年月日, 種類, タイトル, 所在, 地番家屋番号) VALUES (1, '0000007', '', '土地', '', '', '')")
+        Dim year As String = Today.ToString("yy")
+        Fun_ExcuteNonQuery("INSERT INTO 調査報告書台帳 (ID, 報告書番号, 報告年月日, 種類, タイトル, 所在, 地番家屋番号) VALUES (1, '" & year & "00007', '', '土地', '', '', '')")
         Using frm = Open()
-            Assert.Equal("0000008", Ctl(Of TextBox)(frm, "txt報告書番号").Text)
+            Assert.Equal(year & "00008", Ctl(Of TextBox)(frm, "txt報告書番号").Text)
             Dim sh = Grid(frm, "spr報告書07_現地の状況")
             Dim kinds = Enumerable.Range(0, sh.RowCount).Select(Function(r) sh.GetText(r, 0)).Distinct()
             Assert.Equal({"1", "2", "3", "4"}, kinds)

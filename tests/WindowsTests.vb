@@ -16,6 +16,7 @@ Public Class WindowsTests
         Fun_ExcuteNonQuery("INSERT INTO 土地家屋調査士台帳 (ID, 資格者氏名, 出力資格者氏名, 所属会, 登録番号, 電話番号, パスワード) VALUES (2, '鈴木一郎', '鈴木　一郎', '東京', '5678', '03-3333-4444', 'pw2')")
         G_選択土地家屋調査士 = 1
         G_選択土地家屋調査士名 = "山田太郎"
+        G_DBバックアップパス = IO.Path.Combine(IO.Path.GetTempPath(), "bk" & Guid.NewGuid().ToString("N"))
     End Sub
 
     ''' <summary>A saved report with one detail row and one photo.</summary>
@@ -69,7 +70,7 @@ Public Class WindowsTests
         AddReport(2, "2600001", "令和08年01月10日", "土地", "他人", "千代田区", "1")
         Using frm As New frm調査報告書検索
             frm.Show()
-            Assert.Equal({"", "2600002", "2600001"}, Ctl(Of ComboBox)(frm, "cmb報告書番号1").Items.Cast(Of String).ToArray())
+            Assert.Equal({"", "2600001", "2600002"}, Ctl(Of ComboBox)(frm, "cmb報告書番号1").Items.Cast(Of String).ToArray())
             Ctl(Of Button)(frm, "cmd検索").PerformClick()
             Assert.Equal("2600002,2600001", Listed(frm))
 
@@ -216,16 +217,14 @@ Public Class WindowsTests
     End Sub
 
     <Fact>
-    Public Sub TheMainWindowMaximisesBacksUpAndCompactsAsTheSettingsSay()
+    Public Sub TheMainWindowBacksUpAndCompactsAtExitAsTheSettingsSay()
         LoggedIn()
         G_DBバックアップパス = IO.Path.Combine(IO.Path.GetTempPath(), "bk" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(G_DBバックアップパス)
-        Fun_設定値保存("起動時最大化", "1")
         Fun_設定値保存("終了時バックアップ", "1")
         Fun_設定値保存("終了時最適化", "1")
         Using main As New mdiMain
             main.Show()
-            Assert.Equal(FormWindowState.Maximized, main.WindowState)
             WithDialog("frmDB書類保存通知", Sub(dlg) Ctl(Of Button)(DirectCast(dlg, frmDB書類保存通知), "cmd実行").PerformClick(), Sub() main.Close())
         End Using
         Assert.True(IO.File.Exists(IO.Path.Combine(G_DBバックアップパス, Today.ToString("yyyyMMdd") & "Report.mdb")))

@@ -330,7 +330,7 @@ Partial Public Class frm調査報告書_建物
     Private Sub Sub_調査報告書登録SQL作成_5章(ByRef strSQL As List(Of String))
         Dim strMsg As String = ""
         With spr報告書05_資料.Sheets(0)
-            For intNo As Integer = 1 To .RowCount - 2
+            For intNo As Integer = 1 To .RowCount - 1
                 strMsg = .Cells(intNo - 1, 1).Text
                 strSQL.Add(Fun_調査報告書詳細登録SQL(5, "資料等番号", intNo, strMsg))
                 strMsg = IIf(.Cells(intNo - 1, 2).Value = True, "1", "0")

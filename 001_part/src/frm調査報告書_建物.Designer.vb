@@ -1036,8 +1036,7 @@ Partial Class frm調査報告書_建物
         Me.spr報告書07_現地の状況_雛形.Cells.Get(34, 6).Value = "吹抜"
         Me.spr報告書07_現地の状況_雛形.Cells.Get(34, 11).CellType = CheckBoxCellType18
         Me.spr報告書07_現地の状況_雛形.Cells.Get(34, 12).CellType = CheckBoxCellType19
-        Me.spr報告書07_現地の状況_雛形.Cells.Get(34, 13).CellType = TextCellType1
-        Me.spr報告書07_現地の状況_雛形.Cells.Get(34, 13).ColumnSpan = 2
+        Me.spr報告書07_現地の状況_雛形.Cells(34, 13, 34, 14).Locked = True
         Me.spr報告書07_現地の状況_雛形.Cells.Get(34, 15).CellType = CheckBoxCellType23
         Me.spr報告書07_現地の状況_雛形.Cells.Get(35, 1).Value = 20
         Me.spr報告書07_現地の状況_雛形.Cells.Get(35, 6).ColumnSpan = 5
@@ -1121,8 +1120,7 @@ Partial Class frm調査報告書_建物
         Me.spr報告書07_現地の状況_雛形.Cells.Get(43, 7).Value = "床下収納"
         Me.spr報告書07_現地の状況_雛形.Cells.Get(43, 11).CellType = CheckBoxCellType18
         Me.spr報告書07_現地の状況_雛形.Cells.Get(43, 12).CellType = CheckBoxCellType19
-        Me.spr報告書07_現地の状況_雛形.Cells.Get(43, 13).CellType = TextCellType1
-        Me.spr報告書07_現地の状況_雛形.Cells.Get(43, 13).ColumnSpan = 2
+        Me.spr報告書07_現地の状況_雛形.Cells(43, 13, 43, 14).Locked = True
         Me.spr報告書07_現地の状況_雛形.Cells.Get(43, 15).CellType = CheckBoxCellType23
         Me.spr報告書07_現地の状況_雛形.Cells.Get(44, 1).Value = 29
         Me.spr報告書07_現地の状況_雛形.Cells.Get(44, 7).ColumnSpan = 2

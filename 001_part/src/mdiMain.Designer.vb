@@ -50,6 +50,7 @@ Partial Class mdiMain
         Me.mnu設定.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu環境設定, Me.mnu報告書単語登録, Me.mnuユーザー情報登録, Me.mnuユーザー情報削除})
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuファイル, Me.mnu設定})
         Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.AllowMerge = False
         '
         'mdiMain
         '

@@ -49,6 +49,7 @@ Public Class mdiMain
     Private Sub mnuログイン_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuログイン.Click
         Dim intID As Integer = G_選択土地家屋調査士
         frmログイン.ShowDialog()
+        frmログイン.Dispose()
         If G_選択土地家屋調査士 = 0 Then G_選択土地家屋調査士 = intID
         frm調査報告書検索.Close()
         frm調査報告書検索.Show()
@@ -62,6 +63,7 @@ Public Class mdiMain
     Private Sub mnuデータベースバックアップ_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuデータベースバックアップ.Click
         frmDB書類保存通知.G_終了フラグ = False
         frmDB書類保存通知.ShowDialog()
+        frmDB書類保存通知.Dispose()
     End Sub
 
     Private Sub mnu終了_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnu終了.Click
@@ -74,14 +76,17 @@ Public Class mdiMain
 
     Private Sub mnu報告書単語登録_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnu報告書単語登録.Click
         frm報告書単語登録.ShowDialog()
+        frm報告書単語登録.Dispose()
     End Sub
 
     Private Sub mnuユーザー情報登録_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuユーザー情報登録.Click
         frmユーザー情報登録.ShowDialog()
+        frmユーザー情報登録.Dispose()
     End Sub
 
     Private Sub mnuユーザー情報削除_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuユーザー情報削除.Click
         frmユーザー情報削除.ShowDialog()
+        frmユーザー情報削除.Dispose()
     End Sub
 
 End Class

@@ -15,9 +15,13 @@ Module modMain
 
         If Not Fun_不動産MDBチェック(G_DBPath) Then Call Sub_データベース指定(True)
 
-        If Not Fun_資格者存在判定(G_DBPath) Then frmユーザー情報登録.ShowDialog()
+        If Not Fun_資格者存在判定(G_DBPath) Then
+            frmユーザー情報登録.ShowDialog()
+            frmユーザー情報登録.Dispose()
+        End If
 
         frmログイン.ShowDialog()
+        frmログイン.Dispose()
         If G_選択土地家屋調査士 = 0 Then End
 
         System.Windows.Forms.Application.Run(mdiMain)

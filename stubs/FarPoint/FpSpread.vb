@@ -480,7 +480,7 @@ Namespace FarPoint.Win.Spread
                 Dim cap As String = CType(t, CheckBoxCellType).Caption
                 If cap = "" Then box.X = inner.X + (inner.Width - 13) \ 2
                 Dim v As Object = grid.GetValue(r, c)
-                ControlPaint.DrawCheckBox(g, box, If(v IsNot Nothing AndAlso TypeOf v Is Boolean AndAlso CBool(v), ButtonState.Checked Or ButtonState.Flat, ButtonState.Flat))
+                ControlPaint.DrawCheckBox(g, box, If(IsChecked(v), ButtonState.Checked Or ButtonState.Flat, ButtonState.Flat))
                 If cap <> "" Then DrawText(g, cap, font, fore, New Rectangle(box.Right + 3, inner.Y, Math.Max(0, inner.Right - box.Right - 3), inner.Height), CellHorizontalAlignment.Left, CellVerticalAlignment.Center, False, TextOrientation.TextHorizontal)
             ElseIf TypeOf t Is ButtonCellType Then
                 Dim b As ButtonCellType = CType(t, ButtonCellType)
@@ -788,6 +788,13 @@ Namespace FarPoint.Win.Spread
             Invalidate()
         End Sub
 
+        ' A check box shows True, a nonzero number and the text "True" or "1" as checked.
+        Private Shared Function IsChecked(v As Object) As Boolean
+            If TypeOf v Is Boolean Then Return CBool(v)
+            If TypeOf v Is String Then Return String.Equals(CStr(v), "True", StringComparison.OrdinalIgnoreCase) OrElse CStr(v) = "1"
+            Return v IsNot Nothing AndAlso IsNumeric(v) AndAlso CDbl(v) <> 0
+        End Function
+
         ' A click (or Space) on a check box toggles it before ButtonClicked; on a button it raises ButtonClicked.
         Private Sub CellButton(r As Integer, c As Integer)
             Dim s As SheetView = ActiveSheet
@@ -795,7 +802,7 @@ Namespace FarPoint.Win.Spread
             If s.Data.LockedAt(r, c) Then Return
             If TypeOf t Is CheckBoxCellType Then
                 Dim v As Object = s.Data.GetValue(r, c)
-                s.Data.SetValue(r, c, Not (v IsNot Nothing AndAlso TypeOf v Is Boolean AndAlso CBool(v)))
+                s.Data.SetValue(r, c, Not IsChecked(v))
                 RaiseEvent ButtonClicked(Me, New EditorNotifyEventArgs(r, c))
                 RaiseEvent Change(Me, New ChangeEventArgs(root, r, c))
             ElseIf TypeOf t Is ButtonCellType Then
