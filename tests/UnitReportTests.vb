@@ -62,6 +62,7 @@ Public Class UnitReportTests
     ''' <summary>Runs action; when a dialog of type T opens, hands it to drive (which must close it).</summary>
     Private Shared Function Driving(Of T As Form)(ByVal drive As Action(Of T), ByVal action As Action) As Boolean
         Dim seen As Boolean = False
+        Dim failure As Exception = Nothing
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick,
                 Sub()
@@ -69,17 +70,30 @@ Public Class UnitReportTests
                     If dlg Is Nothing OrElse seen Then Return
                     seen = True
                     timer.Stop()
-                    drive(dlg)
+                    Try
+                        drive(dlg)
+                    Catch ex As Exception
+                        failure = ex
+                        dlg.Close()
+                    End Try
                 End Sub
             timer.Start()
             action()
         End Using
+        If failure IsNot Nothing Then Throw failure
         Return seen
     End Function
 
-    Private Shared Function Field(Of T)(ByVal target As Object, ByVal name As String) As T
-        Return CType(target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(target), T)
-    End Function
+    ''' <summary>Clicks a button of the form, on its tab page as a user would.</summary>
+    Private Shared Sub Click(ByVal frm As Form, ByVal name As String)
+        Dim b As Button = Ctl(Of Button)(frm, name)
+        Dim page As Control = b.Parent
+        While page IsNot Nothing AndAlso Not TypeOf page Is TabPage
+            page = page.Parent
+        End While
+        If page IsNot Nothing Then DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
+        b.PerformClick()
+    End Sub
 
     ''' <summary>The editable cells of a grid: unlocked, shown, not under a span, not buttons.</summary>
     Private Shared Function EditableCells(ByVal sh As SheetView) As List(Of Tuple(Of Integer, Integer, Boolean))
@@ -176,7 +190,7 @@ Public Class UnitReportTests
         Using frm = Open()
             number = frm.G_報告書番号
             Ctl(Of TextBox)(frm, "txt04登記原因行数").Text = "6"
-            Ctl(Of Button)(frm, "cmd04登記原因行数反映").PerformClick()
+            Click(frm, "cmd04登記原因行数反映")
             Dim sh = Grid(frm, "spr報告書04_登記原因")
             Assert.Equal(6, sh.RowCount)
             sh.Cells(4, 1).Text = "新築"
@@ -191,6 +205,22 @@ Public Class UnitReportTests
     End Sub
 
     <Fact>
+    Public Sub PhotosOfChapter9AreRegisteredThroughTheImageWindowAndCounted()
+        UseDatabaseWithPerson()
+        Using frm = Open()
+            Save(frm)
+            Dim opened As Boolean = Driving(Of frm画像登録)(
+                Sub(d)
+                    Fun_ExcuteNonQuery("INSERT INTO 調査報告書画像情報 (ID, 報告書番号, 章, 行番号, 表示順, ファイル名) VALUES (1, '" & frm.G_報告書番号 & "', 9, 0, 1, 'a.jpg')")
+                    Ctl(Of Button)(d, "cmd閉じる").PerformClick()
+                End Sub,
+                Sub() Click(frm, "cmd画像登録09"))
+            Assert.True(opened)
+            Assert.Equal("画像登録（1ファイル）", Ctl(Of Button)(frm, "cmd画像登録09").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheStructureHelperWritesTheComposedStructure()
         UseDatabaseWithPerson()
         Using frm = Open()
@@ -198,8 +228,8 @@ Public Class UnitReportTests
                 Sub(d)
                     Ctl(Of ComboBox)(d, "cmb構成材料").Text = "鉄筋コンクリート造"
                     Ctl(Of ComboBox)(d, "cmb屋根の種類").Text = "陸屋根"
-                    Field(Of Object)(d, "txt地上地下")(0).Text = "5"
-                    Field(Of Object)(d, "txt地上地下")(1).Text = "1"
+                    Ctl(Of ComboBox)(d, "_txt地上地下_0").Text = "5"
+                    Ctl(Of ComboBox)(d, "_txt地上地下_1").Text = "1"
                     Ctl(Of Button)(d, "cmd決定").PerformClick()
                 End Sub,
                 Sub() MenuClick(frm, "spr報告書02_専有部分", 5, 5, "構造入力"))

@@ -32,6 +32,9 @@ Friend Class frm入力補助床面積
             Me.Icon = mdiMain.Icon
             Call Sub_SetEnterSendTabKey(Me)
             Call Sub_SprMapEventDisable(spr床面積)
+            ' The right-click menu takes these items over; on Mono an item still held by the drop-down
+            ' that AddRange filled is not drawn there.
+            mnu床面積.DropDownItems.Clear()
 
             '物件種類により操作制限
             mint階設定フラグ = 0

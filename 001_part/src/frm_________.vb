@@ -135,6 +135,9 @@ Public Class frm入力補助報告書文章
 	Public Sub frm入力補助文章_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
 		Me.Icon = mdiMain.Icon
+		' The right-click menu takes these items over; on Mono an item still held by the drop-down
+		' that AddRange filled is not drawn there.
+		mnu文章入力.DropDownItems.Clear()
 		
 		Me.Top = VB6.TwipsToPixelsY(G_入力支援Top)
 		Me.Left = VB6.TwipsToPixelsX(G_入力支援Left)
