@@ -71,7 +71,6 @@ Partial Class frm報告書単語登録
         '
         'mnu項目
         '
-        Me.mnu項目.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu行挿入, Me.mnu行削除, Me.mnuLine1, Me.mnu最終行追加})
         Me.mnu項目.Name = "mnu項目"
         Me.mnu項目.Size = New System.Drawing.Size(44, 20)
         Me.mnu項目.Text = "項目"

@@ -363,8 +363,8 @@ Friend Class frm報告書単語登録
 
         'Spreadのヘッダーを押されたら終了
         If e.ColumnHeader = True Then Exit Sub
-        ' The hidden menu strip's items are moved into the shared context menu on every
-        ' right-click. A ToolStripItem has only one owner, so they leave mnu項目 once this has run.
+        ' The menu items are put into the shared context menu on every right-click. They are not
+        ' parked in the hidden mnu項目: Mono keeps an item moved out of a hidden menu hidden.
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
             cms.Items.Clear()
