@@ -14,139 +14,6 @@ Public Class BuildingReportTests
     Private Shared ReadOnly Grids As String() = {"spr報告書01_登記の目的", "spr報告書02_調査した建物", "spr報告書03_登記名義人等",
         "spr報告書04_登記原因", "spr報告書05_資料", "spr報告書06_資料分析", "spr報告書07_現地の状況"}
 
-    Private Shared Sub UseDatabaseWithPerson()
-        UseNewDatabase()
-        Fun_ExcuteNonQuery("INSERT INTO 土地家屋調査士台帳 (ID, 資格者氏名, パスワード) VALUES (1, '山田太郎', 'pw')")
-        G_選択土地家屋調査士 = 1
-    End Sub
-
-    ''' <summary>Opens the form as the search window does: a new report, or the report of that number.</summary>
-    Private Shared Function Open(Optional ByVal number As String = "") As frm調査報告書_建物
-        If number = "" Then UseDatabaseWithPerson()
-        Dim frm As New frm調査報告書_建物
-        frm.G_報告書番号 = number
-        frm.Show()
-        Application.DoEvents()
-        Return frm
-    End Function
-
-    Private Shared Function Spr(ByVal frm As Form, ByVal name As String) As FpSpread
-        Return Ctl(Of FpSpread)(frm, name)
-    End Function
-
-    Private Shared Function Grid(ByVal frm As Form, ByVal name As String) As SheetView
-        Return Spr(frm, name).Sheets(0)
-    End Function
-
-    ''' <summary>Clicks 登録 and answers its message.</summary>
-    Private Shared Function Save(ByVal frm As Form) As List(Of String)
-        Return Answering("OK", Sub() Ctl(Of Button)(frm, "cmd登録").PerformClick())
-    End Function
-
-    ''' <summary>Raises an event of a grid as the grid does, so that the form's joined handlers run.</summary>
-    Private Shared Sub Raise(ByVal grid As FpSpread, ByVal name As String, ByVal e As EventArgs)
-        Dim d = TryCast(GetType(FpSpread).GetField(name & "Event", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(grid), [Delegate])
-        If d IsNot Nothing Then d.DynamicInvoke(grid, e)
-    End Sub
-
-    ''' <summary>The items of the menu that the form's CellClick handler shows for a right-clicked cell.</summary>
-    Private Shared Function RightClick(ByVal frm As Form, ByVal grid As String, ByVal r As Integer, ByVal c As Integer) As List(Of ToolStripItem)
-        Raise(Spr(frm, grid), "CellClick", New CellClickEventArgs(Nothing, r, c, 0, 0, MouseButtons.Right, False, False))
-        Dim cms = DirectCast(frm.GetType().GetField("cms", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), ContextMenuStrip)
-        Dim items = cms.Items.Cast(Of ToolStripItem).ToList()
-        cms.Close()
-        Return items
-    End Function
-
-    ''' <summary>Right-clicks a cell, then clicks the item of the menu shown.</summary>
-    Private Shared Sub MenuClick(ByVal frm As Form, ByVal grid As String, ByVal r As Integer, ByVal c As Integer, ByVal item As String)
-        RightClick(frm, grid, r, c).First(Function(i) i.Text = item).PerformClick()
-    End Sub
-
-    ''' <summary>Clicks a check box or button cell as a user does: the check box toggles, ButtonClicked follows.</summary>
-    Private Shared Sub CellButton(ByVal frm As Form, ByVal grid As String, ByVal r As Integer, ByVal c As Integer)
-        Dim s As FpSpread = Spr(frm, grid)
-        s.Sheets(0).SetActiveCell(r, c)
-        CallPrivate(s, "CellButton", r, c)
-    End Sub
-
-    ''' <summary>Runs action; when a dialog of type T opens, hands it to drive (which must close it).</summary>
-    Private Shared Function Driving(Of T As Form)(ByVal drive As Action(Of T), ByVal action As Action) As Boolean
-        Dim seen As Boolean = False
-        Using timer As New Timer With {.Interval = 50}
-            AddHandler timer.Tick,
-                Sub()
-                    Dim dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-                    If dlg Is Nothing OrElse seen Then Return
-                    seen = True
-                    timer.Stop()
-                    drive(dlg)
-                End Sub
-            timer.Start()
-            action()
-        End Using
-        Return seen
-    End Function
-
-    ''' <summary>Runs action; when a window with that title opens, hands it to drive (which must close it).</summary>
-    Private Shared Sub DrivingWindow(ByVal title As String, ByVal drive As Action(Of Form), ByVal action As Action)
-        Using timer As New Timer With {.Interval = 50}
-            AddHandler timer.Tick,
-                Sub()
-                    Dim dlg As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = title AndAlso f.Visible)
-                    If dlg Is Nothing Then Return
-                    timer.Stop()
-                    drive(dlg)
-                End Sub
-            timer.Start()
-            action()
-        End Using
-    End Sub
-
-    ''' <summary>Runs action while every message box is answered Yes, or OK where it has no Yes; returns their texts.</summary>
-    Private Shared Function Confirming(ByVal action As Action) As List(Of String)
-        Dim texts As New List(Of String)
-        Using timer As New Timer With {.Interval = 50}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                        texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
-                        Dim buttons = box.Controls.OfType(Of Button).ToList()
-                        buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes" OrElse b.Text = "OK").PerformClick()
-                    Next
-                End Sub
-            timer.Start()
-            action()
-        End Using
-        Return texts
-    End Function
-
-    ''' <summary>The editable cells of a grid: unlocked, shown, not under a span, not buttons.</summary>
-    Private Shared Function EditableCells(ByVal sh As SheetView) As List(Of Tuple(Of Integer, Integer, Boolean))
-        Dim covered As New HashSet(Of Integer)
-        For r = 0 To sh.RowCount - 1
-            For c = 0 To sh.ColumnCount - 1
-                Dim cell = sh.Cells(r, c)
-                For rr = r To r + cell.RowSpan - 1
-                    For cc = c To c + cell.ColumnSpan - 1
-                        If rr <> r OrElse cc <> c Then covered.Add(rr * 1000 + cc)
-                    Next
-                Next
-            Next
-        Next
-        Dim cells As New List(Of Tuple(Of Integer, Integer, Boolean))
-        For r = 0 To sh.RowCount - 1
-            For c = 0 To sh.ColumnCount - 1
-                Dim cell = sh.Cells(r, c)
-                If cell.Locked OrElse Not sh.Columns(c).Visible OrElse covered.Contains(r * 1000 + c) Then Continue For
-                Dim type = If(cell.CellType, sh.Columns(c).CellType)
-                If TypeOf type Is CellType.ButtonCellType Then Continue For
-                cells.Add(Tuple.Create(r, c, TypeOf type Is CellType.CheckBoxCellType))
-            Next
-        Next
-        Return cells
-    End Function
-
     ' ---- issue 8: the form opens on a saved report ----
 
     <Fact>
@@ -154,7 +21,7 @@ Public Class BuildingReportTests
         UseDatabaseWithPerson()
         Fun_ExcuteNonQuery("INSERT INTO 調査報告書台帳 (ID, 報告書番号, 報告年月日, 種類, タイトル, 所在, 地番家屋番号) VALUES (1, '0000042', '', '建物', '倉庫新築', '', '')")
         Fun_ExcuteNonQuery("INSERT INTO 調査報告書詳細 (ID, 報告書番号, 章, 項目, 行番号, 内容) VALUES (1, '0000042', 2, '所在', 1, '中央区一丁目１番地')")
-        Using frm = Open("0000042")
+        Using frm = OpenReport(Of frm調査報告書_建物)("0000042")
             Assert.Equal("中央区一丁目１番地", Grid(frm, "spr報告書02_調査した建物").Cells(0, 1).Text)
             Assert.Equal("倉庫新築", Ctl(Of TextBox)(frm, "txtタイトル").Text)
         End Using
@@ -166,7 +33,7 @@ Public Class BuildingReportTests
     Public Sub EveryEditableCellIsSavedAndReadBackWhenTheReportIsReopened()
         Dim number As String
         Dim typed As New Dictionary(Of String, String)
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             number = frm.G_報告書番号
             For Each name In Grids
                 Dim sh = Grid(frm, name)
@@ -179,9 +46,9 @@ Public Class BuildingReportTests
             Next
             Ctl(Of CheckBox)(frm, "chk09_調査図_別紙のとおり").Checked = True
             Ctl(Of TextBox)(frm, "txt08補足_特記事項").Text = "特記事項あり"
-            Assert.Equal({"登録しました"}, Save(frm))
+            Assert.Equal({"登録しました"}, Click(frm, "cmd登録", "OK"))
         End Using
-        Using frm = Open(number)
+        Using frm = OpenReport(Of frm調査報告書_建物)(number)
             Dim lost As New List(Of String)
             For Each kv In typed
                 Dim parts = kv.Key.Split(" "c, ","c)
@@ -200,9 +67,7 @@ Public Class BuildingReportTests
         UseDatabaseWithPerson()
         Dim year As String = (Today.Year Mod 100).ToString("00")
         Fun_ExcuteNonQuery("INSERT INTO 調査報告書台帳 (ID, 報告書番号, 報告年月日, 種類, タイトル, 所在, 地番家屋番号) VALUES (1, '" & year & "00007', '', '土地', '', '', '')")
-        Dim frm As New frm調査報告書_建物
-        frm.Show()
-        Using frm
+        Using frm = OpenReport(Of frm調査報告書_建物)("")
             Assert.Equal(year & "00008", Ctl(Of TextBox)(frm, "txt報告書番号").Text)
             Dim holders = Grid(frm, "spr報告書03_登記名義人等")
             Assert.Equal({"1", "2", "3"}, Enumerable.Range(0, holders.RowCount \ 6).Select(Function(i) holders.GetText(i * 6, 0)))
@@ -214,7 +79,7 @@ Public Class BuildingReportTests
     <Fact>
     Public Sub RowsAddedToChapters1And2AreSavedAndReopened()
         Dim number As String
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             number = frm.G_報告書番号
             Ctl(Of Button)(frm, "cmd行追加01_登記の目的").PerformClick()
             Dim purposes = Grid(frm, "spr報告書01_登記の目的")
@@ -226,9 +91,9 @@ Public Class BuildingReportTests
             Assert.Equal(6, buildings.RowCount)
             buildings.Cells(4, 3).Text = "１２番"
             buildings.Cells(5, 3).Text = "１２番の２"
-            Save(frm)
+            Click(frm, "cmd登録", "OK")
         End Using
-        Using frm = Open(number)
+        Using frm = OpenReport(Of frm調査報告書_建物)(number)
             Dim purposes = Grid(frm, "spr報告書01_登記の目的")
             Assert.Equal({"A004", "附属建物新築"}, {purposes.Cells(6, 0).Text, purposes.Cells(7, 8).Text})
             Dim buildings = Grid(frm, "spr報告書02_調査した建物")
@@ -239,8 +104,8 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub TheStructureHelperWritesTheComposedStructure()
-        Using frm = Open()
-            Driving(Of frm構造)(
+        Using frm = OpenReport(Of frm調査報告書_建物)()
+            WithDialog(Of frm構造)(
                 Sub(d)
                     Ctl(Of ComboBox)(d, "cmb構成材料").Text = "木造"
                     Ctl(Of ComboBox)(d, "cmb屋根の種類").Text = "かわらぶき"
@@ -254,10 +119,10 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub TheFloorAreaHelperWritesOneLinePerFloor()
-        Using frm = Open()
-            Driving(Of frm入力補助床面積)(
+        Using frm = OpenReport(Of frm調査報告書_建物)()
+            WithDialog(Of frm入力補助床面積)(
                 Sub(d)
-                    Dim sh = Ctl(Of FpSpread)(d, "spr床面積").Sheets(0)
+                    Dim sh = Grid(d, "spr床面積")
                     sh.Cells(0, 0).Text = "1階" : sh.Cells(0, 1).Text = "120.5"
                     sh.Cells(1, 0).Text = "2階" : sh.Cells(1, 1).Text = "100"
                     Ctl(Of Button)(d, "btn決定").PerformClick()
@@ -270,21 +135,22 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub ThePlaceNameLookupWritesThePlacePicked()
-        Using frm = Open()
-            DrivingWindow("地名の検索",
+        Using frm = OpenReport(Of frm調査報告書_建物)()
+            WithDialog(Of Form)(
                 Sub(d)
                     d.Controls.OfType(Of TextBox).First().Text = "丸の内"
                     d.AcceptButton.PerformClick()
                 End Sub,
-                Sub() MenuClick(frm, "spr報告書02_調査した建物", 1, 1, "所在入力"))
+                Sub() MenuClick(frm, "spr報告書02_調査した建物", 1, 1, "所在入力"),
+                Function(f) f.Text = "地名の検索")
             Assert.Equal("東京都千代田区丸の内", Grid(frm, "spr報告書02_調査した建物").Cells(1, 1).Text)
         End Using
     End Sub
 
     <Fact>
     Public Sub TheLotNumberHelperWritesTheHouseNumber()
-        Using frm = Open()
-            Driving(Of frm入力補助住所)(
+        Using frm = OpenReport(Of frm調査報告書_建物)()
+            WithDialog(Of frm入力補助住所)(
                 Sub(d)
                     Ctl(Of TextBox)(d, "txt補助").Text = "１２３番４"
                     Ctl(Of Button)(d, "cmd決定").PerformClick()
@@ -296,8 +162,8 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub TheCalendarWritesTheCauseDate()
-        Using frm = Open()
-            Driving(Of frm入力補助日付)(
+        Using frm = OpenReport(Of frm調査報告書_建物)()
+            WithDialog(Of frm入力補助日付)(
                 Sub(d)
                     Ctl(Of Button)(d, "cmd本日").PerformClick()
                     Ctl(Of Button)(d, "cmd決定").PerformClick()
@@ -309,8 +175,8 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub TheSentenceLibraryWritesTheChosenSentence()
-        Using frm = Open()
-            Driving(Of frm入力補助報告書文章)(
+        Using frm = OpenReport(Of frm調査報告書_建物)()
+            WithDialog(Of frm入力補助報告書文章)(
                 Sub(d)
                     Ctl(Of TextBox)(d, "txt内容").Text = "所有者から聴取した。"
                     Ctl(Of Button)(d, "cmd転記").PerformClick()
@@ -322,9 +188,9 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub TheKeypadWritesTheNumberIntoTheCellRightClicked()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             RightClick(frm, "spr報告書02_調査した建物", 2, 8)
-            Driving(Of frm入力補助数字)(
+            WithDialog(Of frm入力補助数字)(
                 Sub(d)
                     Ctl(Of TextBox)(d, "txt補助").Text = "98.76"
                     Ctl(Of Button)(d, "cmd決定").PerformClick()
@@ -336,7 +202,7 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub ThePhotoButtonOfChapter7SavesTheReportOpensItsPhotosAndSetsTheirDatesAtOnce()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             Dim number = frm.G_報告書番号
             Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "建物写真" & Guid.NewGuid().ToString("N"))
             Fun_設定値保存("報告書保存先", folder)
@@ -349,14 +215,14 @@ Public Class BuildingReportTests
             End Using
             Fun_ExcuteNonQuery("INSERT INTO 調査報告書画像情報 (ID, 報告書番号, 章, 行番号, 表示順, ファイル名, 撮影年月日) VALUES (1, '" & number & "', 7, " & sh.GetText(row, 2) & ", 1, 'a.png', '令和05年01月01日')")
             Dim messages As List(Of String) = Nothing
-            Driving(Of frm画像登録)(
+            WithDialog(Of frm画像登録)(
                 Sub(d)
                     Ctl(Of Control)(d, "imd撮影年月日").Text = "令和06年04月01日"
-                    messages = Confirming(
+                    messages = Answering("Yes",
                         Sub()
-                            Driving(Of frm撮影年月日一括設定)(Sub(b) Ctl(Of Button)(b, "cmd決定").PerformClick(), Sub() Ctl(Of Button)(d, "cmd一括設定").PerformClick())
+                            WithDialog(Of frm撮影年月日一括設定)(Sub(b) Ctl(Of Button)(b, "cmd決定").PerformClick(), Sub() Ctl(Of Button)(d, "cmd一括設定").PerformClick())
                             d.Close()
-                        End Sub)
+                        End Sub, "OK")
                 End Sub,
                 Sub() CellButton(frm, "spr報告書07_現地の状況", row, 11))
             IO.Directory.Delete(folder, True)
@@ -369,7 +235,7 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub TheOutputButtonsAreJoined()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             For Each name In {"cmd出力", "cmdPDF", "cmd印刷"}
                 Dim events = CType(GetType(System.ComponentModel.Component).GetProperty("Events", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ctl(Of Button)(frm, name)), System.ComponentModel.EventHandlerList)
                 Assert.NotNull(events(GetType(Control).GetField("ClickEvent", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)))
@@ -381,7 +247,7 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub EachColumnOfChapter2OffersItsOwnHelper()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             Dim texts = Function(c As Integer) RightClick(frm, "spr報告書02_調査した建物", 0, c).Select(Function(i) i.Text).ToList()
             Assert.Contains("所在入力", texts(1))
             Assert.Contains("家屋番号入力", texts(3))
@@ -394,12 +260,12 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub TheFloorAreaHelperIsGivenTheFloorsAlreadyInTheRow()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             Dim g = Grid(frm, "spr報告書02_調査した建物")
             g.Cells(0, 7).Text = "1階" & vbCrLf & "2階"
             g.Cells(0, 8).Text = "60.00" & vbCrLf & "40.00"
             Dim given As String = Nothing
-            Driving(Of frm入力補助床面積)(
+            WithDialog(Of frm入力補助床面積)(
                 Sub(d)
                     given = G_貼付文字列
                     Ctl(Of Button)(d, "btn決定").PerformClick()
@@ -411,7 +277,7 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub APurposeInsertedAboveAnotherTakesTwoSpannedRows()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             Dim sh = Grid(frm, "spr報告書01_登記の目的")
             sh.Cells(2, 0).Text = "A002"
             MenuClick(frm, "spr報告書01_登記の目的", 3, 8, "行挿入")
@@ -427,7 +293,7 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub AHolderDeletedTakesItsSixRowsAndTheOthersAreRenumbered()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             Dim sh = Grid(frm, "spr報告書03_登記名義人等")
             sh.Cells(14, 3).Text = "鈴木花子"
             MenuClick(frm, "spr報告書03_登記名義人等", 8, 3, "項目削除")
@@ -439,7 +305,7 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub SameAsAboveCopiesThePlaceOfTheRowAbove()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             Dim sh = Grid(frm, "spr報告書02_調査した建物")
             sh.Cells(0, 1).Text = "千代田区丸の内一丁目"
             CellButton(frm, "spr報告書02_調査した建物", 1, 2)
@@ -451,7 +317,7 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub SoleAndSharedOwnershipExcludeEachOther()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             Dim sh = Grid(frm, "spr報告書03_登記名義人等")
             CellButton(frm, "spr報告書03_登記名義人等", 4, 3)
             CellButton(frm, "spr報告書03_登記名義人等", 4, 5)
@@ -464,7 +330,7 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub ScrollingThePurposesNeverStopsInsideOne()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             For i = 1 To 4
                 Ctl(Of Button)(frm, "cmd行追加01_登記の目的").PerformClick()
             Next
@@ -478,7 +344,7 @@ Public Class BuildingReportTests
 
     <Fact>
     Public Sub AnEditedNameCellGrowsWithItsLinesAndAltEnterBreaksTheLine()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_建物)()
             Dim s = Spr(frm, "spr報告書03_登記名義人等")
             s.Sheets(0).SetActiveCell(2, 3)
             s.EditMode = True

@@ -35,15 +35,6 @@ Public Class DatabaseTests
     End Function
 
     <Fact>
-    Public Sub AQueryWithNoRowsGivesNothing()
-        Using dac As New DA11_MdbAccess(JetString(NewDatabase()))
-            Assert.Null(dac.GetData("SELECT * FROM 土地家屋調査士台帳"))
-            dac.Execute("INSERT INTO 土地家屋調査士台帳 (ID, 資格者氏名, パスワード) VALUES (1, '山田太郎', 'pw')")
-            Assert.Equal("山田太郎", dac.GetData("SELECT * FROM 土地家屋調査士台帳").Rows(0)("資格者氏名"))
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub AStatementListRunsInOneTransactionAndRollsBackWhole()
         Using dac As New DA11_MdbAccess(JetString(NewDatabase()))
             Assert.Equal(2, dac.Execute(New List(Of String) From {

@@ -9,10 +9,6 @@ Imports 調査報告書作成ソフト
 <Collection("Program")>
 Public Class HelperFormsTests
 
-    Private Shared Sub Click(ByVal frm As Form, ByVal name As String)
-        Ctl(Of Button)(frm, name).PerformClick()
-    End Sub
-
     ''' <summary>Runs action while the program's file dialog, when it opens, takes fileNames and Open.
     ''' The dialog is given a second first: Mono's file dialog hangs when closed while it still
     ''' draws the thumbnails of the folder.</summary>
@@ -32,26 +28,6 @@ Public Class HelperFormsTests
         End Using
     End Sub
 
-    ''' <summary>Runs action while every message box is answered Yes, or OK where it has no Yes.</summary>
-    Private Shared Function Confirming(ByVal action As Action) As List(Of String)
-        Dim texts As New List(Of String)
-        Using timer As New Timer With {.Interval = 50}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                        If frm.GetType().Name <> "MessageBoxForm" Then Continue For
-                        Dim buttons As List(Of Button) = frm.Controls.OfType(Of Button).ToList()
-                        Dim button As Button = If(buttons.FirstOrDefault(Function(b) b.Text = "Yes"), buttons.First(Function(b) b.Text = "OK"))
-                        texts.Add(CStr(frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)))
-                        button.PerformClick()
-                    Next
-                End Sub
-            timer.Start()
-            action()
-        End Using
-        Return texts
-    End Function
-
     ''' <summary>A folder holding small pictures of the given names.</summary>
     Private Shared Function PhotoFolder(ParamArray names() As String) As String
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "photos" & Guid.NewGuid().ToString("N"))
@@ -69,11 +45,9 @@ Public Class HelperFormsTests
     ''' <summary>A new database with one qualified person logged in, reports saved under a new folder;
     ''' frm画像登録's default instance is set to that person's report 2600001, chapter 7, row 3.</summary>
     Private Shared Function OpenPhotoWindow() As frm画像登録
-        UseNewDatabase()
+        UseDatabaseWithPerson()
         P_保存先 = PhotoFolder()
-        Fun_ExcuteNonQuery("INSERT INTO 土地家屋調査士台帳 (ID, 資格者氏名, パスワード) VALUES (1, '山田太郎', '')")
         Fun_ExcuteNonQuery("INSERT INTO 設定 (項目, 内容) VALUES ('報告書保存先', '" & P_保存先 & "')")
-        G_選択土地家屋調査士 = 1
         Dim frm As frm画像登録 = Global.調査報告書作成ソフト.My.MyProject.Forms.frm画像登録
         frm.G_種類 = "建物"
         frm.G_報告書番号 = "2600001"
@@ -107,7 +81,7 @@ Public Class HelperFormsTests
             frm.cmbタイトル.Text = "全　景　写　真"
             frm.imd撮影年月日.Text = "令和06年04月01日"
             Ctl(Of TextBox)(frm, "txt備考").Text = "南側"
-            Dim messages As List(Of String) = Answering("OK", Sub() Click(frm, "cmd登録"))
+            Dim messages As List(Of String) = Click(frm, "cmd登録", "OK")
             Assert.Equal("登録しました", messages.Single())
             Dim row As DataRow = Photos().Rows(1)
             Assert.Equal("全　景　写　真", row("タイトル"))
@@ -130,7 +104,7 @@ Public Class HelperFormsTests
                 batch.Show()
                 Assert.Equal("この画面の選択画像すべて", batch.opt設定1.Text)
                 Assert.False(batch.opt設定2.Visible)
-                Dim messages As List(Of String) = Confirming(Sub() batch.cmd決定.PerformClick())
+                Dim messages As List(Of String) = Answering("Yes", Sub() batch.cmd決定.PerformClick(), "OK")
                 Assert.StartsWith("以下の画像の撮影年月日を「令和06年04月01日」に変更します。", messages(0))
                 Assert.Equal("撮影年月日を変更しました", messages(1))
             End Using
@@ -162,7 +136,7 @@ Public Class HelperFormsTests
             Choosing("""a.png"" ""b.png"" ""c.png""", Sub() Click(frm, "cmd画像選択"))
             Dim list As ListView = Ctl(Of ListView)(frm, "ListView1")
             list.Items(1).Selected = True
-            Answering("Yes", Sub() Click(frm, "cmd削除"))
+            Click(frm, "cmd削除", "Yes")
             Assert.Equal({"1 a.png", "2 c.png"}, Photos().Rows.Cast(Of DataRow).Select(Function(r) r("表示順").ToString & " " & r("ファイル名").ToString))
             Assert.Equal({"a.png", "c.png"}, list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         Finally
@@ -226,7 +200,7 @@ Public Class HelperFormsTests
             frm.Show()
             Click(frm, "cmd切替1")
             Ctl(Of TextBox)(frm, "txt月").Text = "13"
-            Dim messages As List(Of String) = Answering("OK", Sub() Click(frm, "cmd決定"))
+            Dim messages As List(Of String) = Click(frm, "cmd決定", "OK")
             Assert.Equal("不正な日付です。", messages.Single())
             Assert.Equal("", G_貼付文字列)
 
@@ -311,16 +285,16 @@ Public Class HelperFormsTests
     Public Sub TheToleranceRefusesMissingOrZeroAreasAndAsksWhenTheClassDiffers()
         UseNewDatabase()
         Using frm As frm入力補助公差 = Tolerance("甲１", "", "99.5")
-            Assert.Equal({"数値を入力してください"}, Answering("OK", Sub() Click(frm, "cmd決定")))
+            Assert.Equal({"数値を入力してください"}, Click(frm, "cmd決定", "OK"))
             Ctl(Of TextBox)(frm, "txt登記記録").Text = "0"
-            Assert.Equal({"０より大きい値を入力してください"}, Answering("OK", Sub() Click(frm, "cmd決定")))
+            Assert.Equal({"０より大きい値を入力してください"}, Click(frm, "cmd決定", "OK"))
             Assert.True(G_FlgCancel)
         End Using
         Using frm As frm入力補助公差 = Tolerance("乙１", "100", "99.5", "甲１")
-            Dim messages As List(Of String) = Answering("No", Sub() Click(frm, "cmd決定"))
+            Dim messages As List(Of String) = Click(frm, "cmd決定", "No")
             Assert.Equal("調査報告書画面と精度区分が異なっています。よろしいですか？", messages.Single())
             Assert.Null(frm.G_公差)
-            Answering("Yes", Sub() Click(frm, "cmd決定"))
+            Click(frm, "cmd決定", "Yes")
             Assert.Equal("乙１", frm.G_精度区分)
             Assert.Equal("2.26", frm.G_公差)
         End Using
@@ -415,7 +389,7 @@ Public Class HelperFormsTests
         frm.G_str物件種類 = frm入力補助床面積.G_enm不動産区分.建物
         frm.G_str構造 = kind
         frm.Show()
-        Dim sheet As SheetView = Ctl(Of FpSpread)(frm, "spr床面積").Sheets(0)
+        Dim sheet As SheetView = Grid(frm, "spr床面積")
         For i As Integer = 0 To areas.Length - 1
             sheet.Cells(i, 1).Text = areas(i)
         Next
@@ -426,7 +400,7 @@ Public Class HelperFormsTests
     Public Sub TheFloorAreasAreListedWithTheirTotal()
         UseNewDatabase()
         Using frm As frm入力補助床面積 = FloorArea("2階建", "", "50.5", "40")
-            Dim sheet As SheetView = Ctl(Of FpSpread)(frm, "spr床面積").Sheets(0)
+            Dim sheet As SheetView = Grid(frm, "spr床面積")
             Assert.Equal("1階", sheet.Cells(0, 0).Text)
             Assert.Equal("2階", sheet.Cells(1, 0).Text)
             Click(frm, "btn決定")
@@ -440,7 +414,7 @@ Public Class HelperFormsTests
     Public Sub StoredFloorAreasAreReadBackAndOneStoreyIsHiraya()
         UseNewDatabase()
         Using frm As frm入力補助床面積 = FloorArea("", "1階" & vbTab & "30.25")
-            Dim sheet As SheetView = Ctl(Of FpSpread)(frm, "spr床面積").Sheets(0)
+            Dim sheet As SheetView = Grid(frm, "spr床面積")
             Assert.Equal("1階", sheet.Cells(0, 0).Text)
             Assert.Equal("30.25", sheet.Cells(0, 1).Text.Trim())
             Assert.Equal("1階", Ctl(Of ComboBox)(frm, "cmb地上").Text)
@@ -454,7 +428,7 @@ Public Class HelperFormsTests
     Public Sub AFloorWithoutItsAreaIsRefused()
         UseNewDatabase()
         Using frm As frm入力補助床面積 = FloorArea("2階建", "", "50.5")
-            Assert.Equal({"階、床面積は対で入力してください。"}, Answering("OK", Sub() Click(frm, "btn決定")))
+            Assert.Equal({"階、床面積は対で入力してください。"}, Click(frm, "btn決定", "OK"))
             Assert.True(G_FlgCancel)
         End Using
     End Sub

@@ -11,24 +11,6 @@ Public Class LandReportTests
 
     Private Const COL_所在 As Integer = 1, COL_地番 As Integer = 3, COL_地目 As Integer = 4, COL_地積 As Integer = 5
 
-    ''' <summary>A new land report of a logged-in surveyor, shown as the menu opens it.</summary>
-    Private Function NewReport(Optional ByVal number As String = "") As frm調査報告書_土地
-        If number = "" Then
-            UseNewDatabase()
-            Fun_ExcuteNonQuery("INSERT INTO 土地家屋調査士台帳 (ID, 資格者氏名, パスワード) VALUES (1, '山田太郎', 'pw')")
-            G_選択土地家屋調査士 = 1
-        End If
-        Dim frm As New frm調査報告書_土地
-        frm.G_報告書番号 = number
-        frm.Show()
-        Application.DoEvents()
-        Return frm
-    End Function
-
-    Private Function Grid(ByVal frm As Form, ByVal name As String) As FpSpread
-        Return Ctl(Of FpSpread)(frm, name)
-    End Function
-
     ''' <summary>Types text into a cell as a user does: the editor opens, takes the text and closes.</summary>
     Private Sub TypeInto(ByVal spr As FpSpread, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
         spr.Sheets(0).SetActiveCell(row, col)
@@ -41,76 +23,46 @@ Public Class LandReportTests
         CallPrivate(spr, "OnKeyDown", New KeyEventArgs(key))
     End Sub
 
-    ''' <summary>Runs action while the dialog named formName, once it opens, is handled by onOpen.</summary>
-    Private Sub WithDialog(ByVal formName As String, ByVal onOpen As Action(Of Form), ByVal action As Action)
-        Using timer As New Timer With {.Interval = 50}
-            AddHandler timer.Tick,
-                Sub()
-                    Dim dlg As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = formName AndAlso f.Visible)
-                    If dlg Is Nothing Then Return
-                    timer.Stop()
-                    onOpen(dlg)
-                End Sub
-            timer.Start()
-            action()
-        End Using
-    End Sub
-
-    ''' <summary>Brings the tab holding the control to the front, as a user does before using it.</summary>
-    Private Function OnTab(Of T As Control)(ByVal frm As Form, ByVal name As String) As T
-        Dim c As T = Ctl(Of T)(frm, name)
-        Dim page As Control = c
-        Do Until page Is Nothing OrElse TypeOf page Is TabPage
-            page = page.Parent
-        Loop
-        If page IsNot Nothing Then DirectCast(page.Parent, TabControl).SelectedTab = page
-        Return c
-    End Function
-
-    Private Function Click(ByVal frm As Form, ByVal button As String) As List(Of String)
-        Return Answering("OK", Sub() OnTab(Of Button)(frm, button).PerformClick())
-    End Function
-
     <Fact>
     Public Sub ANewReportTypedInIsSavedAndReopenedWithTheSameValues()
         Dim number As String
-        Using frm As frm調査報告書_土地 = NewReport()
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
             number = Ctl(Of TextBox)(frm, "txt報告書番号").Text
             Assert.Equal(7, number.Length)
 
-            Dim spr02 As FpSpread = Grid(frm, "spr報告書02")
-            Click(frm, "cmd行追加02")
+            Dim spr02 As FpSpread = Spr(frm, "spr報告書02")
+            Click(frm, "cmd行追加02", "OK")
             Dim rows As Integer = spr02.Sheets(0).RowCount
             TypeInto(spr02, 0, COL_所在, "横浜市中区本町一丁目")
             TypeInto(spr02, 0, COL_地番, "12番3")
             TypeInto(spr02, rows - 1, COL_所在, "横浜市中区本町二丁目")
             TypeInto(spr02, rows - 1, COL_地積, "123.45")
-            TypeInto(Grid(frm, "spr報告書04"), 0, 3, "売買")
-            Grid(frm, "spr報告書01").Sheets(0).Cells(0, 2).Value = True
+            TypeInto(Spr(frm, "spr報告書04"), 0, 3, "売買")
+            Grid(frm, "spr報告書01").Cells(0, 2).Value = True
             Ctl(Of TextBox)(frm, "txtその他事項").Text = "特になし"
 
-            Assert.Equal({"登録しました"}, Click(frm, "cmd登録"))
+            Assert.Equal({"登録しました"}, Click(frm, "cmd登録", "OK"))
         End Using
 
-        Using frm As frm調査報告書_土地 = NewReport(number)
-            Dim sheet02 As SheetView = Grid(frm, "spr報告書02").Sheets(0)
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)(number)
+            Dim sheet02 As SheetView = Grid(frm, "spr報告書02")
             Dim rows As Integer = sheet02.RowCount
             Assert.Equal("横浜市中区本町一丁目", sheet02.Cells(0, COL_所在).Text)
             Assert.Equal("12番3", sheet02.Cells(0, COL_地番).Text)
             Assert.Equal("横浜市中区本町二丁目", sheet02.Cells(rows - 1, COL_所在).Text)
             Assert.Equal("123.45", sheet02.Cells(rows - 1, COL_地積).Text)
-            Assert.Equal("売買", Grid(frm, "spr報告書04").Sheets(0).Cells(0, 3).Text)
-            Assert.Equal(True, Grid(frm, "spr報告書01").Sheets(0).Cells(0, 2).Value)
+            Assert.Equal("売買", Grid(frm, "spr報告書04").Cells(0, 3).Text)
+            Assert.Equal(True, Grid(frm, "spr報告書01").Cells(0, 2).Value)
             Assert.Equal("特になし", Ctl(Of TextBox)(frm, "txtその他事項").Text)
         End Using
     End Sub
 
     <Fact>
     Public Sub TheImageButtonSavesTheReportAndShowsTheNumberOfFilesRegistered()
-        Using frm As frm調査報告書_土地 = NewReport()
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
             Dim number As String = frm.G_報告書番号
             Dim cmd As Button = OnTab(Of Button)(frm, "cmd画像登録11")
-            WithDialog("frm画像登録",
+            WithDialog(Of frm画像登録)(
                        Sub(dlg)
                            Fun_ExcuteNonQuery("INSERT INTO 調査報告書画像情報 (ID, 報告書番号, 章, 行番号, 表示順) VALUES (1, '" & number & "', 11, 0, 1)")
                            dlg.Close()
@@ -124,12 +76,12 @@ Public Class LandReportTests
 
     <Fact>
     Public Sub TheAreaHelperWritesItsNumberIntoTheActiveCell()
-        Using frm As frm調査報告書_土地 = NewReport()
-            Dim spr02 As FpSpread = Grid(frm, "spr報告書02")
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
+            Dim spr02 As FpSpread = Spr(frm, "spr報告書02")
             spr02.Sheets(0).SetActiveCell(0, COL_地積)
             spr02.EditMode = True
             spr02.EditMode = False
-            WithDialog("frm入力補助数字",
+            WithDialog(Of frm入力補助数字)(
                        Sub(dlg)
                            Ctl(Of TextBox)(dlg, "txt補助").Text = "250.5"
                            Ctl(Of Button)(dlg, "cmd決定").PerformClick()
@@ -142,8 +94,8 @@ Public Class LandReportTests
 
     <Fact>
     Public Sub EnterLeavesACellForTheNextOpenOneAndSetsItsInputMode()
-        Using frm As frm調査報告書_土地 = NewReport()
-            Dim spr02 As FpSpread = Grid(frm, "spr報告書02")
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
+            Dim spr02 As FpSpread = Spr(frm, "spr報告書02")
             spr02.Sheets(0).SetActiveCell(0, COL_所在)
 
             PressKey(spr02, Keys.Enter)
@@ -158,14 +110,14 @@ Public Class LandReportTests
 
     <Fact>
     Public Sub AnEditMarksTheReportChangedSoThatClosingAsksToSave()
-        Using frm As frm調査報告書_土地 = NewReport()
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
             Dim messages As List(Of String) = Answering("Cancel", Sub() frm.Close())
             Assert.Empty(messages)
             Assert.True(frm.IsDisposed)
         End Using
 
-        Using frm As frm調査報告書_土地 = NewReport()
-            TypeInto(Grid(frm, "spr報告書06"), 0, 1, "12番3")
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
+            TypeInto(Spr(frm, "spr報告書06"), 0, 1, "12番3")
             Dim messages As List(Of String) = Answering("Cancel", Sub() frm.Close())
             Assert.Equal({"報告書番号" & frm.G_報告書番号 & "は変更されています。保存しますか？"}, messages)
             Assert.True(frm.Visible)
@@ -174,16 +126,16 @@ Public Class LandReportTests
 
     <Fact>
     Public Sub ARowIsAddedAndRemovedThroughTheGridsMenu()
-        Using frm As frm調査報告書_土地 = NewReport()
-            Dim sheet As SheetView = Grid(frm, "spr報告書06").Sheets(0)
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
+            Dim sheet As SheetView = Grid(frm, "spr報告書06")
             Dim rows As Integer = sheet.RowCount
-            TypeInto(Grid(frm, "spr報告書06"), 0, 1, "1番")
-            Click(frm, "cmd行追加06")
+            TypeInto(Spr(frm, "spr報告書06"), 0, 1, "1番")
+            Click(frm, "cmd行追加06", "OK")
             Assert.Equal(rows + 1, sheet.RowCount)
             Assert.Equal("", sheet.Cells(rows, 1).Text)
 
             ' The editor of a cell sets the grid the menu works on.
-            TypeInto(Grid(frm, "spr報告書06"), 0, 1, "1番")
+            TypeInto(Spr(frm, "spr報告書06"), 0, 1, "1番")
             DirectCast(CallPrivate(frm, "get_mnu行削除"), ToolStripMenuItem).PerformClick()
             Assert.Equal(rows, sheet.RowCount)
             Assert.NotEqual("1番", sheet.Cells(0, 1).Text)
@@ -192,8 +144,8 @@ Public Class LandReportTests
 
     <Fact>
     Public Sub CheckingADocumentNumbersItAndUncheckingClosesTheGap()
-        Using frm As frm調査報告書_土地 = NewReport()
-            Dim spr05 As FpSpread = Grid(frm, "spr報告書05")
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
+            Dim spr05 As FpSpread = Spr(frm, "spr報告書05")
             For Each row As Integer In {0, 3, 7}
                 spr05.Sheets(0).SetActiveCell(row, 2)
                 PressKey(spr05, Keys.Space)
@@ -208,9 +160,9 @@ Public Class LandReportTests
 
     <Fact>
     Public Sub AReportNumberShorterThanSevenDigitsIsRefused()
-        Using frm As frm調査報告書_土地 = NewReport()
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
             Ctl(Of TextBox)(frm, "txt報告書番号").Text = "123"
-            Assert.Equal({"報告書番号は7桁で入力してください"}, Click(frm, "cmd登録"))
+            Assert.Equal({"報告書番号は7桁で入力してください"}, Click(frm, "cmd登録", "OK"))
             Assert.Null(Fun_GetTableDataMDB("SELECT * FROM 調査報告書台帳"))
         End Using
     End Sub

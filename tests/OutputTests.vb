@@ -38,9 +38,7 @@ Public Class OutputTests
     Public Sub ALandReportIsOutputToItsWorkbook()
         Dim folder As String = NewOutputFolder()
         SaveReport("土地", {{"1", "行数", "0", "1"}, {"1", "申請番号", "1", "申-101"}, {"1", "表題", "1", "1"}})
-        Using frm As New frm調査報告書_土地
-            frm.G_報告書番号 = "2400001"
-            frm.Show()
+        Using frm = OpenReport(Of frm調査報告書_土地)("2400001")
             CallPrivate(frm, "Sub_調査報告書出力", False, False)
         End Using
         Dim xlsx As String = Path.Combine(folder, "01山田太郎", "2400001", "調査報告書_土地.xlsx")
@@ -54,9 +52,7 @@ Public Class OutputTests
     Public Sub ABuildingReportIsOutputToItsWorkbook()
         Dim folder As String = NewOutputFolder()
         SaveReport("建物", {{"1", "行数", "0", "1"}, {"1", "申請番号", "1", "建-202"}, {"1", "表題", "1", "1"}})
-        Using frm As New frm調査報告書_建物
-            frm.G_報告書番号 = "2400001"
-            frm.Show()
+        Using frm = OpenReport(Of frm調査報告書_建物)("2400001")
             CallPrivate(frm, "Sub_調査報告書出力", False, False)
         End Using
         Dim xlsx As String = Path.Combine(folder, "01山田太郎", "2400001", "調査報告書_建物.xlsx")
@@ -70,9 +66,7 @@ Public Class OutputTests
     Public Sub AUnitBuildingReportIsOutputToItsWorkbook()
         Dim folder As String = NewOutputFolder()
         SaveReport("区分建物", {{"1", "一棟", "1", "1"}, {"1", "表題", "1", "1"}})
-        Using frm As New frm調査報告書_区分建物
-            frm.G_報告書番号 = "2400001"
-            frm.Show()
+        Using frm = OpenReport(Of frm調査報告書_区分建物)("2400001")
             CallPrivate(frm, "Sub_調査報告書出力", False, False)
         End Using
         Dim xlsx As String = Path.Combine(folder, "01山田太郎", "2400001", "調査報告書_区分建物.xlsx")

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports FarPoint.Win.Spread
 Imports 調査報告書作成ソフト
@@ -11,19 +10,6 @@ Imports 調査報告書作成ソフト
 Public Class PlaceInputTests
 
     Private Const COL_所在 As Integer = 1
-
-    ''' <summary>A new land report of a logged-in surveyor, its place grid (chapter 2) at hand.</summary>
-    Private Function NewLandReport(ByRef spr As FpSpread) As frm調査報告書_土地
-        UseNewDatabase()
-        Fun_ExcuteNonQuery("INSERT INTO 土地家屋調査士台帳 (ID, 資格者氏名, パスワード) VALUES (1, '山田太郎', 'pw')")
-        G_選択土地家屋調査士 = 1
-        Dim frm As New frm調査報告書_土地
-        frm.G_報告書番号 = ""
-        frm.Show()
-        Application.DoEvents()
-        spr = Ctl(Of FpSpread)(frm, "spr報告書02")
-        Return frm
-    End Function
 
     ''' <summary>Types text into a control as the keyboard does: a character message for each character.</summary>
     Private Sub TypeKeys(ByVal ctl As Control, ByVal text As String)
@@ -45,30 +31,23 @@ Public Class PlaceInputTests
     Private Function PlaceInput(ByVal frm As Form, ByVal spr As FpSpread, ByVal row As Integer, ByVal use As Action(Of Form)) As String
         Dim rc As Drawing.Rectangle = CType(CallPrivate(spr, "CellRect", row, COL_所在), Drawing.Rectangle)
         CallPrivate(spr, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, rc.X + rc.Width \ 2, rc.Y + rc.Height \ 2, 0))
-        Dim cms = DirectCast(frm.GetType().GetField("cms", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), ContextMenuStrip)
-        Dim item As ToolStripItem = cms.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "所在入力")
-        cms.Close()
+        Dim item As ToolStripItem = MenuItems(frm).First(Function(i) i.Text = "所在入力")
 
         Dim title As String = Nothing
-        Using timer As New Timer With {.Interval = 100}
-            AddHandler timer.Tick,
-                Sub()
-                    Dim lookup As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                    If lookup Is Nothing Then Return
-                    timer.Stop()
-                    title = lookup.Text
-                    use(lookup)
-                End Sub
-            timer.Start()
-            item.PerformClick()
-        End Using
+        WithDialog(Of Form)(
+            Sub(lookup)
+                title = lookup.Text
+                use(lookup)
+            End Sub,
+            Sub() item.PerformClick(),
+            Function(f) f.Modal)
         Return title
     End Function
 
     <Fact>
     Public Sub APlaceTypedAndPickedInTheLookupLandsInTheActiveCell()
-        Dim spr As FpSpread = Nothing
-        Using frm As frm調査報告書_土地 = NewLandReport(spr)
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
+            Dim spr As FpSpread = Ctl(Of FpSpread)(frm, "spr報告書02")
             ' Typing part of the name narrows the list; Tab goes to it, Enter takes the selected place.
             Dim shown As New List(Of String)
             Assert.Equal("地名の検索", PlaceInput(frm, spr, 1,
@@ -87,8 +66,8 @@ Public Class PlaceInputTests
 
     <Fact>
     Public Sub CancellingTheLookupLeavesTheCellAsItWas()
-        Dim spr As FpSpread = Nothing
-        Using frm As frm調査報告書_土地 = NewLandReport(spr)
+        Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
+            Dim spr As FpSpread = Ctl(Of FpSpread)(frm, "spr報告書02")
             spr.Sheets(0).Cells(0, COL_所在).Text = "大阪府大阪市北区梅田"
             PlaceInput(frm, spr, 0,
                 Sub(lookup)

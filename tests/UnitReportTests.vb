@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports FarPoint.Win.Spread
 Imports 調査報告書作成ソフト
@@ -13,114 +12,6 @@ Public Class UnitReportTests
     Private Shared ReadOnly Grids As String() = {"spr報告書01_登記の目的", "spr報告書02_一棟の建物の形態", "spr報告書02_建物敷地",
         "spr報告書02_専有部分", "spr報告書03_登記名義人等", "spr報告書04_登記原因", "spr報告書05_資料", "spr報告書06_分析", "spr報告書07_現地の状況"}
 
-    Private Shared Sub UseDatabaseWithPerson()
-        UseNewDatabase()
-        Fun_ExcuteNonQuery("INSERT INTO 土地家屋調査士台帳 (ID, 資格者氏名, パスワード) VALUES (1, '山田太郎', 'pw')")
-        G_選択土地家屋調査士 = 1
-    End Sub
-
-    ''' <summary>Opens the form as the search window does: a new report, or the report of that number.</summary>
-    Private Shared Function Open(Optional ByVal number As String = "") As frm調査報告書_区分建物
-        Dim frm As New frm調査報告書_区分建物
-        frm.G_報告書番号 = number
-        frm.Show()
-        Return frm
-    End Function
-
-    Private Shared Function Grid(ByVal frm As Form, ByVal name As String) As SheetView
-        Return Ctl(Of FpSpread)(frm, name).Sheets(0)
-    End Function
-
-    ''' <summary>Clicks 登録 and answers its message.</summary>
-    Private Shared Function Save(ByVal frm As Form) As List(Of String)
-        Return Answering("OK", Sub() Ctl(Of Button)(frm, "cmd登録").PerformClick())
-    End Function
-
-    ''' <summary>Raises an event of a grid as the grid does, so that the form's joined handlers run.</summary>
-    Private Shared Sub Raise(ByVal spr As FpSpread, ByVal name As String, ByVal e As EventArgs)
-        Dim d = TryCast(GetType(FpSpread).GetField(name & "Event", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(spr), [Delegate])
-        If d IsNot Nothing Then d.DynamicInvoke(spr, e)
-    End Sub
-
-    ''' <summary>Right-clicks a cell, then clicks the item of the menu that the form's CellClick handler shows.</summary>
-    Private Shared Sub MenuClick(ByVal frm As Form, ByVal grid As String, ByVal r As Integer, ByVal c As Integer, ByVal item As String)
-        Dim spr As FpSpread = Ctl(Of FpSpread)(frm, grid)
-        Raise(spr, "CellClick", New CellClickEventArgs(Nothing, r, c, 0, 0, MouseButtons.Right, False, False))
-        Dim cms = DirectCast(frm.GetType().GetField("cms", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), ContextMenuStrip)
-        Dim mi As ToolStripItem = cms.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = item)
-        cms.Close()
-        mi.PerformClick()
-    End Sub
-
-    ''' <summary>Clicks a button cell of a grid.</summary>
-    Private Shared Sub ButtonClick(ByVal frm As Form, ByVal grid As String, ByVal r As Integer, ByVal c As Integer)
-        Dim spr As FpSpread = Ctl(Of FpSpread)(frm, grid)
-        spr.Sheets(0).SetActiveCell(r, c)
-        Raise(spr, "ButtonClicked", CType(Activator.CreateInstance(GetType(EditorNotifyEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Object() {r, c}, Nothing), EventArgs))
-    End Sub
-
-    ''' <summary>Runs action; when a dialog of type T opens, hands it to drive (which must close it).</summary>
-    Private Shared Function Driving(Of T As Form)(ByVal drive As Action(Of T), ByVal action As Action) As Boolean
-        Dim seen As Boolean = False
-        Dim failure As Exception = Nothing
-        Using timer As New Timer With {.Interval = 50}
-            AddHandler timer.Tick,
-                Sub()
-                    Dim dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-                    If dlg Is Nothing OrElse seen Then Return
-                    seen = True
-                    timer.Stop()
-                    Try
-                        drive(dlg)
-                    Catch ex As Exception
-                        failure = ex
-                        dlg.Close()
-                    End Try
-                End Sub
-            timer.Start()
-            action()
-        End Using
-        If failure IsNot Nothing Then Throw failure
-        Return seen
-    End Function
-
-    ''' <summary>Clicks a button of the form, on its tab page as a user would.</summary>
-    Private Shared Sub Click(ByVal frm As Form, ByVal name As String)
-        Dim b As Button = Ctl(Of Button)(frm, name)
-        Dim page As Control = b.Parent
-        While page IsNot Nothing AndAlso Not TypeOf page Is TabPage
-            page = page.Parent
-        End While
-        If page IsNot Nothing Then DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
-        b.PerformClick()
-    End Sub
-
-    ''' <summary>The editable cells of a grid: unlocked, shown, not under a span, not buttons.</summary>
-    Private Shared Function EditableCells(ByVal sh As SheetView) As List(Of Tuple(Of Integer, Integer, Boolean))
-        Dim covered As New HashSet(Of Integer)
-        For r = 0 To sh.RowCount - 1
-            For c = 0 To sh.ColumnCount - 1
-                Dim cell = sh.Cells(r, c)
-                For rr = r To r + cell.RowSpan - 1
-                    For cc = c To c + cell.ColumnSpan - 1
-                        If rr <> r OrElse cc <> c Then covered.Add(rr * 1000 + cc)
-                    Next
-                Next
-            Next
-        Next
-        Dim cells As New List(Of Tuple(Of Integer, Integer, Boolean))
-        For r = 0 To sh.RowCount - 1
-            For c = 0 To sh.ColumnCount - 1
-                Dim cell = sh.Cells(r, c)
-                If cell.Locked OrElse Not sh.Columns(c).Visible OrElse covered.Contains(r * 1000 + c) Then Continue For
-                Dim type = If(cell.CellType, sh.Columns(c).CellType)
-                If TypeOf type Is CellType.ButtonCellType Then Continue For
-                cells.Add(Tuple.Create(r, c, TypeOf type Is CellType.CheckBoxCellType))
-            Next
-        Next
-        Return cells
-    End Function
-
     ' ---- issue 8: the form opens on a saved report ----
 
     <Fact>
@@ -128,7 +19,7 @@ Public Class UnitReportTests
         UseDatabaseWithPerson()
         Fun_ExcuteNonQuery("INSERT INTO 調査報告書台帳 (ID, 報告書番号, 報告年月日, 種類, タイトル, 所在, 地番家屋番号) VALUES (1, '0000042', '', '区分建物', '駅前マンション', '', '')")
         Fun_ExcuteNonQuery("INSERT INTO 調査報告書詳細 (ID, 報告書番号, 章, 項目, 行番号, 内容) VALUES (1, '0000042', 2, '一棟_所在', 1, '中央区一丁目１番地')")
-        Using frm = Open("0000042")
+        Using frm = OpenReport(Of frm調査報告書_区分建物)("0000042")
             Assert.Equal("中央区一丁目１番地", Grid(frm, "spr報告書02_一棟の建物の形態").Cells(2, 5).Text)
             Assert.Equal("駅前マンション", Ctl(Of TextBox)(frm, "txtタイトル").Text)
         End Using
@@ -141,7 +32,7 @@ Public Class UnitReportTests
         UseDatabaseWithPerson()
         Dim year As String = Today.ToString("yy")
         Fun_ExcuteNonQuery("INSERT INTO 調査報告書台帳 (ID, 報告書番号, 報告年月日, 種類, タイトル, 所在, 地番家屋番号) VALUES (1, '" & year & "00007', '', '土地', '', '', '')")
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_区分建物)("")
             Assert.Equal(year & "00008", Ctl(Of TextBox)(frm, "txt報告書番号").Text)
             Dim sh = Grid(frm, "spr報告書07_現地の状況")
             Dim kinds = Enumerable.Range(0, sh.RowCount).Select(Function(r) sh.GetText(r, 0)).Distinct()
@@ -151,10 +42,9 @@ Public Class UnitReportTests
 
     <Fact>
     Public Sub EveryEditableCellIsSavedAndReadBackWhenTheReportIsReopened()
-        UseDatabaseWithPerson()
         Dim number As String
         Dim typed As New Dictionary(Of String, String)
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_区分建物)()
             number = frm.G_報告書番号
             For Each name In Grids
                 Dim sh = Grid(frm, name)
@@ -166,9 +56,9 @@ Public Class UnitReportTests
             Next
             Ctl(Of CheckBox)(frm, "chk09_調査図_別紙のとおり").Checked = True
             Ctl(Of TextBox)(frm, "txt08補足_特記事項").Text = "特記事項あり"
-            Assert.Equal({"登録しました"}, Save(frm))
+            Assert.Equal({"登録しました"}, Click(frm, "cmd登録", "OK"))
         End Using
-        Using frm = Open(number)
+        Using frm = OpenReport(Of frm調査報告書_区分建物)(number)
             Dim lost As New List(Of String)
             For Each kv In typed
                 Dim parts = kv.Key.Split(" "c, ","c)
@@ -185,9 +75,8 @@ Public Class UnitReportTests
 
     <Fact>
     Public Sub RowsAddedToAChapterAreSavedAndReopened()
-        UseDatabaseWithPerson()
         Dim number As String
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_区分建物)()
             number = frm.G_報告書番号
             Ctl(Of TextBox)(frm, "txt04登記原因行数").Text = "6"
             Click(frm, "cmd04登記原因行数反映")
@@ -195,9 +84,9 @@ Public Class UnitReportTests
             Assert.Equal(6, sh.RowCount)
             sh.Cells(4, 1).Text = "新築"
             sh.Cells(5, 1).Text = "増築"
-            Save(frm)
+            Click(frm, "cmd登録", "OK")
         End Using
-        Using frm = Open(number)
+        Using frm = OpenReport(Of frm調査報告書_区分建物)(number)
             Dim sh = Grid(frm, "spr報告書04_登記原因")
             Assert.Equal(6, sh.RowCount)
             Assert.Equal({"新築", "増築"}, {sh.Cells(4, 1).Text, sh.Cells(5, 1).Text})
@@ -206,10 +95,9 @@ Public Class UnitReportTests
 
     <Fact>
     Public Sub PhotosOfChapter9AreRegisteredThroughTheImageWindowAndCounted()
-        UseDatabaseWithPerson()
-        Using frm = Open()
-            Save(frm)
-            Dim opened As Boolean = Driving(Of frm画像登録)(
+        Using frm = OpenReport(Of frm調査報告書_区分建物)()
+            Click(frm, "cmd登録", "OK")
+            Dim opened As Boolean = WithDialog(Of frm画像登録)(
                 Sub(d)
                     Fun_ExcuteNonQuery("INSERT INTO 調査報告書画像情報 (ID, 報告書番号, 章, 行番号, 表示順, ファイル名) VALUES (1, '" & frm.G_報告書番号 & "', 9, 0, 1, 'a.jpg')")
                     Ctl(Of Button)(d, "cmd閉じる").PerformClick()
@@ -222,9 +110,8 @@ Public Class UnitReportTests
 
     <Fact>
     Public Sub TheStructureHelperWritesTheComposedStructure()
-        UseDatabaseWithPerson()
-        Using frm = Open()
-            Driving(Of frm構造)(
+        Using frm = OpenReport(Of frm調査報告書_区分建物)()
+            WithDialog(Of frm構造)(
                 Sub(d)
                     Ctl(Of ComboBox)(d, "cmb構成材料").Text = "鉄筋コンクリート造"
                     Ctl(Of ComboBox)(d, "cmb屋根の種類").Text = "陸屋根"
@@ -239,16 +126,15 @@ Public Class UnitReportTests
 
     <Fact>
     Public Sub TheFloorAreaHelperFillsTheFloorRows()
-        UseDatabaseWithPerson()
-        Using frm = Open()
-            Driving(Of frm入力補助床面積)(
+        Using frm = OpenReport(Of frm調査報告書_区分建物)()
+            WithDialog(Of frm入力補助床面積)(
                 Sub(d)
-                    Dim sh = Ctl(Of FpSpread)(d, "spr床面積").Sheets(0)
+                    Dim sh = Grid(d, "spr床面積")
                     sh.Cells(0, 0).Text = "1階" : sh.Cells(0, 1).Text = "120.5"
                     sh.Cells(1, 0).Text = "2階" : sh.Cells(1, 1).Text = "100"
                     Ctl(Of Button)(d, "btn決定").PerformClick()
                 End Sub,
-                Sub() ButtonClick(frm, "spr報告書02_一棟の建物の形態", 6, 5))
+                Sub() CellButton(frm, "spr報告書02_一棟の建物の形態", 6, 5))
             Dim g = Grid(frm, "spr報告書02_一棟の建物の形態")
             Assert.Equal({"1階", "120.50", "2階", "100.00"}, {g.GetText(7, 6), g.GetText(7, 10), g.GetText(8, 6), g.GetText(8, 10)})
         End Using
@@ -256,10 +142,9 @@ Public Class UnitReportTests
 
     <Fact>
     Public Sub PlaceNameThenLotNumberFillTheSiteAddress()
-        UseDatabaseWithPerson()
-        Using frm = Open()
+        Using frm = OpenReport(Of frm調査報告書_区分建物)()
             Dim sh = Grid(frm, "spr報告書02_建物敷地")
-            Driving(Of frm入力補助住所)(
+            WithDialog(Of frm入力補助住所)(
                 Sub(d)
                     Ctl(Of TextBox)(d, "txt補助").Text = "１２３番４"
                     Ctl(Of Button)(d, "cmd決定").PerformClick()
@@ -271,9 +156,8 @@ Public Class UnitReportTests
 
     <Fact>
     Public Sub TheKeypadWritesTheLandArea()
-        UseDatabaseWithPerson()
-        Using frm = Open()
-            Driving(Of frm入力補助数字)(
+        Using frm = OpenReport(Of frm調査報告書_区分建物)()
+            WithDialog(Of frm入力補助数字)(
                 Sub(d)
                     Ctl(Of TextBox)(d, "txt補助").Text = "250.33"
                     Ctl(Of Button)(d, "cmd決定").PerformClick()
@@ -285,9 +169,8 @@ Public Class UnitReportTests
 
     <Fact>
     Public Sub TheCalendarWritesTheCauseDate()
-        UseDatabaseWithPerson()
-        Using frm = Open()
-            Driving(Of frm入力補助日付)(
+        Using frm = OpenReport(Of frm調査報告書_区分建物)()
+            WithDialog(Of frm入力補助日付)(
                 Sub(d)
                     Ctl(Of Button)(d, "cmd本日").PerformClick()
                     Ctl(Of Button)(d, "cmd決定").PerformClick()
@@ -299,9 +182,8 @@ Public Class UnitReportTests
 
     <Fact>
     Public Sub TheSentenceLibraryWritesTheChosenSentence()
-        UseDatabaseWithPerson()
-        Using frm = Open()
-            Driving(Of frm入力補助報告書文章)(
+        Using frm = OpenReport(Of frm調査報告書_区分建物)()
+            WithDialog(Of frm入力補助報告書文章)(
                 Sub(d)
                     Ctl(Of TextBox)(d, "txt内容").Text = "現地で確認した。"
                     Ctl(Of Button)(d, "cmd転記").PerformClick()

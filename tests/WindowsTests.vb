@@ -33,28 +33,9 @@ Public Class WindowsTests
     End Function
 
     Private Function Listed(ByVal frm As frm調査報告書検索) As String
-        Dim sh As SheetView = Ctl(Of FpSpread)(frm, "spr一覧").Sheets(0)
+        Dim sh As SheetView = Grid(frm, "spr一覧")
         Return String.Join(",", Enumerable.Range(0, sh.RowCount).Select(Function(r) sh.Cells(r, 0).Text))
     End Function
-
-    Private Function Click(ByVal button As Button, Optional ByVal answer As String = "OK") As List(Of String)
-        Return Answering(answer, Sub() button.PerformClick())
-    End Function
-
-    ''' <summary>Runs action while the dialog named formName, once it is shown, is handled by onOpen.</summary>
-    Private Sub WithDialog(ByVal formName As String, ByVal onOpen As Action(Of Form), ByVal action As Action)
-        Using timer As New Timer With {.Interval = 50}
-            AddHandler timer.Tick,
-                Sub()
-                    Dim dlg As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = formName AndAlso f.Visible)
-                    If dlg Is Nothing Then Return
-                    timer.Stop()
-                    onOpen(dlg)
-                End Sub
-            timer.Start()
-            action()
-        End Using
-    End Sub
 
     Private Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).FirstOrDefault()
@@ -126,8 +107,8 @@ Public Class WindowsTests
         Using frm As New frm調査報告書検索
             frm.Show()
             Ctl(Of Button)(frm, "cmd検索").PerformClick()
-            Ctl(Of FpSpread)(frm, "spr一覧").Sheets(0).SetActiveCell(1, 0)
-            Dim messages As List(Of String) = Click(Ctl(Of Button)(frm, "cmd削除"))
+            Grid(frm, "spr一覧").SetActiveCell(1, 0)
+            Dim messages As List(Of String) = Click(frm, "cmd削除", "OK")
             Assert.Equal("報告書番号:2600001 の調査報告書を削除します。よろしいですか？", messages.Single())
             Assert.Equal("2600002", Listed(frm))
         End Using
@@ -144,7 +125,7 @@ Public Class WindowsTests
         LoggedIn()
         Using main As New mdiMain
             main.Show()
-            WithDialog("frm種類選択", Sub(dlg) DirectCast(dlg, frm種類選択).cmd建物.PerformClick(), Sub() main.mnu新規作成.PerformClick())
+            WithDialog(Of frm種類選択)(Sub(dlg) dlg.cmd建物.PerformClick(), Sub() main.mnu新規作成.PerformClick())
             Using bld As frm調査報告書_建物 = OpenForm(Of frm調査報告書_建物)()
                 Assert.NotNull(bld)
                 Assert.Equal("2600001", Ctl(Of TextBox)(bld, "txt報告書番号").Text)
@@ -152,7 +133,7 @@ Public Class WindowsTests
             End Using
 
             ' Closing the choice without a kind opens nothing, whatever was chosen before.
-            WithDialog("frm種類選択", Sub(dlg) dlg.Close(), Sub() main.mnu新規作成.PerformClick())
+            WithDialog(Of frm種類選択)(Sub(dlg) dlg.Close(), Sub() main.mnu新規作成.PerformClick())
             Assert.Null(OpenForm(Of frm調査報告書_建物)())
             main.Hide()
         End Using
@@ -169,7 +150,7 @@ Public Class WindowsTests
             frm.Show()
             Assert.Equal("検索しない", Ctl(Of ComboBox)(frm, "cmb検索一覧初期表示").Text)
             Assert.True(Ctl(Of CheckBox)(frm, "chkバックアップ").Checked)
-            Assert.Equal("建物登記記録", Ctl(Of FpSpread)(frm, "spr資料等名_建物").Sheets(0).Cells(0, 1).Text)
+            Assert.Equal("建物登記記録", Grid(frm, "spr資料等名_建物").Cells(0, 1).Text)
             Ctl(Of ComboBox)(frm, "cmb検索一覧初期表示").Text = "すべて表示"
             Ctl(Of CheckBox)(frm, "chk最大化").Checked = True
             Ctl(Of CheckBox)(frm, "chk最適化").Checked = True
@@ -178,9 +159,9 @@ Public Class WindowsTests
             Ctl(Of CheckBox)(frm, "chk報告年月日本日").Checked = True
             Ctl(Of Label)(frm, "lblバックアップパス").Text = backup
             Ctl(Of Label)(frm, "lbl画像選択パス").Text = pictures
-            Ctl(Of FpSpread)(frm, "spr資料等名_土地").Sheets(0).Cells(1, 1).Text = "閉鎖登記簿"
-            Ctl(Of FpSpread)(frm, "spr資料等名_区分建物").Sheets(0).Cells(2, 1).Text = "規約"
-            Assert.Equal("登録しました", Click(Ctl(Of Button)(frm, "cmd登録")).Single())
+            Grid(frm, "spr資料等名_土地").Cells(1, 1).Text = "閉鎖登記簿"
+            Grid(frm, "spr資料等名_区分建物").Cells(2, 1).Text = "規約"
+            Assert.Equal("登録しました", Click(frm, "cmd登録", "OK").Single())
         End Using
         Assert.True(IO.Directory.Exists(backup))
 
@@ -194,8 +175,8 @@ Public Class WindowsTests
             Assert.Equal("すべて表示", Ctl(Of ComboBox)(frm, "cmb検索一覧初期表示").Text)
             Assert.Equal({True, True, False, True, True}, {Ctl(Of CheckBox)(frm, "chk最大化").Checked, Ctl(Of CheckBox)(frm, "chk最適化").Checked, Ctl(Of CheckBox)(frm, "chkバックアップ").Checked, Ctl(Of CheckBox)(frm, "chk章省略").Checked, Ctl(Of CheckBox)(frm, "chk報告年月日本日").Checked})
             Assert.Equal(backup, Ctl(Of Label)(frm, "lblバックアップパス").Text)
-            Assert.Equal("閉鎖登記簿", Ctl(Of FpSpread)(frm, "spr資料等名_土地").Sheets(0).Cells(1, 1).Text)
-            Assert.Equal("規約", Ctl(Of FpSpread)(frm, "spr資料等名_区分建物").Sheets(0).Cells(2, 1).Text)
+            Assert.Equal("閉鎖登記簿", Grid(frm, "spr資料等名_土地").Cells(1, 1).Text)
+            Assert.Equal("規約", Grid(frm, "spr資料等名_区分建物").Cells(2, 1).Text)
         End Using
         Assert.Equal("閉鎖登記簿", Fun_設定値取得("資料等名_土地2"))
     End Sub
@@ -225,7 +206,7 @@ Public Class WindowsTests
         Fun_設定値保存("終了時最適化", "1")
         Using main As New mdiMain
             main.Show()
-            WithDialog("frmDB書類保存通知", Sub(dlg) Ctl(Of Button)(DirectCast(dlg, frmDB書類保存通知), "cmd実行").PerformClick(), Sub() main.Close())
+            WithDialog(Of frmDB書類保存通知)(Sub(dlg) Ctl(Of Button)(dlg, "cmd実行").PerformClick(), Sub() main.Close())
         End Using
         Assert.True(IO.File.Exists(IO.Path.Combine(G_DBバックアップパス, Today.ToString("yyyyMMdd") & "Report.mdb")))
         Assert.Equal("1", Fun_設定値取得("終了時最適化"))
@@ -236,12 +217,11 @@ Public Class WindowsTests
         LoggedIn()
         Using frm As New frm環境設定
             frm.Show()
-            Ctl(Of FpSpread)(frm, "spr資料等名_土地").Sheets(0).Cells(0, 1).Text = "登記記録（土地）"
-            Click(Ctl(Of Button)(frm, "cmd登録"))
+            Grid(frm, "spr資料等名_土地").Cells(0, 1).Text = "登記記録（土地）"
+            Click(frm, "cmd登録", "OK")
         End Using
-        Using land As New frm調査報告書_土地
-            land.Show()
-            Assert.Equal("登記記録（土地）", Ctl(Of FpSpread)(land, "spr報告書05").Sheets(0).Cells(0, 3).Text)
+        Using land = OpenReport(Of frm調査報告書_土地)("")
+            Assert.Equal("登記記録（土地）", Grid(land, "spr報告書05").Cells(0, 3).Text)
             land.Close()
         End Using
     End Sub
@@ -260,19 +240,19 @@ Public Class WindowsTests
             Ctl(Of TextBox)(frm, "txt電話番号").Text = "03-1111-2222"
             Ctl(Of TextBox)(frm, "txtパスワード").Text = "pw1"
             Ctl(Of RadioButton)(frm, "opt法人").Checked = True
-            Click(Ctl(Of Button)(frm, "cmd登録"))
+            Click(frm, "cmd登録", "OK")
 
             Ctl(Of Button)(frm, "cmd資格者追加").PerformClick()
             Assert.Equal("東京", Ctl(Of TextBox)(frm, "txt所属会").Text)
             Ctl(Of TextBox)(frm, "txt登録名").Text = "鈴木一郎"
             Ctl(Of TextBox)(frm, "txt登録番号").Text = "5678"
             Ctl(Of TextBox)(frm, "txtパスワード").Text = "pw2"
-            Click(Ctl(Of Button)(frm, "cmd登録"))
+            Click(frm, "cmd登録", "OK")
 
             Ctl(Of TabControl)(frm, "tab土地家屋調査士").SelectedIndex = 0
             Assert.Equal("pw1", Ctl(Of TextBox)(frm, "txtパスワード").Text)
             Ctl(Of TextBox)(frm, "txt電話番号").Text = "03-9999-0000"
-            Click(Ctl(Of Button)(frm, "cmd登録"))
+            Click(frm, "cmd登録", "OK")
         End Using
         Using dt As DataTable = Fun_GetTableDataMDB("SELECT * FROM 土地家屋調査士台帳 ORDER BY ID")
             Assert.Equal({"1|山田太郎|山田　太郎|03-9999-0000|pw1", "2|鈴木一郎|鈴木一郎|03-1111-2222|pw2"},
@@ -288,12 +268,12 @@ Public Class WindowsTests
             frm.Show()
             Ctl(Of Button)(frm, "cmd資格者追加").PerformClick()
             Ctl(Of TextBox)(frm, "txt登録名").Text = "佐藤"
-            Assert.Equal("登録番号を入力してください", Click(Ctl(Of Button)(frm, "cmd登録")).Single())
+            Assert.Equal("登録番号を入力してください", Click(frm, "cmd登録", "OK").Single())
             Assert.Equal(0, Count("土地家屋調査士台帳", "ID = 3"))
 
             Ctl(Of TabControl)(frm, "tab土地家屋調査士").SelectedIndex = 0
             Ctl(Of TextBox)(frm, "txtパスワード").Text = "new"
-            Assert.Equal("登録済みのパスワードが変更されています。更新しますか？", Click(Ctl(Of Button)(frm, "cmd登録"), "Cancel").Single())
+            Assert.Equal("登録済みのパスワードが変更されています。更新しますか？", Click(frm, "cmd登録", "Cancel").Single())
             Assert.Equal(1, Count("土地家屋調査士台帳", "ID = 1 AND パスワード = 'pw1'"))
 
             ' Another person's password is neither shown nor changed.
@@ -310,14 +290,14 @@ Public Class WindowsTests
         AddReport(2, "2600001", "令和08年01月10日", "土地", "B地", "", "")
         Dim messages As New List(Of String)
         Using frm As New frmユーザー情報削除
-            WithDialog("frmユーザー情報削除",
+            WithDialog(Of frmユーザー情報削除)(
                        Sub(dlg)
                            Assert.Equal(1, Ctl(Of ComboBox)(frm, "cmb土地家屋調査士").Items.Count)
                            Ctl(Of ComboBox)(frm, "cmb土地家屋調査士").SelectedIndex = 0
                            Ctl(Of TextBox)(frm, "txtパスワード").Text = "pw1"
-                           messages.AddRange(Click(Ctl(Of Button)(frm, "cmd選択")))
+                           messages.AddRange(Click(frm, "cmd選択", "OK"))
                            Ctl(Of TextBox)(frm, "txtパスワード").Text = "pw2"
-                           messages.AddRange(Click(Ctl(Of Button)(frm, "cmd選択"), "Yes"))
+                           messages.AddRange(Click(frm, "cmd選択", "Yes"))
                        End Sub,
                        Sub() frm.ShowDialog())
         End Using
@@ -337,10 +317,10 @@ Public Class WindowsTests
         Using frm As New frm報告書単語登録
             frm.Show()
             Ctl(Of ComboBox)(frm, "cmb種別").Text = "【土地】地目"
-            Dim sh As SheetView = Ctl(Of FpSpread)(frm, "spr項目").Sheets(0)
+            Dim sh As SheetView = Grid(frm, "spr項目")
             Assert.Equal({"宅地", "公衆用道路"}, {sh.Cells(0, 0).Text, sh.Cells(1, 0).Text})
             sh.Cells(0, 0).Text = "宅地（特）"
-            Assert.Equal("登録しました。", Click(Ctl(Of Button)(frm, "cmd登録")).Single())
+            Assert.Equal("登録しました。", Click(frm, "cmd登録", "OK").Single())
         End Using
         Assert.StartsWith(vbTab & "宅地（特）" & vbTab & "公衆用道路" & vbTab, Fun_地目リスト取得())
         Assert.Equal(Fun_項目リスト取得("【土地】地目"), Fun_地目リスト取得())
@@ -352,7 +332,7 @@ Public Class WindowsTests
         Using frm As New frm報告書単語登録
             frm.Show()
             Ctl(Of ComboBox)(frm, "cmb種別").Text = "本人確認方法"
-            Dim sh As SheetView = Ctl(Of FpSpread)(frm, "spr項目").Sheets(0)
+            Dim sh As SheetView = Grid(frm, "spr項目")
             Assert.Equal(10, sh.RowCount)
             sh.Cells(0, 0).Text = "運転免許証"
             sh.Cells(1, 0).Text = "旅券"
@@ -362,7 +342,7 @@ Public Class WindowsTests
             Ctl(Of Button)(frm, "cmdUP").PerformClick()
             sh.AddSelection(0, 0, 1, 1)
             frm.mnu行削除_Click(Nothing, EventArgs.Empty)
-            Click(Ctl(Of Button)(frm, "cmd登録"))
+            Click(frm, "cmd登録", "OK")
         End Using
         Assert.Equal(vbTab & "保険証" & vbTab & "旅券", Fun_項目リスト取得("本人確認方法"))
     End Sub
@@ -376,11 +356,11 @@ Public Class WindowsTests
         Dim copy As String = IO.Path.Combine(G_DBバックアップパス, Today.ToString("yyyyMMdd") & "Report.mdb")
         Using frm As New frmDB書類保存通知
             frm.Show()
-            Assert.Equal("バックアップ先のパスが見つかりません。" & vbCrLf & "処理を中止しました。", Click(Ctl(Of Button)(frm, "cmd実行")).Single())
+            Assert.Equal("バックアップ先のパスが見つかりません。" & vbCrLf & "処理を中止しました。", Click(frm, "cmd実行", "OK").Single())
             IO.Directory.CreateDirectory(G_DBバックアップパス)
-            Assert.Equal("バックアップが完了しました", Click(Ctl(Of Button)(frm, "cmd実行")).Single())
+            Assert.Equal("バックアップが完了しました", Click(frm, "cmd実行", "OK").Single())
             Fun_ExcuteNonQuery("INSERT INTO 設定 (項目, 内容) VALUES ('後', '1')")
-            Click(Ctl(Of Button)(frm, "cmd実行"))
+            Click(frm, "cmd実行", "OK")
         End Using
         Assert.Equal(IO.File.ReadAllBytes(G_DBPath), IO.File.ReadAllBytes(copy))
     End Sub

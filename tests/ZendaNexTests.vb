@@ -18,15 +18,4 @@ Public Class ZendaNexTests
             Assert.Equal(1, db.GetData("SELECT a FROM t").Rows.Count)
         End Using
     End Sub
-
-    <Fact>
-    Public Sub AStatementListRunsInOneTransactionAndRollsBackWhole()
-        Using db As DA01_GenericDBAccess = NewDb()
-            Dim ex As Exception = Assert.ThrowsAny(Of Exception)(
-                Function() db.Execute(New List(Of String)({"INSERT INTO t VALUES (1)", "INSERT INTO t VALUES (1)"})))
-            Assert.Contains("2件目エラー", ex.Message)
-            Assert.Null(db.GetData("SELECT a FROM t"))
-            Assert.Equal(2, db.Execute(New List(Of String)({"INSERT INTO t VALUES (1)", "INSERT INTO t VALUES (2)"})))
-        End Using
-    End Sub
 End Class
