@@ -21,6 +21,8 @@ Public Class mdiMain
     End Sub
 
     Private Sub mdiMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        ' A report window that keeps itself open (its save prompt cancelled) keeps the program open.
+        If e.Cancel Then Exit Sub
         If Fun_設定値取得("終了時バックアップ") = "1" Then
             frmDB書類保存通知.G_終了フラグ = True
             frmDB書類保存通知.ShowDialog()
