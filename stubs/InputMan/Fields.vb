@@ -166,9 +166,9 @@ Namespace GrapeCity.Win.Editors.Fields
         End Function
     End Class
 
-    ''' <summary>The input fields of a GcDate; a change redraws it.</summary>
-    Public Class DateFieldCollection
-        Inherits Collection(Of DateField)
+    ''' <summary>Fields of a GcDate; a change redraws it.</summary>
+    Public MustInherit Class GcDateFieldCollection(Of T)
+        Inherits Collection(Of T)
 
         Private ReadOnly m_owner As GcDate
 
@@ -176,15 +176,11 @@ Namespace GrapeCity.Win.Editors.Fields
             m_owner = owner
         End Sub
 
-        Public Sub AddRange(ByVal fields As DateField())
-            For Each f As DateField In fields
+        Public Sub AddRange(ByVal fields As T())
+            For Each f As T In fields
                 Items.Add(f)
             Next
             m_owner.RefreshText()
-        End Sub
-
-        Public Sub AddRange(ByVal pattern As String)
-            AddRange(DateField.FromPattern(pattern))
         End Sub
 
         Protected Overrides Sub ClearItems()
@@ -193,30 +189,29 @@ Namespace GrapeCity.Win.Editors.Fields
         End Sub
     End Class
 
-    ''' <summary>The display fields of a GcDate; a change redraws it.</summary>
-    Public Class DateDisplayFieldCollection
-        Inherits Collection(Of DateDisplayField)
-
-        Private ReadOnly m_owner As GcDate
+    ''' <summary>The input fields of a GcDate.</summary>
+    Public Class DateFieldCollection
+        Inherits GcDateFieldCollection(Of DateField)
 
         Friend Sub New(ByVal owner As GcDate)
-            m_owner = owner
+            MyBase.New(owner)
         End Sub
 
-        Public Sub AddRange(ByVal fields As DateDisplayField())
-            For Each f As DateDisplayField In fields
-                Items.Add(f)
-            Next
-            m_owner.RefreshText()
+        Public Overloads Sub AddRange(ByVal pattern As String)
+            AddRange(DateField.FromPattern(pattern))
+        End Sub
+    End Class
+
+    ''' <summary>The display fields of a GcDate.</summary>
+    Public Class DateDisplayFieldCollection
+        Inherits GcDateFieldCollection(Of DateDisplayField)
+
+        Friend Sub New(ByVal owner As GcDate)
+            MyBase.New(owner)
         End Sub
 
-        Public Sub AddRange(ByVal pattern As String)
+        Public Overloads Sub AddRange(ByVal pattern As String)
             AddRange(DateDisplayField.FromPattern(pattern))
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            m_owner.RefreshText()
         End Sub
     End Class
 
