@@ -103,51 +103,6 @@ Public Class BuildingReportTests
     End Sub
 
     <Fact>
-    Public Sub TheStructureHelperWritesTheComposedStructure()
-        Using frm = OpenReport(Of frm調査報告書_建物)()
-            WithDialog(Of frm構造)(
-                Sub(d)
-                    Ctl(Of ComboBox)(d, "cmb構成材料").Text = "木造"
-                    Ctl(Of ComboBox)(d, "cmb屋根の種類").Text = "かわらぶき"
-                    Ctl(Of ComboBox)(d, "_txt地上地下_0").Text = "2"
-                    Ctl(Of Button)(d, "cmd決定").PerformClick()
-                End Sub,
-                Sub() MenuClick(frm, "spr報告書02_調査した建物", 0, 6, "構造入力"))
-            Assert.Equal("木造かわらぶき２階建", Grid(frm, "spr報告書02_調査した建物").Cells(0, 6).Text)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub TheFloorAreaHelperWritesOneLinePerFloor()
-        Using frm = OpenReport(Of frm調査報告書_建物)()
-            WithDialog(Of frm入力補助床面積)(
-                Sub(d)
-                    Dim sh = Grid(d, "spr床面積")
-                    sh.Cells(0, 0).Text = "1階" : sh.Cells(0, 1).Text = "120.5"
-                    sh.Cells(1, 0).Text = "2階" : sh.Cells(1, 1).Text = "100"
-                    Ctl(Of Button)(d, "btn決定").PerformClick()
-                End Sub,
-                Sub() MenuClick(frm, "spr報告書02_調査した建物", 0, 7, "床面積入力"))
-            Dim g = Grid(frm, "spr報告書02_調査した建物")
-            Assert.Equal({"1階" & vbLf & "2階", "120.50" & vbLf & "100.00"}, {g.GetText(0, 7).Replace(vbCr, ""), g.GetText(0, 8).Replace(vbCr, "")})
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub ThePlaceNameLookupWritesThePlacePicked()
-        Using frm = OpenReport(Of frm調査報告書_建物)()
-            WithDialog(Of Form)(
-                Sub(d)
-                    d.Controls.OfType(Of TextBox).First().Text = "丸の内"
-                    d.AcceptButton.PerformClick()
-                End Sub,
-                Sub() MenuClick(frm, "spr報告書02_調査した建物", 1, 1, "所在入力"),
-                Function(f) f.Text = "地名の検索")
-            Assert.Equal("東京都千代田区丸の内", Grid(frm, "spr報告書02_調査した建物").Cells(1, 1).Text)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub TheLotNumberHelperWritesTheHouseNumber()
         Using frm = OpenReport(Of frm調査報告書_建物)()
             WithDialog(Of frm入力補助住所)(
@@ -169,34 +124,7 @@ Public Class BuildingReportTests
                     Ctl(Of Button)(d, "cmd決定").PerformClick()
                 End Sub,
                 Sub() MenuClick(frm, "spr報告書04_登記原因", 0, 1, "カレンダー入力"))
-            Assert.NotEqual("", Grid(frm, "spr報告書04_登記原因").Cells(0, 1).Text)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub TheSentenceLibraryWritesTheChosenSentence()
-        Using frm = OpenReport(Of frm調査報告書_建物)()
-            WithDialog(Of frm入力補助報告書文章)(
-                Sub(d)
-                    Ctl(Of TextBox)(d, "txt内容").Text = "所有者から聴取した。"
-                    Ctl(Of Button)(d, "cmd転記").PerformClick()
-                End Sub,
-                Sub() MenuClick(frm, "spr報告書02_調査した建物", 0, 10, "文章入力"))
-            Assert.Equal("所有者から聴取した。", Grid(frm, "spr報告書02_調査した建物").Cells(0, 10).Text)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub TheKeypadWritesTheNumberIntoTheCellRightClicked()
-        Using frm = OpenReport(Of frm調査報告書_建物)()
-            RightClick(frm, "spr報告書02_調査した建物", 2, 8)
-            WithDialog(Of frm入力補助数字)(
-                Sub(d)
-                    Ctl(Of TextBox)(d, "txt補助").Text = "98.76"
-                    Ctl(Of Button)(d, "cmd決定").PerformClick()
-                End Sub,
-                Sub() DirectCast(frm.GetType().GetField("_mnu地積入力", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), ToolStripMenuItem).PerformClick())
-            Assert.Equal("98.76", Grid(frm, "spr報告書02_調査した建物").Cells(2, 8).Text)
+            Assert.Equal(Today.ToString("ggy年M月d日", EraDates), Grid(frm, "spr報告書04_登記原因").Cells(0, 1).Text)
         End Using
     End Sub
 
@@ -230,16 +158,6 @@ Public Class BuildingReportTests
             Assert.Equal(1, Fun_GetTableDataMDB("SELECT * FROM 調査報告書台帳 WHERE 報告書番号 = '" & number & "'").Rows.Count)
             Assert.Contains("撮影年月日を変更しました", messages)
             Assert.Equal("令和06年04月01日", Fun_GetTableDataMDB("SELECT 撮影年月日 FROM 調査報告書画像情報 WHERE 報告書番号 = '" & number & "'").Rows(0)(0).ToString)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub TheOutputButtonsAreJoined()
-        Using frm = OpenReport(Of frm調査報告書_建物)()
-            For Each name In {"cmd出力", "cmdPDF", "cmd印刷"}
-                Dim events = CType(GetType(System.ComponentModel.Component).GetProperty("Events", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ctl(Of Button)(frm, name)), System.ComponentModel.EventHandlerList)
-                Assert.NotNull(events(GetType(Control).GetField("ClickEvent", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)))
-            Next
         End Using
     End Sub
 

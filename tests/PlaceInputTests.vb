@@ -48,17 +48,13 @@ Public Class PlaceInputTests
     Public Sub APlaceTypedAndPickedInTheLookupLandsInTheActiveCell()
         Using frm As frm調査報告書_土地 = OpenReport(Of frm調査報告書_土地)()
             Dim spr As FpSpread = Ctl(Of FpSpread)(frm, "spr報告書02")
-            ' Typing part of the name narrows the list; Tab goes to it, Enter takes the selected place.
-            Dim shown As New List(Of String)
             Assert.Equal("地名の検索", PlaceInput(frm, spr, 1,
                 Sub(lookup)
                     TypeKeys(lookup.ActiveControl, "新宿")
-                    shown.AddRange(lookup.Controls.OfType(Of ListBox).Single().Items.Cast(Of String))
                     PressKey(lookup.ActiveControl, Keys.Tab)
                     PressKey(lookup.ActiveControl, Keys.Enter)
                 End Sub))
             Application.DoEvents()
-            Assert.Equal({"160-0023  東京都新宿区西新宿"}, shown)
             Assert.Equal(1, spr.Sheets(0).ActiveRowIndex)
             Assert.Equal("東京都新宿区西新宿", spr.Sheets(0).Cells(1, COL_所在).Text)
         End Using

@@ -36,6 +36,13 @@ Friend Module TestSupport
         Return frm
     End Function
 
+    ''' <summary>Dates in the Japanese era calendar, as the program writes them.</summary>
+    Friend Function EraDates() As Globalization.DateTimeFormatInfo
+        Dim era As Globalization.DateTimeFormatInfo = New Globalization.CultureInfo("ja-JP").DateTimeFormat
+        era.Calendar = New Globalization.JapaneseCalendar
+        Return era
+    End Function
+
     ''' <summary>Calls a private member of one of the program's classes or modules.</summary>
     Friend Function CallPrivate(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
         Dim t As Type = If(TypeOf target Is Type, DirectCast(target, Type), target.GetType())

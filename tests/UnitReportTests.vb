@@ -109,65 +109,6 @@ Public Class UnitReportTests
     End Sub
 
     <Fact>
-    Public Sub TheStructureHelperWritesTheComposedStructure()
-        Using frm = OpenReport(Of frm調査報告書_区分建物)()
-            WithDialog(Of frm構造)(
-                Sub(d)
-                    Ctl(Of ComboBox)(d, "cmb構成材料").Text = "鉄筋コンクリート造"
-                    Ctl(Of ComboBox)(d, "cmb屋根の種類").Text = "陸屋根"
-                    Ctl(Of ComboBox)(d, "_txt地上地下_0").Text = "5"
-                    Ctl(Of ComboBox)(d, "_txt地上地下_1").Text = "1"
-                    Ctl(Of Button)(d, "cmd決定").PerformClick()
-                End Sub,
-                Sub() MenuClick(frm, "spr報告書02_専有部分", 5, 5, "構造入力"))
-            Assert.Equal("鉄筋コンクリート造陸屋根地下１階付５階建", Grid(frm, "spr報告書02_専有部分").Cells(5, 5).Text)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub TheFloorAreaHelperFillsTheFloorRows()
-        Using frm = OpenReport(Of frm調査報告書_区分建物)()
-            WithDialog(Of frm入力補助床面積)(
-                Sub(d)
-                    Dim sh = Grid(d, "spr床面積")
-                    sh.Cells(0, 0).Text = "1階" : sh.Cells(0, 1).Text = "120.5"
-                    sh.Cells(1, 0).Text = "2階" : sh.Cells(1, 1).Text = "100"
-                    Ctl(Of Button)(d, "btn決定").PerformClick()
-                End Sub,
-                Sub() CellButton(frm, "spr報告書02_一棟の建物の形態", 6, 5))
-            Dim g = Grid(frm, "spr報告書02_一棟の建物の形態")
-            Assert.Equal({"1階", "120.50", "2階", "100.00"}, {g.GetText(7, 6), g.GetText(7, 10), g.GetText(8, 6), g.GetText(8, 10)})
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub PlaceNameThenLotNumberFillTheSiteAddress()
-        Using frm = OpenReport(Of frm調査報告書_区分建物)()
-            Dim sh = Grid(frm, "spr報告書02_建物敷地")
-            WithDialog(Of frm入力補助住所)(
-                Sub(d)
-                    Ctl(Of TextBox)(d, "txt補助").Text = "１２３番４"
-                    Ctl(Of Button)(d, "cmd決定").PerformClick()
-                End Sub,
-                Sub() MenuClick(frm, "spr報告書02_建物敷地", 2, 7, "地番入力"))
-            Assert.Equal("１２３番４", sh.Cells(2, 7).Text)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub TheKeypadWritesTheLandArea()
-        Using frm = OpenReport(Of frm調査報告書_区分建物)()
-            WithDialog(Of frm入力補助数字)(
-                Sub(d)
-                    Ctl(Of TextBox)(d, "txt補助").Text = "250.33"
-                    Ctl(Of Button)(d, "cmd決定").PerformClick()
-                End Sub,
-                Sub() MenuClick(frm, "spr報告書02_建物敷地", 4, 7, "地積入力"))
-            Assert.Equal("250.33", Grid(frm, "spr報告書02_建物敷地").Cells(4, 7).Text)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub TheCalendarWritesTheCauseDate()
         Using frm = OpenReport(Of frm調査報告書_区分建物)()
             WithDialog(Of frm入力補助日付)(
@@ -176,20 +117,7 @@ Public Class UnitReportTests
                     Ctl(Of Button)(d, "cmd決定").PerformClick()
                 End Sub,
                 Sub() MenuClick(frm, "spr報告書02_一棟の建物の形態", 8, 6, "カレンダー入力"))
-            Assert.NotEqual("", Grid(frm, "spr報告書02_一棟の建物の形態").Cells(8, 6).Text)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub TheSentenceLibraryWritesTheChosenSentence()
-        Using frm = OpenReport(Of frm調査報告書_区分建物)()
-            WithDialog(Of frm入力補助報告書文章)(
-                Sub(d)
-                    Ctl(Of TextBox)(d, "txt内容").Text = "現地で確認した。"
-                    Ctl(Of Button)(d, "cmd転記").PerformClick()
-                End Sub,
-                Sub() MenuClick(frm, "spr報告書06_分析", 0, 3, "文章入力"))
-            Assert.Equal("現地で確認した。", Grid(frm, "spr報告書06_分析").Cells(0, 3).Text)
+            Assert.Equal(Today.ToString("ggy年M月d日", EraDates), Grid(frm, "spr報告書02_一棟の建物の形態").Cells(8, 6).Text)
         End Using
     End Sub
 

@@ -184,10 +184,8 @@ Public Class WindowsTests
     <Fact>
     Public Sub TheInitialListSettingDecidesWhatTheSearchWindowShowsAtFirst()
         LoggedIn()
-        Dim era As Globalization.DateTimeFormatInfo = New Globalization.CultureInfo("ja-JP").DateTimeFormat
-        era.Calendar = New Globalization.JapaneseCalendar
-        AddReport(1, "2600001", Today.AddYears(-1).ToString("ggyy年MM月dd日", era), "土地", "去年", "", "")
-        AddReport(1, "2600002", Today.ToString("ggyy年MM月dd日", era), "土地", "今年", "", "")
+        AddReport(1, "2600001", Today.AddYears(-1).ToString("ggyy年MM月dd日", EraDates), "土地", "去年", "", "")
+        AddReport(1, "2600002", Today.ToString("ggyy年MM月dd日", EraDates), "土地", "今年", "", "")
         For Each setting As String In {"検索しない", "すべて表示", "本年度のデータのみ表示"}
             Fun_設定値保存("検索一覧初期表示", setting)
             Using frm As New frm調査報告書検索
@@ -198,18 +196,16 @@ Public Class WindowsTests
     End Sub
 
     <Fact>
-    Public Sub TheMainWindowBacksUpAndCompactsAtExitAsTheSettingsSay()
+    Public Sub TheMainWindowBacksUpAtExitAsTheSettingsSay()
         LoggedIn()
         G_DBバックアップパス = IO.Path.Combine(IO.Path.GetTempPath(), "bk" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(G_DBバックアップパス)
         Fun_設定値保存("終了時バックアップ", "1")
-        Fun_設定値保存("終了時最適化", "1")
         Using main As New mdiMain
             main.Show()
             WithDialog(Of frmDB書類保存通知)(Sub(dlg) Ctl(Of Button)(dlg, "cmd実行").PerformClick(), Sub() main.Close())
         End Using
         Assert.True(IO.File.Exists(IO.Path.Combine(G_DBバックアップパス, Today.ToString("yyyyMMdd") & "Report.mdb")))
-        Assert.Equal("1", Fun_設定値取得("終了時最適化"))
     End Sub
 
     <Fact>

@@ -385,17 +385,21 @@ Partial Public Class frm調査報告書_土地
 
     Private Function Fun_画像ファイル数(ByVal int章 As Integer, Optional ByVal int行番号 As Integer = 0) As Integer
         Dim intファイル数 As Integer = 0
-        Dim sb As New System.Text.StringBuilder
+        Dim sql As String = "SELECT COUNT(表示順) AS ファイル数 FROM 調査報告書画像情報 WHERE ID = ? AND 報告書番号 = ? AND 章 = ? AND 行番号 = ?"
+        ' The parameters come from the provider's factory, bound in the order of the ? marks.
+        Dim params As New List(Of IDataParameter)
+        For Each value As Object In New Object() {G_選択土地家屋調査士, G_報告書番号, int章, int行番号}
+            Dim param As IDataParameter = System.Data.Common.DbProviderFactories.GetFactory("System.Data.OleDb").CreateParameter()
+            param.Value = value
+            params.Add(param)
+        Next
 
-        sb.AppendLine("SELECT COUNT(表示順) AS ファイル数 FROM 調査報告書画像情報 ")
-        sb.AppendLine("WHERE ID = " & G_選択土地家屋調査士 & " ")
-        sb.AppendLine("AND 報告書番号 = '" & Replace(G_報告書番号, "'", "''") & "' ")
-        sb.AppendLine("AND 章 = " & int章.ToString & " ")
-        sb.AppendLine("AND 行番号 = " & int行番号.ToString)
-        Using dt As DataTable = Fun_GetTableDataMDB(sb.ToString)
-            If (dt IsNot Nothing) AndAlso (dt.Rows.Count > 0) Then
-                intファイル数 = Val(dt.Rows(0).Item("ファイル数").ToString)
-            End If
+        Using dac As New ZendaNex.DA11_MdbAccess("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & G_DBPath & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
+            Using dt As DataTable = dac.GetData(sql, params)
+                If (dt IsNot Nothing) AndAlso (dt.Rows.Count > 0) Then
+                    intファイル数 = Val(dt.Rows(0).Item("ファイル数").ToString)
+                End If
+            End Using
         End Using
 
         Return intファイル数

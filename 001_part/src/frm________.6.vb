@@ -88,7 +88,7 @@ Partial Public Class frm調査報告書_土地
             .Cells(0, COL_02_利用状況).Text = ""
             .Cells(0, COL_02_測量図).Text = ""
             'コンボボックスの設定
-            LAN_text = Fun_項目リスト取得("【土地】地目")
+            LAN_text = Fun_地目リスト取得()
             Call Sub_TypeComboBoxList(spr報告書02, 0, COL_02_地目, LAN_text)
 
             For i = 2 To Row

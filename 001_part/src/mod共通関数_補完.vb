@@ -71,7 +71,7 @@ Partial Module mod共通関数
 
     ''' <summary>
     ''' Before a helper opens: the place kept for the caller's control strName (where the user left
-    ''' the helper last time) wins over the place set before; the helper is then kept on the screen.
+    ''' the helper last time) wins over the place set before.
     ''' </summary>
     Public Sub Sub_入力補助画面座標設定(ByVal frm元画面 As Form, ByVal frm補助 As Form, ByVal strName As String)
         Dim i As Integer = Fun_コントロール情報位置(frm元画面.Name, strName)
@@ -79,14 +79,6 @@ Partial Module mod共通関数
             G_入力支援Left = G_ControlInfo(i).intLeft
             G_入力支援Top = G_ControlInfo(i).intTop
         End If
-
-        Dim x As Integer = VB6.TwipsToPixelsX(G_入力支援Left)
-        Dim y As Integer = VB6.TwipsToPixelsY(G_入力支援Top)
-        Dim rect As Rectangle = Screen.FromPoint(New Point(x, y)).WorkingArea
-        x = Math.Max(rect.Left, Math.Min(x, rect.Right - frm補助.Width))
-        y = Math.Max(rect.Top, Math.Min(y, rect.Bottom - frm補助.Height))
-        G_入力支援Left = VB6.PixelsToTwipsX(x)
-        G_入力支援Top = VB6.PixelsToTwipsY(y)
     End Sub
 
     ''' <summary>

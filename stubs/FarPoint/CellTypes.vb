@@ -11,8 +11,6 @@ Namespace FarPoint.Win.Spread.CellType
 
     Public Enum CharacterSet
         Ascii
-        Alpha
-        AlphaNumeric
         Numeric
     End Enum
     Public Enum EditorValue

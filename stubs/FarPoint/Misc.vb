@@ -7,8 +7,6 @@ Namespace FarPoint.Win
     Public Enum ComplexBorderSideStyle As Short
         None = 0
         ThinLine = 6
-        MediumLine = 11
-        ThickLine = 12
         DoubleLine = 13
         Solid = 20
         Empty3pt = 21
@@ -31,8 +29,7 @@ Namespace FarPoint.Win
             Get
                 Select Case Style
                     Case ComplexBorderSideStyle.None, ComplexBorderSideStyle.Empty3pt : Return 0
-                    Case ComplexBorderSideStyle.MediumLine, ComplexBorderSideStyle.DoubleLine : Return 2
-                    Case ComplexBorderSideStyle.ThickLine : Return 3
+                    Case ComplexBorderSideStyle.DoubleLine : Return 2
                     Case Else : Return 1
                 End Select
             End Get
@@ -65,7 +62,6 @@ Namespace FarPoint.Win
     End Enum
     Public Enum TextOrientation
         TextHorizontal
-        TextVertical
         TextTopDown
         TextTopDownRTL
         VerticalFarEast
@@ -73,15 +69,9 @@ Namespace FarPoint.Win
     Public Enum AutoSearch
         None
         SingleCharacter
-        MultipleCharacter
     End Enum
     Public Enum ComboCharacterSet
-        Ascii
-        Alpha
-        AlphaNumeric
-        Numeric
         Hiragana
-        Katakana
     End Enum
 
     Public Class DropDownEventArgs
@@ -182,14 +172,12 @@ Namespace FarPoint.Win.Spread
     End Enum
     Public Enum ClipboardOptions
         NoHeaders
-        AllHeaders
     End Enum
     Public Enum ClipboardPasteOptions
         All
         Values
     End Enum
     Public Enum BorderCollapse
-        Separate
         Collapse
     End Enum
     Public Enum GridLines
@@ -203,13 +191,11 @@ Namespace FarPoint.Win.Spread
         Flat
     End Enum
     Public Enum VerticalPosition
-        Nearest
         Top
         Center
         Bottom
     End Enum
     Public Enum HorizontalPosition
-        Nearest
         Left
         Center
         Right

@@ -7,9 +7,6 @@ Imports System.Text.RegularExpressions
 Namespace DAO
 
     Public Enum RecordsetTypeEnum
-        dbOpenTable = 1
-        dbOpenDynaset = 2
-        dbOpenSnapshot = 4
         dbOpenForwardOnly = 8
     End Enum
 
@@ -85,7 +82,7 @@ Namespace DAO
         ''' A name without a space opens that table, as DAO does; anything else is SQL. Every type can be
         ''' read and edited.
         ''' </summary>
-        Public Function OpenRecordset(ByVal Name As String, Optional ByVal [Type] As RecordsetTypeEnum = RecordsetTypeEnum.dbOpenTable) As Recordset
+        Public Function OpenRecordset(ByVal Name As String, Optional ByVal [Type] As RecordsetTypeEnum = Nothing) As Recordset
             Dim sql As String = If(Name.Trim.Contains(" "), Name, "SELECT * FROM " & Name)
             Return New Recordset(Me, Regex.Match(sql, "\bFROM\s+([^\s,;()]+)", RegexOptions.IgnoreCase).Groups(1).Value, Fill(sql))
         End Function

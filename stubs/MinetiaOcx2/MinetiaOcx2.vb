@@ -102,7 +102,7 @@ Namespace MinetiaOcx2
         End Function
 
         Public Function CheckRegist() As Boolean Implements CyneZa._DMinetiaOcx2.CheckRegist
-            Return True
+            Return False
         End Function
 
         Public Function GetZipCode() As String Implements CyneZa._DMinetiaOcx2.GetZipCode
