@@ -49,6 +49,27 @@ Public Class OutputTests
     End Sub
 
     <Fact>
+    Public Sub ALandReportsAddedPointAndAreaRowsAreNotCoveredByMerges()
+        Dim folder As String = NewOutputFolder()
+        SaveReport("土地", {{"1", "行数", "0", "1"}, {"1", "表題", "1", "1"}, {"9", "行数1", "0", "4"}, {"9", "点名1", "1", "K1"}, {"9", "点名1", "2", "K2"},
+                            {"9", "点名1", "3", "K3"}, {"9", "点名1", "4", "K4"}, {"9", "標識1", "4", "金属標"}, {"9", "行数4", "0", "4"}, {"9", "地番", "1", "12"},
+                            {"9", "地番", "2", "23"}, {"9", "地番", "3", "34"}, {"9", "地番", "4", "45番"}, {"9", "登記地積", "4", "123.45"}})
+        Using frm = OpenReport(Of frm調査報告書_土地)("2400001")
+            CallPrivate(frm, "Sub_調査報告書出力", False, False)
+        End Using
+        Using book As New XLWorkbook(Path.Combine(folder, "01山田太郎", "2400001", "調査報告書_土地.xlsx"))
+            Dim ws As IXLWorksheet = book.Worksheet("土地")
+            ' Each added row holds its values in its own cells, three rows below the table's first row, which keeps the template's merges.
+            Dim point As Integer = Assert.Single(ws.CellsUsed(), Function(c) c.GetString() = "K4").Address.RowNumber
+            Assert.Equal("金属標", ws.Cell(point, 28).GetString())
+            Assert.Equal("H" & point - 3 & ":O" & point - 3, ws.Cell(point - 3, 8).MergedRange().RangeAddress.ToStringRelative())
+            Dim lot As Integer = Assert.Single(ws.CellsUsed(), Function(c) c.GetString() = "45番").Address.RowNumber
+            Assert.Equal("123", ws.Cell(lot, 12).GetString())
+            Assert.Equal("L" & lot - 3 & ":P" & lot - 3, ws.Cell(lot - 3, 12).MergedRange().RangeAddress.ToStringRelative())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ABuildingReportIsOutputToItsWorkbook()
         Dim folder As String = NewOutputFolder()
         SaveReport("建物", {{"1", "行数", "0", "1"}, {"1", "申請番号", "1", "建-202"}, {"1", "表題", "1", "1"}})
