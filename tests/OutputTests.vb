@@ -174,7 +174,7 @@ Public Class OutputTests
     Public Sub PageBreaksUpToTheLastRowAreFixedAndThoseAfterItLeft()
         Dim book As Object = Nothing
         Dim sheet As Object = OpenTemplate("土地", "土地", book)
-        ' The template's 192 rows of 13.5 points make pages that begin at rows 59, 117 and 175.
+        ' The template's rows of 13.5 points make pages that begin at rows 59 and 117.
         Sub_Excel改ページ調整(sheet, 100)
         Using written As XLWorkbook = SaveAndRead(book)
             Assert.Equal(New Integer() {58}, written.Worksheet("土地").PageSetup.RowBreaks.ToArray())
