@@ -70,6 +70,30 @@ Public Class OutputTests
     End Sub
 
     <Fact>
+    Public Sub ABuildingReportsWidePhotoLayoutKeepsThePhotoDateAndTheNotesBesideTheTemplatesMerges()
+        Dim folder As String = NewOutputFolder()
+        Dim number As String
+        Using frm = OpenReport(Of frm調査報告書_建物)("")
+            number = frm.G_報告書番号
+            Dim sh = Grid(frm, "spr報告書07_現地の状況")
+            Dim row = Enumerable.Range(0, sh.RowCount).First(Function(r) sh.GetText(r, 0) = "3" AndAlso sh.GetText(r, 1) = "2")
+            sh.Cells(row, 11).Text = "二人"
+            Fun_ExcuteNonQuery("INSERT INTO 調査報告書画像情報 (ID, 報告書番号, 章, 行番号, 表示順, ファイル名, タイトル, 撮影年月日) VALUES (1, '" & number & "', 7, " & sh.GetText(row, 2) & ", 1, 'a.png', '全景写真', '令和06年04月01日')")
+            Ctl(Of ComboBox)(frm, "cmb画像出力サイズ").SelectedIndex = 1
+            Ctl(Of TextBox)(frm, "txt08補足_特記事項").Text = "特記事項あり"
+            CallPrivate(frm, "Sub_調査報告書出力", False, False)
+        End Using
+        Using book As New XLWorkbook(Path.Combine(folder, "01山田太郎", number, "調査報告書_建物.xlsx"))
+            Dim ws As IXLWorksheet = book.Worksheet("普通建物")
+            ' The photo block is a copy of the template's photo rows, not of the rows of chapters 8 and 9 below them.
+            Dim title As Integer = Assert.Single(ws.CellsUsed(), Function(c) c.GetString() = "全景写真").Address.RowNumber
+            Assert.Equal("令和06年04月01日", ws.Cell(title + 2, 7).GetString())
+            Dim notes As IXLCell = Assert.Single(ws.CellsUsed(), Function(c) c.GetString() = "特記事項あり")
+            Assert.Equal("B" & notes.Address.RowNumber & ":AO" & notes.Address.RowNumber, notes.MergedRange().RangeAddress.ToStringRelative())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ABuildingReportIsOutputToItsWorkbook()
         Dim folder As String = NewOutputFolder()
         SaveReport("建物", {{"1", "行数", "0", "1"}, {"1", "申請番号", "1", "建-202"}, {"1", "表題", "1", "1"}})
