@@ -163,6 +163,12 @@ Namespace FarPoint.Win.Spread.CellType
             If Owner.EditorKey(e.KeyData) Then e.Handled = True : e.SuppressKeyPress = True
         End Sub
 
+        ' Mono's TextBox brings its own ContextMenu, which would win over the ContextMenuStrip the program gives.
+        Protected Overrides Sub OnContextMenuStripChanged(e As EventArgs)
+            ContextMenu = Nothing
+            MyBase.OnContextMenuStripChanged(e)
+        End Sub
+
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             If NumericOnly AndAlso Not Char.IsControl(e.KeyChar) AndAlso Not Char.IsDigit(e.KeyChar) AndAlso "-.,".IndexOf(e.KeyChar) < 0 Then e.Handled = True
             MyBase.OnKeyPress(e)
