@@ -654,6 +654,8 @@ Namespace FarPoint.Win.Spread
             If s Is Nothing OrElse s.RowCount = 0 Then Return True
             Dim p As Point = Target(action)
             If p.X >= 0 Then s.ClearSelection() : UserMove(p.Y, p.X)
+            ' Past the last cell (or before the first) the edit ends and the focus goes on to the next control, as Tab does.
+            If p.X < 0 AndAlso (action Is SpreadActions.MoveToNextColumnWrap OrElse action Is SpreadActions.MoveToPreviousColumnWrap) Then EndEditing(True) : FindForm().SelectNextControl(Me, action Is SpreadActions.MoveToNextColumnWrap, True, True, True)
             Return True
         End Function
 
