@@ -886,6 +886,8 @@ Namespace FarPoint.Win.Spread
                     Else
                         tb.SelectionStart = tb.TextLength
                     End If
+                ElseIf first IsNot Nothing AndAlso comboEd.DropDownStyle = ComboBoxStyle.DropDown Then
+                    comboEd.Text = first : comboEd.SelectionStart = first.Length
                 End If
             Finally
                 beginning = False
