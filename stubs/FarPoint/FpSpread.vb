@@ -57,7 +57,11 @@ Namespace FarPoint.Win.Spread
             TabStop = True
             BackColor = SystemColors.Window
             vsb.Visible = False : hsb.Visible = False
-            AddHandler vsb.Scroll, Sub(s, e) SetTop(e.NewValue)
+            ' The bar keeps the row the view settled on, which a TopChange handler may have moved.
+            AddHandler vsb.Scroll, Sub(s, e)
+                                       SetTop(e.NewValue)
+                                       e.NewValue = ActiveSheet.TopRow
+                                   End Sub
             AddHandler hsb.Scroll, Sub(s, e) SetLeft(e.NewValue)
             Controls.Add(vsb) : Controls.Add(hsb)
         End Sub
@@ -351,6 +355,7 @@ Namespace FarPoint.Win.Spread
             vsb.SetBounds(inn.Right - vsb.Width, inn.Y, vsb.Width, inn.Height - If(showH, hsb.Height, 0))
             hsb.SetBounds(inn.X, inn.Bottom - hsb.Height, inn.Width - If(showV, vsb.Width, 0), hsb.Height)
             vsb.Visible = showV : hsb.Visible = showH
+            SetTop(s.TopRow)   ' with rows taken away the view comes back to the last top row that fills it
             Dim pageRows As Integer = Math.Max(1, CInt(DataArea().Height / Math.Max(1, s.Data.DefRow.Height)) - 1)
             vsb.Minimum = s.FrozenRowCount : vsb.LargeChange = pageRows : vsb.SmallChange = 1
             vsb.Maximum = Math.Max(s.FrozenRowCount, MaxTop()) + pageRows - 1
