@@ -348,8 +348,9 @@ Namespace FarPoint.Win.Spread
             Dim needV As Boolean = totalH > inn.Height, needH As Boolean = totalW > inn.Width
             needV = needV OrElse (needH AndAlso totalH > inn.Height - hsb.Height)
             needH = needH OrElse (needV AndAlso totalW > inn.Width - vsb.Width)
-            Dim showV As Boolean = VerticalScrollBarPolicy = ScrollBarPolicy.Always OrElse (VerticalScrollBarPolicy = ScrollBarPolicy.AsNeeded AndAlso needV)
-            Dim showH As Boolean = HorizontalScrollBarPolicy = ScrollBarPolicy.Always OrElse (HorizontalScrollBarPolicy = ScrollBarPolicy.AsNeeded AndAlso needH)
+            ' A bar takes room only when there is something to scroll, also with Always: a grid sized for its cells shows them all.
+            Dim showV As Boolean = VerticalScrollBarPolicy <> ScrollBarPolicy.Never AndAlso needV
+            Dim showH As Boolean = HorizontalScrollBarPolicy <> ScrollBarPolicy.Never AndAlso needH
             If Not needV AndAlso s.TopRow > s.FrozenRowCount Then s.TopRow = s.FrozenRowCount
             If Not needH AndAlso s.LeftCol > s.FrozenColumnCount Then s.LeftCol = s.FrozenColumnCount
             vsb.SetBounds(inn.Right - vsb.Width, inn.Y, vsb.Width, inn.Height - If(showH, hsb.Height, 0))
