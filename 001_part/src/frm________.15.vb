@@ -387,9 +387,10 @@ Partial Public Class frm調査報告書_土地
         Dim intファイル数 As Integer = 0
         Dim sql As String = "SELECT COUNT(表示順) AS ファイル数 FROM 調査報告書画像情報 WHERE ID = ? AND 報告書番号 = ? AND 章 = ? AND 行番号 = ?"
         ' The parameters come from the provider's factory, bound in the order of the ? marks.
+        Dim factory As System.Data.Common.DbProviderFactory = System.Data.Common.DbProviderFactories.GetFactory("System.Data.OleDb")
         Dim params As New List(Of IDataParameter)
         For Each value As Object In New Object() {G_選択土地家屋調査士, G_報告書番号, int章, int行番号}
-            Dim param As IDataParameter = System.Data.Common.DbProviderFactories.GetFactory("System.Data.OleDb").CreateParameter()
+            Dim param As IDataParameter = factory.CreateParameter()
             param.Value = value
             params.Add(param)
         Next
