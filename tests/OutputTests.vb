@@ -94,6 +94,30 @@ Public Class OutputTests
     End Sub
 
     <Fact>
+    Public Sub WithEmptyChaptersOmittedTheNoteStaysInItsMergedCell()
+        Dim folder As String = NewOutputFolder()
+        Fun_ExcuteNonQuery("INSERT INTO 設定 (項目, 内容) VALUES ('章省略', '1')")
+        Dim land, building As String
+        Using frm = OpenReport(Of frm調査報告書_土地)("")
+            land = frm.G_報告書番号
+            Ctl(Of TextBox)(frm, "txt補足特記事項").Text = "土地の特記"
+            CallPrivate(frm, "Sub_調査報告書出力", False, False)
+        End Using
+        Using frm = OpenReport(Of frm調査報告書_建物)("")
+            building = frm.G_報告書番号
+            Grid(frm, "spr報告書07_現地の状況").RowCount = 0
+            Ctl(Of TextBox)(frm, "txt08補足_特記事項").Text = "建物の特記"
+            CallPrivate(frm, "Sub_調査報告書出力", False, False)
+        End Using
+        For Each output In {({land, "調査報告書_土地.xlsx", "土地", "土地の特記"}), ({building, "調査報告書_建物.xlsx", "普通建物", "建物の特記"})}
+            Using book As New XLWorkbook(Path.Combine(folder, "01山田太郎", output(0), output(1)))
+                Dim notes As IXLCell = Assert.Single(book.Worksheet(output(2)).CellsUsed(), Function(c) c.GetString() = output(3))
+                Assert.Equal("B" & notes.Address.RowNumber & ":AO" & notes.Address.RowNumber, notes.MergedRange()?.RangeAddress.ToStringRelative())
+            End Using
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ABuildingReportIsOutputToItsWorkbook()
         Dim folder As String = NewOutputFolder()
         SaveReport("建物", {{"1", "行数", "0", "1"}, {"1", "申請番号", "1", "建-202"}, {"1", "表題", "1", "1"}})

@@ -155,8 +155,9 @@ Partial Public Class frm調査報告書_土地
         End With
 
         If k = False And P_章省略 = True Then
-            mySht.Range(CStr(144 + P_追加行数) & ":" & CStr(174 + P_追加行数)).Delete()
-            ' 174 - 144 + 1 = 31 rows removed.
+            ' Both 3-row photo layouts are still in place, so the chapter ends at row 177. The
+            ' rows below assume one layout gone uncounted, so the offset drops by 31.
+            mySht.Range(CStr(144 + P_追加行数) & ":" & CStr(177 + P_追加行数)).Delete()
             P_追加行数 = P_追加行数 - 31
         Else
             With spr報告書09_1.Sheets(0)

@@ -28,12 +28,13 @@ Partial Public Class frm調査報告書_建物
 
         ' With no grid rows and chapter omission on, the whole chapter is removed before the photo
         ' step. With P_追加行数 at 0 this deletes rows 102 to 159, 58 rows: the tick-box row plus the
-        ' template area with both photo blocks still in place.
+        ' template area with both photo blocks still in place. The rows below assume one 6-row
+        ' photo block gone uncounted, so the offset drops by 52.
         If Me.spr報告書07_現地の状況.Sheets(0).RowCount = 0 And P_章省略 = True Then
             Dim StartIndex As Integer = 103 + P_追加行数 - 1
             Dim EndIndex As Integer = 160 + P_追加行数 - 1
             mySht.Range(StartIndex.ToString & ":" & EndIndex.ToString).Delete()
-            P_追加行数 += EndIndex - StartIndex + 1
+            P_追加行数 -= EndIndex - StartIndex + 1 - 6
             Exit Sub
         End If
 
