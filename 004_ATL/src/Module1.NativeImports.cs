@@ -1,4 +1,4 @@
-// The native functions that Module1 calls and does not declare, in the extern style of Module1.2.cs.
+// The native functions that Module1 calls and does not declare, in the extern style of Module1.FormViewAndFrames.cs.
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 using System.Security;
