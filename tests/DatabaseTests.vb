@@ -19,7 +19,7 @@ Public Class DatabaseTests
     Friend Shared Function NewDatabase() As String
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".mdb")
         IO.File.WriteAllBytes(path, New Byte() {})
-        Dim schema As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../001_part/src/Data/Report.sql")
+        Dim schema As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../調査報告書作成ソフト/Data/Report.sql")
         Using dac As New DA11_MdbAccess(JetString(path))
             dac.Execute(IO.File.ReadAllText(schema))
         End Using
