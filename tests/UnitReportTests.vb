@@ -12,7 +12,7 @@ Public Class UnitReportTests
     Private Shared ReadOnly Grids As String() = {"spr報告書01_登記の目的", "spr報告書02_一棟の建物の形態", "spr報告書02_建物敷地",
         "spr報告書02_専有部分", "spr報告書03_登記名義人等", "spr報告書04_登記原因", "spr報告書05_資料", "spr報告書06_分析", "spr報告書07_現地の状況"}
 
-    ' ---- issue 8: the form opens on a saved report ----
+    ' ---- the form opens on a saved report ----
 
     <Fact>
     Public Sub OpensOnASavedReportAndShowsWhatItsLoaderRead()
