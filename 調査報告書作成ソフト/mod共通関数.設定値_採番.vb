@@ -273,7 +273,7 @@ Err_Renamed:
             strLine = LineInput(intFileNo)
             ' The key must match the whole line exactly, with case and spaces counted.
             If strLine = str項目 Then
-                If Not EOF(intFileNo) Then strLine = LineInput(intFileNo)
+                If Not EOF(intFileNo) Then strLine = LineInput(intFileNo) Else strLine = ""
                 ' When the line after the key is empty, the search goes on for a later occurrence
                 ' of the key.
                 If strLine <> "" Then
@@ -305,6 +305,7 @@ Err_Renamed:
 
         '丁目がない場合
         If InStr(str, "丁目") = 0 Then Exit Function
+        If InStr(str, "丁目") < 4 Then Exit Function
         '対象外ならそのまま
         If Mid(str, InStr(str, "丁目") - 3, 1) = "一" Or _
             Mid(str, InStr(str, "丁目") - 3, 1) = "二" Or _
@@ -321,7 +322,8 @@ Err_Renamed:
                 Exit Function
             End If
             strsuji = Mid(str, InStr(str, "丁目") - 3, 3)
-        ElseIf Mid(str, InStr(str, "丁目") - 2, 1) = "一" Or _
+        ElseIf Mid(str, InStr(str, "丁目") - 2, 1) = "十" Or _
+            Mid(str, InStr(str, "丁目") - 2, 1) = "一" Or _
             Mid(str, InStr(str, "丁目") - 2, 1) = "二" Or _
             Mid(str, InStr(str, "丁目") - 2, 1) = "三" Or _
             Mid(str, InStr(str, "丁目") - 2, 1) = "四" Or _
@@ -358,13 +360,14 @@ Err_Renamed:
                 Case "八" : strテンポラリ = "８"
                 Case "九" : strテンポラリ = "９"
                 Case "十"
-                    ' A leading 十 becomes １ and a later 十 adds nothing, so "十三" gives "１３" and
-                    ' "二十三" gives "２３".
+                    ' A leading 十 becomes １, a later 十 adds nothing and a final 十 adds ０, so
+                    ' "十三" gives "１３", "二十三" gives "２３" and "二十" gives "２０".
                     If strマス変換 = "" Then
                         strテンポラリ = "１"
                     Else
                         strテンポラリ = ""
                     End If
+                    If i = Len(strsuji) Then strテンポラリ = strテンポラリ & "０"
                 Case Else
             End Select
             strマス変換 = strマス変換 & strテンポラリ
