@@ -209,7 +209,7 @@ Partial Public Class frm調査報告書_土地
                 With Me.spr報告書04.Sheets(0)
                     intTargetRow = .ActiveRowIndex
                     .Rows.Add(intTargetRow, 1)
-                    .CopyRange(0, 0, intTargetRow, 0, 1, .ColumnCount, False)
+                    .CopyRange(If(intTargetRow = 0, 1, 0), 0, intTargetRow, 0, 1, .ColumnCount, False)
                     Sub_行クリア04(intTargetRow + 1)
                 End With
             Case 6
@@ -217,7 +217,7 @@ Partial Public Class frm調査報告書_土地
                 With Me.spr報告書06.Sheets(0)
                     intTargetRow = .ActiveRowIndex
                     .Rows.Add(intTargetRow, 1)
-                    .CopyRange(0, 0, intTargetRow, 0, 1, .ColumnCount, False)
+                    .CopyRange(If(intTargetRow = 0, 1, 0), 0, intTargetRow, 0, 1, .ColumnCount, False)
                     Sub_行クリア06(intTargetRow + 1)
                 End With
             Case 7
@@ -225,7 +225,7 @@ Partial Public Class frm調査報告書_土地
                 With Me.spr報告書07.Sheets(0)
                     intTargetRow = .ActiveRowIndex
                     .Rows.Add(intTargetRow, 1)
-                    .CopyRange(0, 0, intTargetRow, 0, 1, .ColumnCount, False)
+                    .CopyRange(If(intTargetRow = 0, 1, 0), 0, intTargetRow, 0, 1, .ColumnCount, False)
                     Sub_行クリア07(intTargetRow + 1)
                 End With
             Case 10
@@ -233,7 +233,7 @@ Partial Public Class frm調査報告書_土地
                 With Me.spr報告書09_2.Sheets(0)
                     intTargetRow = .ActiveRowIndex
                     .Rows.Add(intTargetRow, 1)
-                    .CopyRange(0, 0, intTargetRow, 0, 1, .ColumnCount, False)
+                    .CopyRange(If(intTargetRow = 0, 1, 0), 0, intTargetRow, 0, 1, .ColumnCount, False)
                     Sub_行クリア09_2(intTargetRow + 1)
                 End With
             Case 11
@@ -241,7 +241,7 @@ Partial Public Class frm調査報告書_土地
                 With Me.spr報告書09_3.Sheets(0)
                     intTargetRow = .ActiveRowIndex
                     .Rows.Add(intTargetRow, 1)
-                    .CopyRange(0, 0, intTargetRow, 0, 1, .ColumnCount, False)
+                    .CopyRange(If(intTargetRow = 0, 1, 0), 0, intTargetRow, 0, 1, .ColumnCount, False)
                     Sub_行クリア09_3(intTargetRow + 1)
                 End With
             Case 12
@@ -249,7 +249,7 @@ Partial Public Class frm調査報告書_土地
                 With Me.spr報告書09_4.Sheets(0)
                     intTargetRow = .ActiveRowIndex
                     .Rows.Add(intTargetRow, 1)
-                    .CopyRange(0, 0, intTargetRow, 0, 1, .ColumnCount, False)
+                    .CopyRange(If(intTargetRow = 0, 1, 0), 0, intTargetRow, 0, 1, .ColumnCount, False)
                     Sub_行クリア09_4(intTargetRow + 1)
                 End With
             Case 14
@@ -257,7 +257,7 @@ Partial Public Class frm調査報告書_土地
                 With Me.spr報告書09_6.Sheets(0)
                     intTargetRow = .ActiveRowIndex
                     .Rows.Add(intTargetRow, 1)
-                    .CopyRange(0, 0, intTargetRow, 0, 1, .ColumnCount, False)
+                    .CopyRange(If(intTargetRow = 0, 1, 0), 0, intTargetRow, 0, 1, .ColumnCount, False)
                     Sub_行クリア09_6(intTargetRow + 1)
                 End With
         End Select
