@@ -158,6 +158,7 @@ Module mod添付書類
         '----------------------------------------------
 Err_Sub_表示登記原因取得:
         MsgBox("エラー " & Err.Number & " " & Err.Description)
+        If Not db_表示登記 Is Nothing Then db_表示登記.Close()
 
     End Sub
 
@@ -514,6 +515,7 @@ Err_Sub_表示登記原因取得:
 
 ErrorHandlerContrast:
         Fun_添付書類設定値取得 = False
+        If Not db_ty Is Nothing Then db_ty.Close()
 
     End Function
 
@@ -565,6 +567,7 @@ ErrorHandlerContrast:
 
 ErrorHandlerContrast:
         Fun_添付書類設定値保存 = False
+        If Not db_ty Is Nothing Then db_ty.Close()
 
     End Function
 
@@ -665,7 +668,7 @@ ErrorHandlerContrast:
         If tmpFontsize = 10.5 Then
             tmpLen = KinSU
         ElseIf tmpFontsize < 10.5 Then
-            tmpLen = KinSU * CDbl(Format(tmpFontsize, "#0,##")) / 10.5
+            tmpLen = KinSU * CDbl(Format(tmpFontsize, "#0.##")) / 10.5
         Else
             tmpLen = KinSU * tmpFontsize / 10.5
         End If
@@ -996,10 +999,10 @@ Word_KaiPage_Check2_Ext:
 
         ElseIf InStr(str置換文字, "債務者の氏名") > 0 Then
             Fun_法律行為文言パターン確認 = 81
-        ElseIf InStr(str置換文字, "債務者の住所") > 0 Then
-            Fun_法律行為文言パターン確認 = 82
         ElseIf InStr(str置換文字, "債務者の住所・氏名") > 0 Then
             Fun_法律行為文言パターン確認 = 83
+        ElseIf InStr(str置換文字, "債務者の住所") > 0 Then
+            Fun_法律行為文言パターン確認 = 82
         ElseIf InStr(str置換文字, "第三者") > 0 Then
             Fun_法律行為文言パターン確認 = 84
 
@@ -1296,9 +1299,10 @@ Word_KaiPage_Check2_Ext:
             Exit Function
         End If
 
-        ' Eras are tried in this order, not by position in the text. Only these four are
+        ' Eras are tried in this order, not by position in the text. Only these five are
         ' recognised; anything else gives "".
         int開始 = str原因内容.IndexOf("平成")
+        If int開始 < 0 Then int開始 = str原因内容.IndexOf("令和")
         If int開始 < 0 Then int開始 = str原因内容.IndexOf("昭和")
         If int開始 < 0 Then int開始 = str原因内容.IndexOf("大正")
         If int開始 < 0 Then int開始 = str原因内容.IndexOf("明治")
