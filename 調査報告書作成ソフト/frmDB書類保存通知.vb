@@ -75,6 +75,7 @@ Sss:    On Error GoTo Err_Renamed
         'ダイアログを表示する
         If fbd.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
             ' Cancelling leaves the label, global path and settings file unchanged.
+            fbd.Dispose()
             Exit Sub
         End If
         initialPath = fbd.SelectedPath
@@ -112,6 +113,7 @@ Xxx:
 
 Err_Renamed:
         objFileSystem = Nothing
+        If fbd IsNot Nothing Then fbd.Dispose()
         Select Case Err.Number
             Case 32755 'キャンセルされたとき
                 Exit Sub
