@@ -45,7 +45,7 @@ Public Class frmログイン
         Me.Icon = mdiMain.Icon
 
         Call Sub_土地家屋調査士コンボボックス設定()
-        Me.cmb土地家屋調査士.SelectedIndex = 0
+        If Me.cmb土地家屋調査士.Items.Count > 0 Then Me.cmb土地家屋調査士.SelectedIndex = 0
 
         Me.txtパスワード.Text = ""
 
