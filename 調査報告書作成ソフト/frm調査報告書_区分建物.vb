@@ -263,9 +263,14 @@ Partial Public Class frm調査報告書_区分建物
         numberRows = 12
         '項目No取得
         With spr報告書02_建物敷地.Sheets(0)
-            ' The new item number is one more than the number in the last row. For example, if the
-            ' last block is 3, the new block is 4.
-            intFromSNo = CInt(Val(.Cells(.RowCount - 1, 0).Text)) + 1
+            ' The new item takes the number of the block at the insertion row. At the end it is one
+            ' more than the number in the last row. For example, if the last block is 3, the new
+            ' block is 4.
+            If intCopy先Row < .RowCount Then
+                intFromSNo = CInt(Val(.Cells(intCopy先Row, 0).Text))
+            Else
+                intFromSNo = CInt(Val(.Cells(.RowCount - 1, 0).Text)) + 1
+            End If
             .AddRows(intCopy先Row, numberRows)
             Sub_SprRowsCopy(spr報告書02_建物敷地, 1, 0, intCopyRowCount, numberRows, intCopy先Row)
 
@@ -292,7 +297,11 @@ Partial Public Class frm調査報告書_区分建物
         With spr報告書02_専有部分.Sheets(0)
             ' Each unit item is a block of 13 rows. Numbering follows the same rule as the site
             ' blocks, which use 12 rows.
-            intFromSNo = CInt(Val(.Cells(.RowCount - 1, 0).Text)) + 1
+            If intCopy先Row < .RowCount Then
+                intFromSNo = CInt(Val(.Cells(intCopy先Row, 0).Text))
+            Else
+                intFromSNo = CInt(Val(.Cells(.RowCount - 1, 0).Text)) + 1
+            End If
             .AddRows(intCopy先Row, numberRows)
             Sub_SprRowsCopy(spr報告書02_専有部分, 1, 0, intCopyRowCount, numberRows, intCopy先Row)
 
