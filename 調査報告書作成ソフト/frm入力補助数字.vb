@@ -205,7 +205,7 @@ Friend Class frm入力補助数字
 
             Case Else
                 e.Handled = True
-                e.SuppressKeyPress = False
+                e.SuppressKeyPress = True
         End Select
     End Sub
 
