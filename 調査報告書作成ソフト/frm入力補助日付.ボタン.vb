@@ -378,10 +378,13 @@ Partial Friend Class frm入力補助日付
 
         '文字列を加工する
         If Disp_Type <> 1 Then
-            ' Strips a zero that follows the first two characters, "年" or "月". Example:
+            ' Strips a zero that follows a non-digit first two characters, "年" or "月". Example:
             ' "平成05年03月07日" becomes "平成5年3月7日". Disp_Type 1 skips this and keeps the zero-padded
             ' form.
-            P_日付 = P_日付.Replace(P_日付.Substring(0, 2) & "0", P_日付.Substring(0, 2) & "").Replace("年0", "年").Replace("月0", "月")
+            If Not (Char.IsDigit(P_日付, 0) And Char.IsDigit(P_日付, 1)) Then
+                P_日付 = P_日付.Replace(P_日付.Substring(0, 2) & "0", P_日付.Substring(0, 2) & "")
+            End If
+            P_日付 = P_日付.Replace("年0", "年").Replace("月0", "月")
             ' Drops the blank runs left for an unknown month or day. Example: "平成 5年 3月  日"
             ' becomes "平成 5年 3月日".
             P_日付 = P_日付.Replace("  月", "月").Replace("  日", "日")
