@@ -39,7 +39,7 @@ Friend Class frm入力補助時刻
 	Private Sub cmb時間_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles cmb時間.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		If KeyAscii >= 48 And KeyAscii <= 57 Then
-			If Len(cmb時間.Text) > 2 Then
+			If Len(cmb時間.Text) - cmb時間.SelectionLength >= 2 Then
 				KeyAscii = 0
 			End If
 		ElseIf KeyAscii = 46 Or KeyAscii = 8 Then
@@ -56,7 +56,7 @@ Friend Class frm入力補助時刻
 	Private Sub cmb分_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles cmb分.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		If KeyAscii >= 48 And KeyAscii <= 57 Then
-			If Len(cmb分.Text) > 2 Then
+			If Len(cmb分.Text) - cmb分.SelectionLength >= 2 Then
 				KeyAscii = 0
 			End If
 		ElseIf KeyAscii = 46 Or KeyAscii = 8 Then
@@ -92,7 +92,7 @@ Friend Class frm入力補助時刻
 	Private Sub cmd決定_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd決定.Click
 		Dim 時刻 As String
 
-		If CType(opt時間(0).Checked, Boolean) Then
+		If CType(opt時間(0).Checked, Boolean) Or cmb時間.Text = "" Then
 			時刻 = VB6.Format(cmb時間.Text, "00") & ":" & VB6.Format(cmb分.Text, "00")
 		Else
 			If cmb午前午後.Text = "午前" Then
@@ -180,7 +180,7 @@ Friend Class frm入力補助時刻
 
 		' Falls back to the current time when no usable time was passed in; otherwise the first
 		' two and last two characters become hours and minutes, e.g. "09:45" gives "09" and "45".
-		If Trim(G_貼付文字列) = "" Or (Len(G_貼付文字列) <> 5 And Mid(G_貼付文字列, 3) <> ":") Then
+		If Trim(G_貼付文字列) = "" Or (Len(G_貼付文字列) <> 5 Or Mid(G_貼付文字列, 3, 1) <> ":") Then
 			cmb時間.Text = VB6.Format(Hour(TimeOfDay), "00")
 			cmb分.Text = VB6.Format(Minute(TimeOfDay), "00")
 		Else
