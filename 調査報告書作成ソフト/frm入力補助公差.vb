@@ -43,6 +43,7 @@ Friend Class frm入力補助公差
 	End Sub
 
 	Private Sub cmd中止_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd中止.Click
+		G_FlgCancel = True
 		Me.Close()
 	End Sub
 
@@ -107,9 +108,9 @@ Friend Class frm入力補助公差
 	Private Sub cmd実測値_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd実測値.Click
 		frm入力補助数字.G_小数点表示 = True
 		G_貼付文字列 = txt実測値.Text
-		Call Sub_入力補助画面座標設定(Me, frm入力補助数字, cmd登記記録.Name)
+		Call Sub_入力補助画面座標設定(Me, frm入力補助数字, cmd実測値.Name)
 		frm入力補助数字.ShowDialog()
-		Call Sub_入力補助画面座標保持(Me, frm入力補助数字, cmd登記記録.Name)
+		Call Sub_入力補助画面座標保持(Me, frm入力補助数字, cmd実測値.Name)
 		frm入力補助数字.Dispose()
 		If Not G_FlgCancel Then
 			Dim nSt As String
