@@ -186,6 +186,7 @@ Partial Friend Class frm入力補助日付2
 		strg元号 = Strings.Left(str処理日, 2)
 
 		Select Case strg元号
+			Case "令和" : lngC = 2019
 			Case "平成" : lngC = 1989
 			Case "昭和" : lngC = 1926
 			Case "大正" : lngC = 1912
@@ -223,6 +224,7 @@ Partial Friend Class frm入力補助日付2
 		strg元号 = lbl元号.Text
 
 		Select Case strg元号
+			Case "令和" : lngC = 2019
 			Case "平成" : lngC = 1989
 			Case "昭和" : lngC = 1926
 			Case "大正" : lngC = 1912
