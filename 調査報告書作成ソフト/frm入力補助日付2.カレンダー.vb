@@ -335,9 +335,9 @@ Exit_Function:
 			str元号 = .Cells(e.Row, e.Column).Text
 		End With
 		
-		' The year count comes from lbl元号, not from the clicked cell. An era that is not listed
+		' The year count comes from the clicked cell. An era that is not listed
 		' leaves int_max at 0 and an empty year grid.
-		Select Case lbl元号.Text
+		Select Case str元号
 			Case "平成" : int_max = 99
 			Case "昭和" : int_max = 64
 			Case "大正" : int_max = 15
