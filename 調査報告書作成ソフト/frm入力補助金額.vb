@@ -9,7 +9,7 @@ Friend Class frm入力補助金額
 	''' </summary>
 	Private Sub cmdBS_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBS.Click
 		Dim ChangeValue As Decimal
-		If Len(txt補助.Text) > 1 Then
+		If Len(txt補助.Text) > 1 AndAlso IsNumeric(Microsoft.VisualBasic.Left(txt補助.Text, Len(txt補助.Text) - 1)) Then
 			ChangeValue = CDec(Microsoft.VisualBasic.Left(txt補助.Text, Len(txt補助.Text) - 1))
 		Else
 			ChangeValue = 0
@@ -69,7 +69,7 @@ Friend Class frm入力補助金額
 		' Button digits are appended to the shown text, so "1,234" plus "000" gives 1,234,000. A
 		' press that would exceed the ceiling leaves the old value.
 		ChangeValue = CDec(txt補助.Text & strNum)
-		If ChangeValue > 10000000000# Then
+		If Math.Abs(ChangeValue) >= 10000000000# Then
 			ChangeValue = CDec(txt補助.Text)
 		End If
 		txt補助.Text = Microsoft.VisualBasic.Compatibility.VB6.Format(ChangeValue, "#,###,###,##0")
