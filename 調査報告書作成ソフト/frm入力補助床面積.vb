@@ -250,7 +250,7 @@ Friend Class frm入力補助床面積
 
     Private Sub Sub_Spread右クリック()
         Dim Appositionct As Point
-        Dim ContextMenuS As New ContextMenuStrip
+        Static ContextMenuS As New ContextMenuStrip
 
         With spr床面積.Sheets(0)
             ' Keeps the clicked cell selected so that クリア, which clears GetSelection(0), acts on
@@ -800,10 +800,10 @@ Friend Class frm入力補助床面積
 
         Try
             blnBui = False
-            ' chk階部分 is hidden in the designer. While it is hidden, blnBui stays False and the
-            ' full rebuild below always runs.
-            If chk階部分.Visible Then
-                If chk階部分.Checked Then
+            ' rad階部分 is shown only for unit buildings with 専有部分. While it is hidden, blnBui stays
+            ' False and the full rebuild below always runs.
+            If rad階部分.Visible Then
+                If rad階部分.Checked Then
                     blnBui = True
                 End If
             End If
