@@ -211,7 +211,12 @@ Partial Public Class frm調査報告書_土地
                                            MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question)
 
                         ' Yes opens the existing output and skips regeneration. No falls through
-                        ' and rebuilds it. Cancel does nothing.
+                        ' and rebuilds it. Cancel returns without output.
+                        If dlgResult <> MsgBoxResult.No Then
+                            appExcel.Quit()
+                            Call Sub_MRComObject(wbkBook)
+                            Call Sub_MRComObject(appExcel)
+                        End If
                         If dlgResult = MsgBoxResult.Yes Then
                             Dim p As Process
                             p = Process.Start(strSaveFolder)
@@ -240,6 +245,9 @@ Partial Public Class frm調査報告書_土地
                             wbkFile = Nothing
                             Exit Sub
                         ElseIf dlgResult = MsgBoxResult.Cancel Then
+                            appExcel.Quit()
+                            Call Sub_MRComObject(wbkBook)
+                            Call Sub_MRComObject(appExcel)
                             Exit Sub
                         End If
                     End If
@@ -453,6 +461,8 @@ Partial Public Class frm調査報告書_土地
                     ' A failed export is reported here and does not reach the outer handlers. The
                     ' intermediate workbook is still deleted below.
                     Call Sub_出力エラー("PDF出力", "調査報告書", Err, strSaveFolder)
+                    oSheet.Close(SaveChanges:=False)
+                    oExcelApp.Quit()
                 Finally
                     'オブジェクトを開放する
                     Call Sub_MRComObject(oSheet)
@@ -504,6 +514,19 @@ Partial Public Class frm調査報告書_土地
                 frmWait.Close()
             End If
 
+            If wbkFile IsNot Nothing Then
+                Try
+                    wbkFile.Close(SaveChanges:=False)
+                Catch
+                End Try
+            End If
+            If appExcel IsNot Nothing Then
+                Try
+                    appExcel.Quit()
+                Catch
+                End Try
+            End If
+
             Me.Enabled = True
             Me.Activate()
 
@@ -536,6 +559,19 @@ Partial Public Class frm調査報告書_土地
         Catch ex As Exception
             If flgPrint2 Then
                 frmWait.Close()
+            End If
+
+            If wbkFile IsNot Nothing Then
+                Try
+                    wbkFile.Close(SaveChanges:=False)
+                Catch
+                End Try
+            End If
+            If appExcel IsNot Nothing Then
+                Try
+                    appExcel.Quit()
+                Catch
+                End Try
             End If
 
             Me.Enabled = True
