@@ -256,7 +256,7 @@ Partial Public Class frm調査報告書_土地
                         ' Each extra heir copies the 7-row heir entry at rows 34-40 of this block.
                         For k = 2 To roww
                             mySht.Range(CStr(34 + (j - 1) * 14 + P_追加行数) & ":" & CStr(40 + (j - 1) * 14 + P_追加行数)).Copy()
-                            mySht.Range(CStr(34 + (j - 1) * 14 + P_追加行数) & ":" & CStr(41 + (j - 1) * 14 + P_追加行数)).Insert()
+                            mySht.Range(CStr(34 + (j - 1) * 14 + P_追加行数) & ":" & CStr(40 + (j - 1) * 14 + P_追加行数)).Insert()
                         Next
                     End If
                     ' The loop bound is read once on entry, so resetting roww below does not
