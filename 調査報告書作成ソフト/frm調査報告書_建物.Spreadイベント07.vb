@@ -530,7 +530,7 @@ Partial Public Class frm調査報告書_建物
         rh.TextOrientation = FarPoint.Win.TextOrientation.TextTopDown
         rh.WordWrap = True  ' WordWrap を有効
 
-        For i As Integer = 0 To sprWork.Sheets(sheetIdx).RowCount - 1
+        For i As Integer = Math.Max(Row, 0) To Row2
             sprWork.Sheets(sheetIdx).RowHeader.Rows(i).Renderer = rh
         Next
 
