@@ -104,11 +104,16 @@ Partial Public Class frm調査報告書_建物
 
         Sub_入力支援座標設定(Int入力支援Type.数字)
         With 調査報告書作成ソフト.frm入力補助数字
-            G_貼付文字列 = wk_str
+            If P_住所入力 = True Then
+                G_貼付文字列 = ""
+            Else
+                G_貼付文字列 = wk_str
+            End If
             .G_小数点表示 = True
             .ShowDialog()
             .Dispose()
         End With
+        If G_FlgCancel = True Then Exit Sub
 
         ' The append flag set for address input also applies here and is reset after one use.
         If P_住所入力 = True Then
