@@ -152,6 +152,8 @@ Partial Public Class frm調査報告書_建物
         objSpr1.Cells(1, 4).Value = False
         objSpr1.Cells(1, 6).Value = False
         objSpr1.Cells(1, 8).Text = ""
+        objSpr1.Cells(0, 12).Value = False
+        objSpr1.Cells(1, 12).Value = False
         '残りの行をコピー
         For i1 = 2 To 3
             objSpr1.CopyRange(0, 0, (i1 - 1) * 2, 0, 2, objSpr1.ColumnCount, False)
@@ -170,6 +172,7 @@ Partial Public Class frm調査報告書_建物
         objSpr2.Cells(0, 5).Text = ""
         objSpr2.Cells(0, 6).Text = ""
         objSpr2.Cells(0, 7).Text = ""
+        objSpr2.Cells(0, 8).Text = ""
         objSpr2.Cells(0, 9).Text = ""
         objSpr2.Cells(0, 10).Text = ""
         '残りの行をコピー
