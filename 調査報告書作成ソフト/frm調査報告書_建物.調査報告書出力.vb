@@ -91,9 +91,11 @@ Partial Public Class frm調査報告書_建物
                     ' opens the earlier PDF and returns, No goes on to overwrite it, and Cancel
                     ' returns without output.
                     If dr = MsgBoxResult.Yes Then
+                        Call Sub_OfficeClose(objExcel, objBook, objSheet)
                         Process.Start(SavePDFName)
                         Exit Sub
                     ElseIf dr = MsgBoxResult.Cancel Then
+                        Call Sub_OfficeClose(objExcel, objBook, objSheet)
                         Exit Sub
                     End If
                 End If
@@ -114,6 +116,7 @@ Partial Public Class frm調査報告書_建物
                         objBook = Nothing
                         Exit Sub
                     ElseIf dr = MsgBoxResult.Cancel Then
+                        Call Sub_OfficeClose(objExcel, objBook, objSheet)
                         Exit Sub
                     End If
                 End If
@@ -276,6 +279,7 @@ Partial Public Class frm調査報告書_建物
                 Dim objBooks_PDF As Object
                 Dim objBook_PDF As Object
                 Dim objSheet_PDF As Object
+                Dim flgPDF出力済 As Boolean = False
                 objExcel_PDF = CreateObject("Excel.Application")
                 objExcel_PDF.DisplayAlerts = False
                 objBooks_PDF = objExcel_PDF.Workbooks
@@ -285,6 +289,7 @@ Partial Public Class frm調査報告書_建物
                     ' Type 0 is PDF and Quality 0 is standard quality.
                     objBook_PDF.ExportAsFixedFormat(Type:=0, Filename:=SavePDFName, Quality:=0, _
                             IncludeDocProperties:=True, IgnorePrintAreas:=False, OpenAfterPublish:=False)
+                    flgPDF出力済 = True
 
                     objBook_PDF.Save()
 
@@ -328,7 +333,9 @@ Partial Public Class frm調査報告書_建物
                 System.IO.File.Delete(SaveFileName)
 
                 'PDFファイルを開く
-                Dim Pro As System.Diagnostics.Process = Process.Start(SavePDFName)
+                If flgPDF出力済 Then
+                    Dim Pro As System.Diagnostics.Process = Process.Start(SavePDFName)
+                End If
             Else
                 ' In normal mode Excel is left open for the user. The references are dropped
                 ' without quitting or closing the book.
