@@ -69,6 +69,7 @@ Partial Public Class frm調査報告書_建物
             strWareki = strWareki.Replace("大正0", "大正" & ChrW(12288))
             strWareki = strWareki.Replace("昭和0", "昭和" & ChrW(12288))
             strWareki = strWareki.Replace("平成0", "平成" & ChrW(12288))
+            strWareki = strWareki.Replace("令和0", "令和" & ChrW(12288))
             strWareki = strWareki.Replace("年0", "年" & ChrW(12288))
             strWareki = strWareki.Replace("月0", "月" & ChrW(12288))
 
