@@ -257,8 +257,13 @@ Partial Public Class frm調査報告書_建物
 
                 End If
             Next idx
-            ' The bottom edge of the last written cause row gets a medium border.
-            Sub_ExcelBorder(mySht, InsRow + cnt - 1, 2, InsRow + cnt - 1, 41, 9, 1, -4138)
+            ' The bottom edge of the last written cause row, or of the one blank row left when
+            ' there is none, gets a medium border.
+            If cnt > 0 Then
+                Sub_ExcelBorder(mySht, InsRow + cnt - 1, 2, InsRow + cnt - 1, 41, 9, 1, -4138)
+            ElseIf P_章省略 = False Then
+                Sub_ExcelBorder(mySht, InsRow, 2, InsRow, 41, 9, 1, -4138)
+            End If
 
             '履歴管理のための出力行数調整
             If cnt = 0 And P_章省略 = True Then
