@@ -419,10 +419,10 @@ Partial Public Class frm調査報告書_建物
                 sheet.Cells(intRow1, intCol1).Text = stringBuilder1.ToString().TrimEnd()
                 sheet.Cells(intRow2, intCol2).Text = stringBuilder2.ToString().TrimEnd()
 
-                ' Integer.MaxValue is the default, meaning no third cell. Otherwise the text after
-                ' the first tab must convert to Decimal or CDec throws.
+                ' Integer.MaxValue is the default, meaning no third cell. Otherwise the text split
+                ' off after the vertical tab must convert to Decimal or CDec throws.
                 If intRow3 <> Integer.MaxValue And intCol3 <> Integer.MaxValue Then
-                    sheet.Cells(intRow3, intCol3).Value = CDec(Mid(G_貼付文字列, InStr(G_貼付文字列, vbTab) + 1))
+                    sheet.Cells(intRow3, intCol3).Value = CDec(str面積)
                 End If
             End If
 
