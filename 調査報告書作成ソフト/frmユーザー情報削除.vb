@@ -81,7 +81,6 @@ Public Class frmユーザー情報削除
                 MsgBox("パスワードが間違っています", MsgBoxStyle.Information)
                 Exit Sub
             End If
-            Me.Close()
             If MsgBox("この資格者を削除しますか？" & vbCr & _
                   "削除したユーザー情報を元に戻すことはできません。" & vbCr & _
                   "また、削除したユーザーによる登録済みの調査報告書は" & vbCr & _
@@ -99,6 +98,7 @@ Public Class frmユーザー情報削除
             Sub_土地家屋調査士コンボボックス設定()
             cmb土地家屋調査士.SelectedIndex = -1
             txtパスワード.Text = ""
+            Me.Close()
 
         Catch ex As Exception
             MsgBox("cmd選択_Click" & vbCrLf & Err.Number & ":" & Err.Description, MsgBoxStyle.Exclamation)
