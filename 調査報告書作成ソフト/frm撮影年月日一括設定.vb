@@ -74,6 +74,7 @@ Public Class frm撮影年月日一括設定
             & " WHERE ID = " & G_選択土地家屋調査士 _
             & " AND 報告書番号 = '" & Replace(frm画像登録.G_報告書番号, "'", "''") & "'"
         End If
+        If sql文 = "" Then Exit Sub
         Call Fun_ExcuteNonQuery(sql文)
         MsgBox("撮影年月日を変更しました", MsgBoxStyle.OkOnly Or MsgBoxStyle.Information)
         Me.Close()
