@@ -315,7 +315,7 @@ Public Class frm入力補助報告書文章
 	Private Sub sprList_LeaveCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.LeaveCellEventArgs) Handles sprList.LeaveCell
 		Dim intIdx As Integer
 		
-		If e.NewRow < 1 Then Exit Sub
+		If e.NewRow < 0 Then Exit Sub
 		
 		If chk複数選択.CheckState = System.Windows.Forms.CheckState.Unchecked Then
 			txt内容.Text = ""
@@ -374,8 +374,8 @@ Public Class frm入力補助報告書文章
 	End Sub
 	
 	''' <summary>
-	''' Persists the grid order by deleting every row for the key and reinserting rows as 枝番 1..n in
-	''' grid order. For example, rows holding 1, 3, 7 become 1, 2, 3. The delete must come first, or
+	''' Persists the grid order by deleting the key's rows up to the grid's highest 枝番 and reinserting
+	''' rows as 枝番 1..n in grid order. For example, rows holding 1, 3, 7 become 1, 2, 3. The delete must come first, or
 	''' the reinserted numbers would collide with the old ones.
 	''' </summary>
 	Private Sub Sub_内容リスト登録()
@@ -384,16 +384,24 @@ Public Class frm入力補助報告書文章
 		Dim strTxt As String
 		Dim ret As Integer
 		
+		Dim intMaxID As Integer = 0
+		With sprList.Sheets(0)
+			For intI = 0 To .RowCount - 1
+				If CInt(.Cells(intI, 2).Text) > intMaxID Then intMaxID = CInt(.Cells(intI, 2).Text)
+			Next
+		End With
 		'一旦全件削除
 		SQLArray.Clear()
 		SQLArray.Add("DELETE * FROM 入力補助文章 WHERE " & _
 					"種類 = '" & Replace(G_種類, "'", "''") & "'AND " & _
 					"章 = " & G_章 & " AND " & _
-					"項目 = '" & Replace(G_項目, "'", "''") & "'")
+					"項目 = '" & Replace(G_項目, "'", "''") & "' AND " & _
+					"枝番 <= " & intMaxID.ToString)
 		
 		With sprList.Sheets(0)
 			For intI = 0 To .RowCount - 1
 				strTxt = .Cells(intI, 3).Text
+				.Cells(intI, 2).Text = (intI + 1).ToString
 				SQLArray.Add("INSERT INTO 入力補助文章 (種類, 章, 項目, 枝番, 内容) VALUES (" & _
 						"'" & Replace(G_種類, "'", "''") & "', " & G_章.ToString & ", " & _
 						"'" & Replace(G_項目, "'", "''") & "', " & (intI + 1).ToString & ", " & _
