@@ -236,7 +236,7 @@ Partial Public Class frm調査報告書_区分建物
                             Case 18
                                 項目 = "現地の状況　申請建物の状況　床面積　出窓"
                             Case 27
-                                項目 = "現地の状況　申請建物の状況　床面積　その他"
+                                項目 = "現地の状況　申請建物の状況　床面積　その他　報告事項"
                         End Select
                 End Select
                 章 = 7
