@@ -224,8 +224,8 @@ Partial Public Class frm調査報告書_区分建物
                 For j = (i + 1) To 3
                     Call Sub_項目挿入_02敷地(.RowCount)
                 Next j
-                If Val(txt02専有部分数.Text) < 3 Then
-                    Me.txt02敷地数.Text = (ROW_02専有部分.種類).GetHashCode.ToString
+                If Val(txt02敷地数.Text) < 3 Then
+                    Me.txt02敷地数.Text = "3"
                 End If
             End With
 
