@@ -89,9 +89,11 @@ Partial Public Class frm調査報告書_区分建物
 
                             Case vbYes
                                 TukisyoObj = System.Diagnostics.Process.Start(strFilePathPDF)
+                                Call Sub_OfficeClose(objExcel, objBook, objWS調査報告書)
                                 Exit Sub
 
                             Case vbCancel
+                                Call Sub_OfficeClose(objExcel, objBook, objWS調査報告書)
                                 Exit Sub
 
                         End Select
@@ -112,6 +114,7 @@ Partial Public Class frm調査報告書_区分建物
                                 Exit Sub
 
                             Case vbCancel
+                                Call Sub_OfficeClose(objExcel, objBook, objWS調査報告書)
                                 Exit Sub
 
                         End Select
@@ -317,6 +320,7 @@ Partial Public Class frm調査報告書_区分建物
                     xlBooks = xlApp.Workbooks
                     xlBook = xlBooks.Open(strFilePath調査報告書)
                     xlSheet = xlBook.Sheets
+                    Dim flgExportOK As Boolean = True
 
                     Try
                         ' Type 0 exports PDF and Quality 0 is standard quality. Print areas from
@@ -345,8 +349,9 @@ Partial Public Class frm調査報告書_区分建物
                         End If
 
                     Catch ex As Exception
-                        ' The error is only reported here. Execution continues to the deletion and
-                        ' opening below.
+                        ' The error is only reported here. Execution continues to the deletion
+                        ' below, and the PDF is not opened.
+                        flgExportOK = False
                         Call Sub_出力エラー("PDF出力", "調査報告書", Err, strFilePathPDF)
                     Finally
                         Call Sub_OfficeClose(xlApp, xlBook, xlSheet)
@@ -362,7 +367,7 @@ Partial Public Class frm調査報告書_区分建物
                     ' Only the PDF is kept; the working workbook is always removed in this mode.
                     File.Delete(strFilePath調査報告書)
 
-                    TukisyoObj = System.Diagnostics.Process.Start(strFilePathPDF)
+                    If flgExportOK Then TukisyoObj = System.Diagnostics.Process.Start(strFilePathPDF)
 
                 Else
 
