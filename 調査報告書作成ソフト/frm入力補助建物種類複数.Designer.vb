@@ -444,7 +444,7 @@
 		Me.SheetView1.Cells.Get(20, 0).StyleName = "Color670634244590362500000"
 		Me.SheetView1.Cells.Get(20, 0).Value = "け"
 		Me.SheetView1.Cells.Get(21, 0).Value = "鶏舎"
-		Me.SheetView1.Cells.Get(22, 0).Value = "競技場"
+		Me.SheetView1.Cells.Get(22, 0).Value = "競馬場"
 		Me.SheetView1.Cells.Get(23, 0).Value = "劇場"
 		Me.SheetView1.Cells.Get(24, 0).Value = "研究所"
 		Me.SheetView1.Cells.Get(25, 0).StyleName = "Color670634244590362500000"
