@@ -106,7 +106,7 @@ Partial Public Class frm調査報告書_区分建物
                 End If
 
                 If XSTR_cnt <> 0 Then
-                    If i > 0 Then
+                    If xGYO2 > 0 Then
                         ' Draws the thin separator on the top edge of each later block's first
                         ' row. The first block keeps the template's own top edge.
                         Call Sub_ExcelBorder(mySht, xGYO + xGYO2 - 1 + 2 - 1, 2, xGYO + xGYO2 - 1 + 2 - 1, XCOL_終了, 8, 1, 2)
@@ -179,7 +179,11 @@ Partial Public Class frm調査報告書_区分建物
 
             ' Excel constants: edge 8 = top, 9 = bottom, line style 1 = continuous, weight 2 =
             ' thin, -4138 = medium.
-            Call Sub_ExcelBorder(mySht, xGYO + xGYO2 - 1, 2, xGYO + xGYO2 - 1, XCOL_終了, 9, 1, -4138)    '最終罫線（太線）
+            If xGYO2 > 0 Then
+                Call Sub_ExcelBorder(mySht, xGYO + xGYO2 - 1, 2, xGYO + xGYO2 - 1, XCOL_終了, 9, 1, -4138)    '最終罫線（太線）
+            ElseIf P_章省略 = False Then
+                Call Sub_ExcelBorder(mySht, xGYO + 6 - 1, 2, xGYO + 6 - 1, XCOL_終了, 9, 1, -4138)    '最終罫線（太線）
+            End If
 
 
             '頁数再計算-------------------------------------------------------------------------------
@@ -270,7 +274,9 @@ Partial Public Class frm調査報告書_区分建物
             xGYO = 67 + P_追加行数
             ' The registration-cause fixed rows assume P_追加行数 already includes every shift from
             ' the owner section.
-            Call Sub_ExcelBorder(mySht, 65 + P_追加行数, 2, 65 + P_追加行数, XCOL_終了, 8, 1, -4138)    '罫線（太線）
+            If P_章省略 = False OrElse Array.IndexOf(I_Cell, True) >= 0 Then
+                Call Sub_ExcelBorder(mySht, 65 + P_追加行数, 2, 65 + P_追加行数, XCOL_終了, 8, 1, -4138)    '罫線（太線）
+            End If
             For i = 0 To .RowCount - 1
                 If .GetText(i, 0).TrimEnd <> "" OrElse .GetText(i, 1).TrimEnd <> "" OrElse .GetText(i, 2).TrimEnd <> "" Then
                     W_TEXT = ""
@@ -289,7 +295,11 @@ Partial Public Class frm調査報告書_区分建物
 
             Next
 
-            Call Sub_ExcelBorder(mySht, xGYO + xGYO2 - 1, 2, xGYO + xGYO2 - 1, XCOL_終了, 9, 1, -4138)    '最終罫線（太線）
+            If xGYO2 > 0 Then
+                Call Sub_ExcelBorder(mySht, xGYO + xGYO2 - 1, 2, xGYO + xGYO2 - 1, XCOL_終了, 9, 1, -4138)    '最終罫線（太線）
+            ElseIf P_章省略 = False Then
+                Call Sub_ExcelBorder(mySht, xGYO, 2, xGYO, XCOL_終了, 9, 1, -4138)    '最終罫線（太線）
+            End If
 
             '頁数再計算-------------------------------------------------------------------------------
             If xGYO2 = 0 And P_章省略 = True Then
