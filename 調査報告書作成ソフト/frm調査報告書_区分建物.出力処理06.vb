@@ -46,7 +46,7 @@ Partial Public Class frm調査報告書_区分建物
                     mySht.Range((111 + P_追加行数).ToString & ":" & (111 + P_追加行数).ToString).Insert()
                     Call Sub_ExcelBorder(mySht, 111 + P_追加行数, 2, 111 + P_追加行数, 36, 9, 1, 2)
                 Next
-                Call Sub_ExcelBorder(mySht, 111 + P_追加行数, 2, 111 + P_追加行数, 36, 9, 1, -4138)
+                Call Sub_ExcelBorder(mySht, 110 + (myCol - 4) + P_追加行数, 2, 110 + (myCol - 4) + P_追加行数, 36, 9, 1, -4138)
             ElseIf myCol = 0 Then
                 ' Row 110 is kept, so only three rows are deleted, matching the −3 offset below.
                 Ti_Top = 107 + P_追加行数
