@@ -230,6 +230,7 @@ Partial Public Class frm調査報告書_区分建物
         ' Added on every EditModeOn and removed on EditModeOff. The two must stay paired, or a
         ' reused editing control would run spr報告書_KeyDown once per extra subscription.
         AddHandler spr.EditingControl.KeyDown, AddressOf spr報告書_KeyDown
+        P_処理対象SPR = spr.Name
     End Sub
 
     Private Sub spr報告書01_登記の目的_LeaveCell(sender As Object, e As LeaveCellEventArgs) Handles spr報告書01_登記の目的.LeaveCell
@@ -286,7 +287,7 @@ Partial Public Class frm調査報告書_区分建物
                             e.NewColumn = 11
                         End If
                     Case 1
-                        If e.Column < 0 Then
+                        If e.Column <= 0 Then
                             e.NewRow = 1  '２行目
                             e.NewColumn = 4
                         ElseIf e.Column >= 11 Then
