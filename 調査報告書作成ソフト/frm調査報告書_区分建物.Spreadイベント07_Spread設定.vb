@@ -131,7 +131,7 @@ Select_typeCol_3_d:
                         Else
                             intPlace = 0
                             For ii As Integer = Row To sprWork.Sheets(0).RowCount - 1
-                                If CInt(Val(sprWork.Sheets(0).GetText(ii, 1))) = 24 Then
+                                If CInt(Val(sprWork.Sheets(0).GetText(ii, 1))) = typeCol Then
                                     intPlace += 1
                                 Else
                                     Exit For
@@ -141,14 +141,14 @@ Select_typeCol_3_d:
                         End If
                         Exit Select
                     Case 23, 24
-                        ' Same test as items 9 and 10, but it sets the 項目削除 flag instead of the
-                        ' row-deletion flag.
+                        ' Same column 4 test as items 9 and 10, but it counts every second row holding
+                        ' 23 or 24 and sets the 項目削除 flag instead of the row-deletion flag.
                         If CInt(Val(sprWork.Sheets(0).GetText(Row, 4))) > 1 Then
                             typeFlg_項目削除 = True
                         Else
                             intPlace = 0
-                            For ii As Integer = Row To sprWork.Sheets(0).RowCount - 1
-                                If CInt(Val(sprWork.Sheets(0).GetText(ii, 1))) = 24 Then
+                            For ii As Integer = Row To sprWork.Sheets(0).RowCount - 1 Step 2
+                                If CInt(Val(sprWork.Sheets(0).GetText(ii, 1))) = 23 OrElse CInt(Val(sprWork.Sheets(0).GetText(ii, 1))) = 24 Then
                                     intPlace += 1
                                 Else
                                     Exit For
@@ -616,7 +616,7 @@ Select_typeCol_4:
         rnd = New FarPoint.Win.Spread.CellType.EnhancedRowHeaderRenderer
         rnd.TextOrientation = FarPoint.Win.TextOrientation.TextTopDown
         rnd.WordWrap = True
-        For ii = 0 To sprWork.Sheets(sheetIdx).RowCount - 1
+        For ii = Math.Max(Row, 0) To Row2
             sprWork.Sheets(sheetIdx).RowHeader.Rows(ii).Renderer = rnd
         Next
     End Sub
