@@ -287,11 +287,16 @@ Partial Public Class frm調査報告書_区分建物
 
         Call Sub_入力支援座標設定(Int入力支援Type.数字)
         With frm入力補助数字
-            G_貼付文字列 = strTmp
+            If P_住所入力 = True Then
+                G_貼付文字列 = "" '値を置き換えるため値クリア
+            Else
+                G_貼付文字列 = strTmp
+            End If
             .G_小数点表示 = True
             .ShowDialog()
             .Dispose()
         End With
+        If G_FlgCancel = True Then Exit Sub
 
 
         '住所入力モードなら 値を置き換えない
