@@ -133,11 +133,13 @@ Module modMain
         Do While Not EOF(intFno)
             strLine = LineInput(intFno)
             ' Only these headers are read. The [事件管理台帳H] and [事件管理台帳W] pairs that Sub_設定ファイル書込
-            ' writes are skipped here.
+            ' writes are read here as well.
             Select Case strLine
                 Case "[DBPATH]"
                     If Not EOF(intFno) Then
                         strLine = LineInput(intFno)
+                    Else
+                        strLine = ""
                     End If
                     If strLine <> "" Then
                         G_DBPath = strLine
@@ -145,6 +147,8 @@ Module modMain
                 Case "[BKPATH]"
                     If Not EOF(intFno) Then
                         strLine = LineInput(intFno)
+                    Else
+                        strLine = ""
                     End If
                     If strLine <> "" Then
                         G_DBバックアップパス = strLine
@@ -152,6 +156,8 @@ Module modMain
                 Case "[画像選択パス]"
                     If Not EOF(intFno) Then
                         strLine = LineInput(intFno)
+                    Else
+                        strLine = ""
                     End If
                     If strLine <> "" Then
                         G_画像選択パス = strLine
@@ -159,6 +165,8 @@ Module modMain
                 Case "[メインH]"
                     If Not EOF(intFno) Then
                         strLine = LineInput(intFno)
+                    Else
+                        strLine = ""
                     End If
                     If strLine <> "" Then
                         ' Val reads only a leading number, so a line without one gives 0, which
@@ -173,6 +181,8 @@ Module modMain
                 Case "[メインW]"
                     If Not EOF(intFno) Then
                         strLine = LineInput(intFno)
+                    Else
+                        strLine = ""
                     End If
                     If strLine <> "" Then
                         G_メインW = CInt(Val(strLine))
@@ -183,6 +193,8 @@ Module modMain
                 Case "[受託事件一覧H]"
                     If Not EOF(intFno) Then
                         strLine = LineInput(intFno)
+                    Else
+                        strLine = ""
                     End If
                     If strLine <> "" Then
                         G_受託事件一覧H = CInt(Val(strLine))
@@ -193,12 +205,32 @@ Module modMain
                 Case "[受託事件一覧W]"
                     If Not EOF(intFno) Then
                         strLine = LineInput(intFno)
+                    Else
+                        strLine = ""
                     End If
                     If strLine <> "" Then
                         G_受託事件一覧W = CInt(Val(strLine))
                     End If
                     If G_受託事件一覧W < 14850 Then
                         G_受託事件一覧W = 14850
+                    End If
+                Case "[事件管理台帳H]"
+                    If Not EOF(intFno) Then
+                        strLine = LineInput(intFno)
+                    Else
+                        strLine = ""
+                    End If
+                    If strLine <> "" Then
+                        G_事件管理台帳H = CInt(Val(strLine))
+                    End If
+                Case "[事件管理台帳W]"
+                    If Not EOF(intFno) Then
+                        strLine = LineInput(intFno)
+                    Else
+                        strLine = ""
+                    End If
+                    If strLine <> "" Then
+                        G_事件管理台帳W = CInt(Val(strLine))
                     End If
             End Select
         Loop
@@ -213,6 +245,7 @@ ErrorExit:
             Exit Sub
         End If
         MsgBox("エラー発生" & vbCr & "エラー番号：" & Str(Err.Number))
+        If intFno <> 0 Then FileClose(intFno)
 
     End Sub
 
@@ -266,7 +299,7 @@ ErrorExit:
     ''' </summary>
     Private Function Fun_資格者存在判定(ByVal strDBPath As String) As Boolean
 
-        Dim dbData As DAO.Database
+        Dim dbData As DAO.Database = Nothing
         Dim blnExists As Boolean = False
 
         Try
@@ -276,6 +309,7 @@ ErrorExit:
             rsData.Close()
             dbData.Close()
         Catch ex As Exception
+            If dbData IsNot Nothing Then dbData.Close()
         End Try
 
         Return blnExists
@@ -394,7 +428,7 @@ ErrorExit:
     ''' </summary>
     Private Function Fun_不動産MDBチェック(ByVal strFilePath As String) As Boolean
 
-        Dim dbData As DAO.Database
+        Dim dbData As DAO.Database = Nothing
         Dim blnResult As Boolean
         Dim intCount As Integer = 0
         blnResult = True
@@ -415,7 +449,9 @@ ErrorExit:
                     MsgBox("選択したファイルは調査報告書作成ソフトのデータベースではありません。もう一度ご確認の上選択して下さい。")
                     blnResult = False
                 End If
+                dbData.Close()
             Catch ex As Exception
+                If dbData IsNot Nothing Then dbData.Close()
                 MsgBox("選択したデータベースファイルへの接続に失敗しました。もう一度ご確認の上選択して下さい。")
                 blnResult = False
             End Try
