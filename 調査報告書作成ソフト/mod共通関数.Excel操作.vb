@@ -211,14 +211,14 @@ Partial Module mod共通関数
                 If str地域名 = "" Then
                     str所在 = str1文字
                 Else
-                    str所在 = str1文字 & "、" & str地域名
+                    str所在 = str1文字 & str区切文字 & str地域名
                 End If
                 lngPos_banchi_S = VB.InStr(str所在, "番")
                 If lngPos_banchi_S > 0 Then
                     For lngCnt_fori = lngPos_banchi_S - 1 To 1 Step -1
                         str1文字 = VB.Mid(str所在, lngCnt_fori, 1)
                         If VB.InStr("１２３４５６７８９０", str1文字) = 0 Then
-                            str地域名 = VB.Mid(str所在, lngCnt_fori + 1) & str2
+                            str地域名 = VB.Mid(str所在, lngCnt_fori + 1)
                             str所在 = VB.Left(str所在, lngCnt_fori)
                             str2 = ""
                             Exit For
