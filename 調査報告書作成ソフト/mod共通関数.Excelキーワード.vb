@@ -136,6 +136,7 @@ Partial Module mod共通関数
             Sub_MRComObject(objExcelBookSheet)
 
         Next
+        Sub_MRComObject(objExcelBookSheets)
 
     End Sub
 
