@@ -12,16 +12,11 @@ Partial Module mod共通関数
     'WordのItem項目削除
     Public Sub Sub_WordItem削除(ByVal objWordDoc As Object, ByVal prmItem名 As String)
 
-        Dim appWord As Object
-
         If objWordDoc Is Nothing Or prmItem名 = "" Then Exit Sub
 
         ' An absent shape is skipped so Item does not fail.
         If Fun_WordItem名存在チェック(objWordDoc, prmItem名) = False Then Exit Sub
-        appWord = objWordDoc.Application
-        appWord.ActiveDocument.Shapes.Item(prmItem名).Select()
-        appWord.Selection.ShapeRange.Delete()
-        appWord = Nothing
+        objWordDoc.Shapes.Item(prmItem名).Delete()
 
     End Sub
 
@@ -32,6 +27,7 @@ Partial Module mod共通関数
 
         Dim blnFound As Boolean
         Dim blnStatus As Boolean
+        Dim blnReplaced As Boolean = False
         Dim strDropX As String = ""
         Dim strSub(0) As String
         Dim k As Integer
@@ -57,9 +53,10 @@ Partial Module mod共通関数
         Do While blnStatus = True
             For k = LBound(strSub) To UBound(strSub)
                 blnStatus = SeekAndDropOnce(objWordDoc, strTarget, strSub(k), blnFound)
+                blnReplaced = blnReplaced Or blnStatus
             Next k
         Loop
-        Return False
+        Return blnReplaced
 
     End Function
 
