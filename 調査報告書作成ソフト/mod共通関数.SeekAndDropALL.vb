@@ -8,6 +8,7 @@ Partial Module mod共通関数
         ' characters so each piece keeps some text.
         Dim strHit As String
         Dim flgEnd As Boolean
+        Dim flgAnyHit As Boolean = False
 
         Dim strRange As String
         Dim WordApp As Object
@@ -66,6 +67,7 @@ Partial Module mod共通関数
                     If .Execute = True Then
 
                         FlgHit = True
+                        flgAnyHit = True
                     Else
                         FlgHit = False
                     End If
@@ -238,6 +240,7 @@ Partial Module mod共通関数
             WordApp.HomeKey(Unit:=6)
         End If
 
+        FlgHit = FlgHit Or flgAnyHit
         Return FlgHit
 
     End Function
