@@ -58,6 +58,9 @@ Partial Module mod共通関数
                         Case 9
                             dblFontHSize = 10.5
                             dblWordH = intSingleRowLen * 1.4 / 2
+                        Case Else
+                            dblFontHSize = 12
+                            dblWordH = intSingleRowLen * 1.6 / 2
                     End Select
                 End If
 
