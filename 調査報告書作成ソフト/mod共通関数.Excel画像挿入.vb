@@ -23,16 +23,19 @@ Partial Module mod共通関数
         Dim dbl高さ As Double
         Dim dbl幅 As Double
         Dim pic As New PictureBox
-        Dim fs As FileStream
+        Dim fs As FileStream = Nothing
+        Dim cln As Image = Nothing
 
 
         ' A missing file returns silently and leaves the sheet unchanged.
         If Not System.IO.File.Exists(strPath) Then Exit Sub
-        fs = New FileStream(strPath, FileMode.Open)
+        Try
+        fs = New FileStream(strPath, FileMode.Open, FileAccess.Read)
         pic.Image = Image.FromStream(fs)
         Application.DoEvents()
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetImage(pic.Image.Clone)
+        cln = CType(pic.Image.Clone, Image)
+        My.Computer.Clipboard.SetImage(cln)
 
         System.Threading.Thread.Sleep(1000)
         Application.DoEvents()
@@ -78,10 +81,15 @@ Partial Module mod共通関数
         buf = Nothing
 
         My.Computer.Clipboard.Clear()
-        pic.Image = Nothing
-        ' Image.FromStream needs its stream open while the image is in use, so the stream is
-        ' closed only here.
-        fs.Close()
+        Finally
+            If cln IsNot Nothing Then cln.Dispose()
+            If pic.Image IsNot Nothing Then pic.Image.Dispose()
+            pic.Image = Nothing
+            pic.Dispose()
+            ' Image.FromStream needs its stream open while the image is in use, so the stream is
+            ' closed only here.
+            If fs IsNot Nothing Then fs.Close()
+        End Try
 
     End Sub
 
