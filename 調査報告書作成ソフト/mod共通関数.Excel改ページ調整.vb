@@ -124,7 +124,7 @@ Partial Module mod共通関数
         objShape = objShapes(objShapes.Count)
 
         With objShape
-            .Top = dTop + 1
+            .Top = dTop
             .Left = dLeft
 
             dImgHeight = .Height
