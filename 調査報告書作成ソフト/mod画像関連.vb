@@ -171,7 +171,7 @@ Module mod画像関連
 			Case ERROR_FIXEDPAL_DATA
 				strRtn = "固定ﾊﾟﾚｯﾄﾃﾞｰﾀが見つかりません"
 			Case ERROR_LOADFONT_DATA
-				strRtn = "固定ﾊﾟﾚｯﾄﾃﾞｰﾀが見つかりません"
+				strRtn = "ﾌｫﾝﾄﾃﾞｰﾀを読み込めません"
 			Case ERROR_NO_STAMP
 				strRtn = "ｽﾀﾝﾌﾟが見つかりません"
 			Case ERROR_G3CODE_INVALID
@@ -234,7 +234,7 @@ Module mod画像関連
 		' character and each pass moves one step left. For "C:\dir\a.jpg" (12 characters) the
 		' backslash is met at i = 6, and Right(Path, 5) returns "a.jpg". Only a backslash counts
 		' as a separator; a forward slash stays in the result.
-		Do While i < Len(Path)
+		Do While i <= Len(Path)
 			If Left(Right(Path, i), 1) = "\" Then
 				Exit Do
 			End If
@@ -342,6 +342,13 @@ ErrHandler:
 		' The routine name is passed so the message shows where the failure happened. Err carries
 		' the number and description of the error that jumped here.
 		Call mod共通関数.Sub_ErrMsg("EXCEL既存ファイル", Err)
+		' An Excel instance started here that never opened the workbook is closed again.
+		If objBook Is Nothing AndAlso Not objExcel Is Nothing Then
+			On Error GoTo -1
+			On Error Resume Next
+			objExcel.Quit()
+			objExcel = Nothing
+		End If
 		
 	End Sub
 	
