@@ -146,7 +146,7 @@ Partial Module mod共通関数
 
 			'一万を超える場合
 			If wkdbl数値 > 9999.0# Then
-				wk数値 = wkdbl数値 \ 10000
+				wk数値 = Int(wkdbl数値 / 10000)
 				wk漢字数値 = wk漢字数値 & StrConv(wk数値, VbStrConv.Wide) & "万"
 				' Mod keeps any fractional part, so the ones group can carry decimals.
 				wkdbl数値 = wkdbl数値 Mod 10000
@@ -371,9 +371,6 @@ L_UserErr:
 		If lngReadSize > EndPtr Then
 			lngReadSize = EndPtr
 		End If
-
-		' 終端を求める
-		lngReadSize = UBound(bytArray)
 
 		' 1バイト UTF-8 をスキップ
 		Do While Ptr < lngReadSize
@@ -616,14 +613,14 @@ L_ERR:
 		End If
 		'1万より大きい時
 		If dbl金額 > 9999 Then
-			' CLng rounds and Mod keeps fractions. CInt below rounds the remaining ones group.
+			' CLng rounds once, so the 万 group and the ones group both come from the rounded amount.
 			lng桁 = CLng(dbl金額) \ 10000
 			If 価格A4カンマ設定値 Then
 				strWork = strWork & StrConv(lng桁, VbStrConv.Wide) & "万"
 			Else
 				strWork = strWork & StrConv(VB6.Format(lng桁, "#,###"), VbStrConv.Wide) & "万"
 			End If
-			dbl金額 = dbl金額 Mod 10000
+			dbl金額 = CLng(dbl金額) Mod 10000
 		End If
 
 		If dbl金額 > 0 Then
@@ -651,8 +648,8 @@ L_ERR:
 		Dim int価格A4万NO設定値 As Integer
 		Dim int価格A4カンマ設定値 As Integer
 
-		Dim bytSt As Byte
-		Dim bytEd As Byte
+		Dim bytSt As Integer
+		Dim bytEd As Integer
 		Dim strW As String
 		Dim strV As String
 		Dim strKinZen As String
@@ -682,8 +679,8 @@ L_ERR:
 			' Only the first 金 and the first 円 are used, and 金 must come first.
 			If InStr(1, str金額, "金", CompareMethod.Binary) < InStr(1, str金額, "円", CompareMethod.Binary) Then
 				'文字列中の金額文字列部分を抽出する。前文字列と追加文字列は保持
-				bytSt = CByte(InStr(1, str金額, "金", CompareMethod.Binary))
-				bytEd = CByte(InStr(1, str金額, "円", CompareMethod.Binary))
+				bytSt = InStr(1, str金額, "金", CompareMethod.Binary)
+				bytEd = InStr(1, str金額, "円", CompareMethod.Binary)
 				strKinZen = Left(str金額, bytSt)
 				strKinAto = Right(str金額, Len(str金額) - bytEd + 1)
 
