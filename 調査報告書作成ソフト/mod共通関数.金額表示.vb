@@ -242,7 +242,7 @@ Partial Module mod共通関数
                         str1の位 = ""
                     End If
                 Else
-                    If Len(変換数値) = 4 Then
+                    If Len(VB6.Format(変換数値, "####")) = 4 Then
                         変換数値 = Val(変換数値)
                         If Len(変換数値) = 4 And iカンマ = 0 Then ''NO0915 ADD ''NO0913
                             変換数値 = VB.Left(変換数値, 1) & "," & Mid(変換数値, 2)
@@ -346,7 +346,7 @@ Partial Module mod共通関数
                         str1の位 = ""
                     End If
                 Else
-                    If Len(変換数値) = 4 Then
+                    If Len(VB6.Format(変換数値, "####")) = 4 Then
                         変換数値 = Val(変換数値)
                         If Len(変換数値) = 4 And iカンマ = 0 Then ''NO0915 ADD ''NO0913
                             変換数値 = VB.Left(変換数値, 1) & "," & Mid(変換数値, 2)
