@@ -66,8 +66,8 @@ Partial Module mod共通関数
                 End If
             Next
             ' Reached only when no empty block was found. The result then comes from
-            ' NonEmptyRowCount - 1 instead of the row scan.
-            If GetLastRow = 0 Then GetLastRow = .Sheets(0).NonEmptyRowCount - 1
+            ' NonEmptyRowCount instead of the row scan.
+            If GetLastRow = 0 Then GetLastRow = .Sheets(0).NonEmptyRowCount
         End With
 
     End Function
@@ -255,7 +255,7 @@ Partial Module mod共通関数
                 ' pstrFontSize must be numeric when set, because CDec throws on other text. An
                 ' empty string keeps the size.
                 If pstrFontSize <> "" Then
-                    .Sheets(0).Cells(iRow, iCol, iRow2, iCol2).Font = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeSize(.Font, CDec(pstrFontSize))
+                    .Sheets(0).Cells(iRow, iCol, iRow2, iCol2).Font = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeSize(.Sheets(0).Cells(iRow, iCol, iRow2, iCol2).Font, CDec(pstrFontSize))
                 End If
             Else
                 .Sheets(0).Cells(iRow, iCol, iRow2, iCol2).Font = Microsoft.VisualBasic.Compatibility.VB6.Support.FontChangeName(.Sheets(0).Cells(iRow, iCol, iRow2, iCol2).Font, pstrFont)
