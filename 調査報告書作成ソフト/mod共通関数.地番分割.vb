@@ -210,7 +210,7 @@ Partial Module mod共通関数
 
             End If
 
-            If UBound(tmpAryTB) > 0 Then
+            If UBound(tmpAryTB) >= 0 AndAlso tmpAryTB(0) IsNot Nothing Then
                 stJ = 0
                 ' The first listed entry found in the address wins. The lot is split off only when
                 ' a full-width digit follows the entry, so the entry's kanji numeral stays in the
@@ -317,7 +317,7 @@ Partial Module mod共通関数
                     stJ = InStr(strTmp, "・")
                 Else
                     If InStr(strTmp, "／") > 0 Then
-                        stJ = InStr(strTmp, "／") - 1
+                        stJ = InStr(strTmp, "／")
                     Else
                         ' With no marker at all, the scan starts from the last character, so a
                         ' trailing run of numerals becomes the lot.
