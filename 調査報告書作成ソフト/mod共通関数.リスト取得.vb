@@ -482,7 +482,7 @@ Err_Renamed:
             ' Moves the start past the 郡 but keeps scanning, so a following 町 or 村 is dropped too.
             If FLG郡 Then
                 intStart = intNext + 1
-                FLG郡 = True
+                FLG郡 = False
             End If
 
             If FLG町村 Then
