@@ -59,7 +59,7 @@ Partial Module mod共通関数
                 Else
                     ' An eight-character slash date such as 23/04/01 is taken as yy/MM/dd in the
                     ' 2000s.
-                    If InStr(str処理日, "/") > 0 And str処理日.Length = 8 Then
+                    If InStr(str処理日, "/") = 3 And str処理日.Length = 8 Then
                         str処理日 = "20" & str処理日
                     End If
                 End If
@@ -113,7 +113,7 @@ Partial Module mod共通関数
 
         dat干支 = j_Calendar.GetSexagenaryYear(dat)
         [set] = j_Calendar.GetCelestialStem(dat干支) '天干
-        Select Case j_Calendar.GetTerrestrialBranch(dat干支) '地支
+        Select Case j_Calendar.GetTerrestrialBranch(dat干支) - 1 '地支
             Case 0 : Return "子"
             Case 1 : Return "丑"
             Case 2 : Return "寅"
@@ -292,7 +292,7 @@ Partial Module mod共通関数
                 str結果 = str結果 & Mid(str1, i, 1)
             End If
         Next
-        strInput = str結果
+        Fun_FrontKuhakuCut = str結果
     End Function
     '   機能：丁目前の漢数字を変換
     '   説明：丁目前の漢数字文字列を数字に変換します。
