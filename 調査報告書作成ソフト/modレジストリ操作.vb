@@ -178,6 +178,7 @@ Module modレジストリ操作
             End Select
 
 
+            Try
             Select Case lngType
                 ' The value is converted to text and parsed. For example, "42" writes 42, while
                 ' "4.2" or a number over 2147483647 throws and returns False.
@@ -190,7 +191,9 @@ Module modレジストリ操作
                     objSubKeyClasses.SetValue(strValName, varValue.ToString())
                     RegSetValue = True
             End Select
-            objSubKeyClasses.Close()
+            Finally
+                objSubKeyClasses.Close()
+            End Try
 
 
         Catch ex As Exception
@@ -318,6 +321,7 @@ Module modレジストリ操作
             ' A missing value name gives Nothing. CType turns that into 0 for REG_DWORD, and
             ' DirectCast leaves Nothing for REG_SZ, so the default is not used in either case.
             ' Reading a stored number as REG_SZ throws, and then the default is returned.
+            Try
             Select Case lngType
                 Case RegTypeConstants.REG_DWORD '数値型(DWORD)
 
@@ -332,7 +336,9 @@ Module modレジストリ操作
 
 
             End Select
-            objSubKeyClasses.Close()
+            Finally
+                objSubKeyClasses.Close()
+            End Try
 
 
             ' Any type other than REG_DWORD or REG_SZ returns Nothing here, not the default.
@@ -399,6 +405,7 @@ Module modレジストリ操作
                 Exit Function
             End If
 
+            Try
             Select Case lngType
                 ' CType throws when the stored value is not a byte array, for example a DWORD, and
                 ' the Catch then returns Nothing.
@@ -406,7 +413,9 @@ Module modレジストリ操作
                     'バイナリデータの読み込み
                     bytTmp = CType(objSubKeyClasses.GetValue(strValName), Byte())
             End Select
-            objSubKeyClasses.Close()
+            Finally
+                objSubKeyClasses.Close()
+            End Try
 
             ' From here on the default is dropped. A missing value, or a type other than
             ' REG_BINARY, returns Nothing with lngSize 0.
