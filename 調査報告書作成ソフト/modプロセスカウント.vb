@@ -31,14 +31,14 @@ Module modプロセスカウント
             ByVal hModule As Integer, _
             <MarshalAs(UnmanagedType.AnsiBStr)> _
         ByRef lpBaseName As String, _
-            ByRef nSize As Integer) As Integer
+            ByVal nSize As Integer) As Integer
 
     Declare Function GetModuleFileNameEx Lib "Psapi.dll" Alias _
         "GetModuleFileNameExA" ( _
             ByVal hProcess As Integer, _
             ByVal hModule As Integer, _
             ByRef lpFilename As Byte, _
-            ByRef nSize As Integer) As Integer
+            ByVal nSize As Integer) As Integer
 
     Declare Function CloseHandle Lib "kernel32" ( _
         ByVal hObject As Integer) As Integer
@@ -54,7 +54,7 @@ Module modプロセスカウント
     Public Const PROCESS_VM_WRITE = &H20
     Public Const PROCESS_DUP_HANDLE = &H40
     Public Const PROCESS_CREATE_PROCESS = &H80
-    Public Const PROCESS_SET_QUOTA = &H10
+    Public Const PROCESS_SET_QUOTA = &H100
     Public Const PROCESS_SET_INFORMATION = &H200
     Public Const PROCESS_QUERY_INFORMATION = &H400
 
@@ -137,11 +137,11 @@ Module modプロセスカウント
 
         If hProc <> 0 Then
             If EnumProcessModules(hProc, arrプロセスID(0), _
-                                                        UBound(arrプロセスID), lngシステムプロセス数) Then
+                                                        (UBound(arrプロセスID) + 1) * 4, lngシステムプロセス数) Then
 
                 '実行ファイル名取得
 
-                lngプロセス数 = lngシステムプロセス数 / 4
+                lngプロセス数 = Math.Min(lngシステムプロセス数, (UBound(arrプロセスID) + 1) * 4) / 4
                 ' Writing starts at the last slot, which is always the empty one left by the
                 ' previous call.
                 lngプロセスカウンタ = UBound(strプロセス名リスト)
@@ -152,8 +152,8 @@ Module modプロセスカウント
                                                     arrファイル名(0), _
                                                     UBound(arrファイル名))
                     ' The bytes are decoded as Shift_JIS (code page 932) to match the ANSI entry
-                    ' point, then cut to the length the call returned.
-                    strプロセス名リスト(lngプロセスカウンタ) = Left(System.Text.Encoding.GetEncoding(932).GetString(arrファイル名), lngファイル名バイト数)
+                    ' point, taking only the byte count the call returned.
+                    strプロセス名リスト(lngプロセスカウンタ) = System.Text.Encoding.GetEncoding(932).GetString(arrファイル名, 0, lngファイル名バイト数)
                     lngプロセスカウンタ = lngプロセスカウンタ + 1
                     ReDim Preserve strプロセス名リスト(lngプロセスカウンタ)
 
