@@ -81,7 +81,8 @@ Public Class DA13_SqlLocalDbAccess : Inherits ZendaNex.DA12_SQLAccess
         info.UseShellExecute = False
         info.CreateNoWindow = True
         ' Does not wait for the tool, so the instance may still be running when this returns.
-        Process.Start(info)
+        Using proc As Process = Process.Start(info)
+        End Using
     End Sub
 
 #End Region
