@@ -698,18 +698,10 @@ Public Class DA12_SQLAccess
     Public Sub New(ByVal datasource As String, ByVal uid As String, ByVal pwd As String, Optional ByVal absAttachDbPath As String = Nothing _
                    , Optional ByVal initcat As String = Nothing, Optional ByVal dbname As String = Nothing)
         ' The CType picks the constructor that takes a List(Of String); a bare Nothing could also
-        ' match this overload's String parameters. The chained constructor already detaches and
-        ' attaches absAttachDbPath under its file name before the lines below run.
-        Me.New(String.Format("Data Source={0};User ID={1};Password={2}", datasource, uid, pwd), CType(Nothing, List(Of String)), absAttachDbPath)
-
-        Dim initStr As String = Nothing
-
-        If Not String.IsNullOrEmpty(initcat) Then
-            initStr = String.Format(";Initial Catalog={0}", initcat)
-
-            Connection.ConnectionString &= initStr
-
-        End If
+        ' match this overload's String parameters. absAttachDbPath is not passed on, so only the
+        ' lines below detach and attach it, under the chosen name.
+        Me.New(String.Format("Data Source={0};User ID={1};Password={2}", datasource, uid, pwd) _
+               & If(String.IsNullOrEmpty(initcat), String.Empty, String.Format(";Initial Catalog={0}", initcat)), CType(Nothing, List(Of String)))
 
         m_AttachDbPath = absAttachDbPath
 
@@ -870,6 +862,8 @@ Public Class DA12_SQLAccess
                 Throw
 
             End If
+        Finally
+            da01.Dispose()
         End Try
 
         Return attName
