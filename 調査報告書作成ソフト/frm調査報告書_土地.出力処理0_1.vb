@@ -52,7 +52,7 @@ Partial Public Class frm調査報告書_土地
             ' A zero after an era, year or month becomes a full-width space. This must run before
             ' the next two lines, because once a space is inserted after "年" or "月" the "年0" and
             ' "月0" patterns no longer match.
-            strRep日付 = imd報告年月日.Text.Replace("明治0", "明治　").Replace("大正0", "大正　").Replace("昭和0", "昭和　").Replace("平成0", "平成　")
+            strRep日付 = imd報告年月日.Text.Replace("明治0", "明治　").Replace("大正0", "大正　").Replace("昭和0", "昭和　").Replace("平成0", "平成　").Replace("令和0", "令和　")
             strRep日付 = strRep日付.Replace("年0", "年　").Replace("月0", "月　")
             strRep日付 = strRep日付.Replace("平成", "平成　").Replace("年", "年　").Replace("月", "月　")
             '全角に変換
