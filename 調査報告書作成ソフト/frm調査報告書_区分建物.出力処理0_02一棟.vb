@@ -65,7 +65,7 @@ Partial Public Class frm調査報告書_区分建物
 
             strDate = Me.imd報告年月日.Text
             ''半角空白のままだと全角に変換時、文字化けする
-            strDate = strDate.Replace("明治0", "明治　").Replace("大正0", "大正　").Replace("昭和0", "昭和　").Replace("平成0", "平成　")
+            strDate = strDate.Replace("明治0", "明治　").Replace("大正0", "大正　").Replace("昭和0", "昭和　").Replace("平成0", "平成　").Replace("令和0", "令和　")
             strDate = strDate.Replace("年0", "年　").Replace("月0", "月　")
 
             '年月日を空白区切に
