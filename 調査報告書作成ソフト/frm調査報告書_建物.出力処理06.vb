@@ -64,7 +64,7 @@ Partial Public Class frm調査報告書_建物
 					mySht.Range((102 + P_追加行数).ToString & ":" & (102 + P_追加行数).ToString).Insert()
 					Sub_ExcelBorder(mySht, 102 + P_追加行数, 2, 102 + P_追加行数, 41, 9, 1, 2)
 				Next i
-				Sub_ExcelBorder(mySht, 102 + P_追加行数, 2, 102 + P_追加行数, 41, 9, 1, -4138)
+				Sub_ExcelBorder(mySht, 101 + (Cnt - 5) + P_追加行数, 2, 101 + (Cnt - 5) + P_追加行数, 41, 9, 1, -4138)
 
 			ElseIf Cnt = 0 Then
 				'データなし
