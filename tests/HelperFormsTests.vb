@@ -184,6 +184,13 @@ Public Class HelperFormsTests
                 Click(frm, "cmd決定")
             End Using
             Assert.Equal("2024年01月05日", G_貼付文字列)
+            Using frm As New frm入力補助日付
+                frm.G_選択日 = "20050307"
+                frm.Disp_Type = 2
+                frm.Show()
+                Click(frm, "cmd決定")
+            End Using
+            Assert.Equal("2005年3月7日", G_貼付文字列)
         Finally
             G_西暦表示 = False
         End Try
@@ -332,6 +339,27 @@ Public Class HelperFormsTests
         End Using
         Assert.Equal("境界標なし", G_貼付文字列)
         Assert.False(G_FlgCancel)
+    End Sub
+
+    <Fact>
+    Public Sub AnEditAfterAReorderChangesTheSentenceThatMoved()
+        UseNewDatabase()
+        Using frm As New frm入力補助報告書文章
+            frm.G_種類 = "土地"
+            frm.G_章 = 9
+            frm.G_項目 = "備考"
+            frm.Show()
+            frm.txt内容.Text = "北側に塀あり"
+            Click(frm, "cmd登録")
+            Click(frm, "cmd新規")
+            frm.txt内容.Text = "境界標なし"
+            Click(frm, "cmd登録")
+            frm.sprList.Sheets(0).SetActiveCell(1, 1)
+            Click(frm, "cmd上へ")
+            frm.txt内容.Text = "境界標あり"
+            Click(frm, "cmd登録")
+        End Using
+        Assert.Equal({"1 境界標あり", "2 北側に塀あり"}, Sentences())
     End Sub
 
     ' ---- frm構造 ----

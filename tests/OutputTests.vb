@@ -42,6 +42,7 @@ Public Class OutputTests
             CallPrivate(frm, "Sub_調査報告書出力", False, False)
         End Using
         Dim xlsx As String = Path.Combine(folder, "01山田太郎", "2400001", "調査報告書_土地.xlsx")
+        Assert.Equal("令和　６年　　４月　　１日", Cell(xlsx, "土地", 5, 3))
         Assert.Equal("報告書No.　2400001", Cell(xlsx, "土地", 6, 26))
         Assert.Equal("土地家屋調査士　山田　太郎", Cell(xlsx, "土地", 9, 24))
         Assert.Equal("申-101", Cell(xlsx, "土地", 14, 2))
@@ -125,6 +126,7 @@ Public Class OutputTests
             CallPrivate(frm, "Sub_調査報告書出力", False, False)
         End Using
         Dim xlsx As String = Path.Combine(folder, "01山田太郎", "2400001", "調査報告書_建物.xlsx")
+        Assert.Equal("令和　６年　　４月　　１日", Cell(xlsx, "普通建物", 5, 3))
         Assert.Equal("報告書No.　2400001", Cell(xlsx, "普通建物", 6, 26))
         Assert.Equal("土地家屋調査士　山田　太郎", Cell(xlsx, "普通建物", 9, 24))
         Assert.Equal("建-202", Cell(xlsx, "普通建物", 14, 2))
@@ -139,6 +141,7 @@ Public Class OutputTests
             CallPrivate(frm, "Sub_調査報告書出力", False, False)
         End Using
         Dim xlsx As String = Path.Combine(folder, "01山田太郎", "2400001", "調査報告書_区分建物.xlsx")
+        Assert.Equal("令和　６年　　４月　　１日", Cell(xlsx, "区分建物", 5, 3))
         Assert.Equal("報告書No.　2400001", Cell(xlsx, "区分建物", 6, 26))
         Assert.StartsWith("■一棟　□専有部分　■表題", Cell(xlsx, "区分建物", 14, 2))
     End Sub
@@ -170,6 +173,9 @@ Public Class OutputTests
         Sub_EXCELCell(sheet, 30, 13, "短い")
         Sub_EXCELCell(sheet, 31, 13, StrDup(120, "あ"), 1)
         Sub_EXCELCell(sheet, 32, 13, StrDup(5000, "あ"))
+        ' At font size 12 the same text wraps to three lines of 12 points.
+        sheet.Cells(34, 13).Font.Size = 12
+        Sub_EXCELCell(sheet, 34, 13, StrDup(100, "あ"))
         Using written As XLWorkbook = SaveAndRead(book)
             Dim ws As IXLWorksheet = written.Worksheet("土地")
             Assert.Equal(4.5 + 3 * 11.25, ws.Row(28).Height)
@@ -178,6 +184,7 @@ Public Class OutputTests
             Assert.Equal(13.5, ws.Row(31).Height)
             Assert.Equal(StrDup(120, "あ"), ws.Cell(31, 13).GetString())
             Assert.Equal(409.5, ws.Row(32).Height)
+            Assert.Equal(4.5 + 3 * 12, ws.Row(34).Height)
         End Using
     End Sub
 

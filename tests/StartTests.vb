@@ -36,6 +36,10 @@ Public Class StartTests
     <Fact>
     Public Sub LoginTakesTheRightPasswordAndRefusesAWrongOne()
         UseNewDatabase()
+        Using frm As New frmログイン
+            frm.Show()
+            Assert.Equal(-1, frm.cmb土地家屋調査士.SelectedIndex)
+        End Using
         Fun_ExcuteNonQuery("INSERT INTO 土地家屋調査士台帳 (ID, 資格者氏名, パスワード) VALUES (7, '山田太郎', 'pw')")
         G_選択土地家屋調査士 = 0
         Using frm As New frmログイン

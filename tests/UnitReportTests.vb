@@ -94,6 +94,27 @@ Public Class UnitReportTests
     End Sub
 
     <Fact>
+    Public Sub ASiteItemInsertedBeforeAnotherTakesItsNumber()
+        Using frm = OpenReport(Of frm調査報告書_区分建物)()
+            Dim sh = Grid(frm, "spr報告書02_建物敷地")
+            MenuClick(frm, "spr報告書02_建物敷地", 13, 7, "項目挿入")
+            Assert.Equal({"1", "2", "3", "4"}, {1, 13, 25, 37}.Select(Function(r) sh.GetText(r, 0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AltEnterWhileEditingTheRegistrationPurposeLeavesTheCellAsItIs()
+        Using frm = OpenReport(Of frm調査報告書_区分建物)()
+            Dim s = Spr(frm, "spr報告書01_登記の目的")
+            s.Sheets(0).SetActiveCell(4, 2)
+            s.EditMode = True
+            s.EditingControl.Text = "新築"
+            CallPrivate(s.EditingControl, "OnKeyDown", New KeyEventArgs(Keys.Enter Or Keys.Alt))
+            Assert.Equal("新築", s.EditingControl.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PhotosOfChapter9AreRegisteredThroughTheImageWindowAndCounted()
         Using frm = OpenReport(Of frm調査報告書_区分建物)()
             Click(frm, "cmd登録", "OK")

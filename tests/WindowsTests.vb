@@ -293,6 +293,8 @@ Public Class WindowsTests
                            Ctl(Of TextBox)(frm, "txtパスワード").Text = "pw1"
                            messages.AddRange(Click(frm, "cmd選択", "OK"))
                            Ctl(Of TextBox)(frm, "txtパスワード").Text = "pw2"
+                           messages.AddRange(Click(frm, "cmd選択", "No"))
+                           Assert.True(frm.Visible)
                            messages.AddRange(Click(frm, "cmd選択", "Yes"))
                        End Sub,
                        Sub() frm.ShowDialog())
