@@ -648,8 +648,8 @@ L_ERR:
 		Dim int価格A4万NO設定値 As Integer
 		Dim int価格A4カンマ設定値 As Integer
 
-		Dim bytSt As Integer
-		Dim bytEd As Integer
+		Dim intSt As Integer
+		Dim intEd As Integer
 		Dim strW As String
 		Dim strV As String
 		Dim strKinZen As String
@@ -679,14 +679,14 @@ L_ERR:
 			' Only the first 金 and the first 円 are used, and 金 must come first.
 			If InStr(1, str金額, "金", CompareMethod.Binary) < InStr(1, str金額, "円", CompareMethod.Binary) Then
 				'文字列中の金額文字列部分を抽出する。前文字列と追加文字列は保持
-				bytSt = InStr(1, str金額, "金", CompareMethod.Binary)
-				bytEd = InStr(1, str金額, "円", CompareMethod.Binary)
-				strKinZen = Left(str金額, bytSt)
-				strKinAto = Right(str金額, Len(str金額) - bytEd + 1)
+				intSt = InStr(1, str金額, "金", CompareMethod.Binary)
+				intEd = InStr(1, str金額, "円", CompareMethod.Binary)
+				strKinZen = Left(str金額, intSt)
+				strKinAto = Right(str金額, Len(str金額) - intEd + 1)
 
 				' The numeric path below takes only text that round-trips through Val, such as
 				' "1000000". Text like "1,000" or "0100" does not.
-				str金額 = Mid(str金額, bytSt + 1, bytEd - bytSt - 1)
+				str金額 = Mid(str金額, intSt + 1, intEd - intSt - 1)
 				'ローマ数字を数値へ変換
 				strW = RomaNumAll(str金額, False)
 				'数値変換可能判定
