@@ -514,18 +514,7 @@ Partial Public Class frm調査報告書_土地
                 frmWait.Close()
             End If
 
-            If wbkFile IsNot Nothing Then
-                Try
-                    wbkFile.Close(SaveChanges:=False)
-                Catch
-                End Try
-            End If
-            If appExcel IsNot Nothing Then
-                Try
-                    appExcel.Quit()
-                Catch
-                End Try
-            End If
+            Call Sub_OfficeClose(appExcel, wbkFile, shtSheet01)
 
             Me.Enabled = True
             Me.Activate()
@@ -561,18 +550,7 @@ Partial Public Class frm調査報告書_土地
                 frmWait.Close()
             End If
 
-            If wbkFile IsNot Nothing Then
-                Try
-                    wbkFile.Close(SaveChanges:=False)
-                Catch
-                End Try
-            End If
-            If appExcel IsNot Nothing Then
-                Try
-                    appExcel.Quit()
-                Catch
-                End Try
-            End If
+            Call Sub_OfficeClose(appExcel, wbkFile, shtSheet01)
 
             Me.Enabled = True
             Me.Activate()
