@@ -225,7 +225,7 @@ Partial Public Class frm調査報告書_区分建物
                     Call Sub_項目挿入_02敷地(.RowCount)
                 Next j
                 If Val(txt02敷地数.Text) < 3 Then
-                    Me.txt02敷地数.Text = "3"
+                    Me.txt02敷地数.Text = (ROW_02建物敷地.初期データ表示数).GetHashCode.ToString
                 End If
             End With
 
