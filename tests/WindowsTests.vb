@@ -161,6 +161,7 @@ Public Class WindowsTests
             Ctl(Of Label)(frm, "lbl画像選択パス").Text = pictures
             Grid(frm, "spr資料等名_土地").Cells(1, 1).Text = "閉鎖登記簿"
             Grid(frm, "spr資料等名_区分建物").Cells(2, 1).Text = "規約"
+            Grid(frm, "spr資料等名_建物").Cells(0, 1).Text = ""
             Assert.Equal("登録しました", Click(frm, "cmd登録", "OK").Single())
         End Using
         Assert.True(IO.Directory.Exists(backup))
@@ -177,6 +178,7 @@ Public Class WindowsTests
             Assert.Equal(backup, Ctl(Of Label)(frm, "lblバックアップパス").Text)
             Assert.Equal("閉鎖登記簿", Grid(frm, "spr資料等名_土地").Cells(1, 1).Text)
             Assert.Equal("規約", Grid(frm, "spr資料等名_区分建物").Cells(2, 1).Text)
+            Assert.Equal("", Grid(frm, "spr資料等名_建物").Cells(0, 1).Text)
         End Using
         Assert.Equal("閉鎖登記簿", Fun_設定値取得("資料等名_土地2"))
     End Sub

@@ -81,13 +81,11 @@ Public Class frm環境設定
                         strValue = objDR.Rows(i).Item("項目").ToString
                         RC = Val(strValue.Substring(("資料等名_土地").Length))
                         strValue = objDR.Rows(i).Item("内容").ToString
-                        If strValue <> "" Then
-                            With Me.spr資料等名_土地.Sheets(0)
-                                If RC > 0 And RC <= .RowCount Then
-                                    .Cells(RC - 1, 1).Text = strValue
-                                End If
-                            End With
-                        End If
+                        With Me.spr資料等名_土地.Sheets(0)
+                            If RC > 0 And RC <= .RowCount Then
+                                .Cells(RC - 1, 1).Text = strValue
+                            End If
+                        End With
                     Next
                 End If
             End If
@@ -107,13 +105,11 @@ Public Class frm環境設定
                         strValue = objDR.Rows(j).Item("項目").ToString
                         RC = Val(strValue.Substring(("資料等名_建物").Length))
                         strValue = objDR.Rows(j).Item("内容").ToString
-                        If strValue <> "" Then
-                            With Me.spr資料等名_建物.Sheets(0)
-                                If RC > 0 And RC <= .RowCount Then
-                                    .Cells(RC - 1, 1).Text = strValue
-                                End If
-                            End With
-                        End If
+                        With Me.spr資料等名_建物.Sheets(0)
+                            If RC > 0 And RC <= .RowCount Then
+                                .Cells(RC - 1, 1).Text = strValue
+                            End If
+                        End With
                     Next
                 End If
             End If
@@ -133,13 +129,11 @@ Public Class frm環境設定
                         strValue = objDR.Rows(j).Item("項目").ToString
                         RC = Val(strValue.Substring(("資料等名_区分建物").Length))
                         strValue = objDR.Rows(j).Item("内容").ToString
-                        If strValue <> "" Then
-                            With Me.spr資料等名_区分建物.Sheets(0)
-                                If RC > 0 And RC <= .RowCount Then
-                                    .Cells(RC - 1, 1).Text = strValue
-                                End If
-                            End With
-                        End If
+                        With Me.spr資料等名_区分建物.Sheets(0)
+                            If RC > 0 And RC <= .RowCount Then
+                                .Cells(RC - 1, 1).Text = strValue
+                            End If
+                        End With
                     Next
                 End If
             End If
@@ -222,9 +216,7 @@ Public Class frm環境設定
             With sv
                 For i = 1 To sv.RowCount
                     strValue = .Cells(i - 1, 1).Text
-                    If strValue <> "" Then
-                        Fun_設定値保存("資料等名_土地" & i.ToString, strValue)
-                    End If
+                    Fun_設定値保存("資料等名_土地" & i.ToString, strValue)
                 Next i
             End With
 
@@ -233,9 +225,7 @@ Public Class frm環境設定
             With sv_建物
                 For i = 1 To sv_建物.RowCount
                     strValue = .Cells(i - 1, 1).Text
-                    If strValue <> "" Then
-                        Fun_設定値保存("資料等名_建物" & i.ToString, strValue)
-                    End If
+                    Fun_設定値保存("資料等名_建物" & i.ToString, strValue)
                 Next i
             End With
 
@@ -244,9 +234,7 @@ Public Class frm環境設定
             With sv_区分建物
                 For i = 1 To sv_区分建物.RowCount
                     strValue = .Cells(i - 1, 1).Text
-                    If strValue <> "" Then
-                        Fun_設定値保存("資料等名_区分建物" & i.ToString, strValue)
-                    End If
+                    Fun_設定値保存("資料等名_区分建物" & i.ToString, strValue)
                 Next i
             End With
 
