@@ -87,6 +87,12 @@ Public Class HelperFormsTests
             Assert.Equal("全　景　写　真", row("タイトル"))
             Assert.Equal("令和06年04月01日", row("撮影年月日"))
             Assert.Equal("南側", row("備考"))
+
+            ' Overwriting a photo with itself, chosen from the report's own folder, keeps the file.
+            G_画像選択パス = IO.Path.Combine(P_保存先, "01山田太郎", "2600001", "7")
+            Answering("Yes", Sub() Choosing("""b.png""", Sub() Click(frm, "cmd画像選択")))
+            Assert.True(IO.File.Exists(IO.Path.Combine(G_画像選択パス, "b.png")))
+            Assert.Equal({"a.png", "b.png"}, list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         Finally
             frm.Dispose()
         End Try

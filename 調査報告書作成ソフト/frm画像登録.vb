@@ -362,10 +362,12 @@ Public Class frm画像登録
                     If Flg_FileOK Then
                         ' The old image and its .gex are removed first because File.Copy without
                         ' the overwrite flag throws when the target exists. Dropping the .gex
-                        ' discards the edits the prompt above warns about.
-                        If System.IO.File.Exists(P_保存先パス & "\" & strFilename) Then System.IO.File.Delete(P_保存先パス & "\" & strFilename)
+                        ' discards the edits the prompt above warns about. A photo chosen from this
+                        ' folder itself is already in place, so it is neither deleted nor copied.
+                        Dim Flg_SameFile As Boolean = String.Equals(System.IO.Path.GetFullPath(strFullpath), System.IO.Path.GetFullPath((P_保存先パス & "\" & strFilename).Replace("\"c, System.IO.Path.DirectorySeparatorChar)), StringComparison.OrdinalIgnoreCase)
+                        If System.IO.File.Exists(P_保存先パス & "\" & strFilename) And Not Flg_SameFile Then System.IO.File.Delete(P_保存先パス & "\" & strFilename)
                         If System.IO.File.Exists(P_保存先パス & "\" & strFilename & ".gex") Then System.IO.File.Delete(P_保存先パス & "\" & strFilename & ".gex")
-                        System.IO.File.Copy(strFullpath, P_保存先パス & "\" & strFilename)
+                        If Not Flg_SameFile Then System.IO.File.Copy(strFullpath, P_保存先パス & "\" & strFilename)
 
                         thumbnailwidth = 180
                         thumbnailheight = 120
