@@ -258,9 +258,8 @@ Partial Module mod共通関数
         If strInput = "" Then
             Fun_SpaToZerolng = 0
         Else
-            ' Conversion is to Int16, so text outside -32768 to 32767, or text that is not
-            ' numeric, throws even though the result is Int32.
-            Fun_SpaToZerolng = CType(strInput, Int16)
+            ' Text that is not numeric throws.
+            Fun_SpaToZerolng = CType(strInput, Int32)
         End If
     End Function
 
